@@ -1,0 +1,63 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents But_SetDate As System.Windows.Forms.Button
+    Friend WithEvents Pic_Conso_Courbe As System.Windows.Forms.PictureBox
+    Friend WithEvents TV_GZ_Conso As System.Windows.Forms.TreeView
+    Friend WithEvents Panel_Bandeau_Titre_Conso As System.Windows.Forms.Panel
+    Friend WithEvents But_Load_Conso As System.Windows.Forms.Button
+    Friend WithEvents Panel_Pic_Conso As System.Windows.Forms.Panel
+    Friend WithEvents Pic_Watt_Echelle As System.Windows.Forms.PictureBox
+    Friend WithEvents HScrollBar_Consos As System.Windows.Forms.HScrollBar
+    Friend WithEvents But_Actions_Conso As System.Windows.Forms.Button
+    Friend WithEvents Menu_Actions_Consos As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents Actions_Conso_ExpCSV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents But_Conso_live As System.Windows.Forms.Button
+    Friend WithEvents But_TVRes_Plus As System.Windows.Forms.Button
+    Friend WithEvents But_TVRes_Moins As System.Windows.Forms.Button
+    Friend WithEvents Panel_Cal_Expir As System.Windows.Forms.Panel
+    Friend WithEvents Panel_BoiteAOutils As System.Windows.Forms.Panel
+    Friend WithEvents But_Group_Params_Plus As System.Windows.Forms.Button
+    Friend WithEvents But_Reseau_Params_Plus As System.Windows.Forms.Button
+    Friend WithEvents L_GZ_MAC As System.Windows.Forms.Label
+    Friend WithEvents But_State_Default As System.Windows.Forms.Button
+    Friend WithEvents L_GZ_RepOff1 As System.Windows.Forms.Label
+    Friend WithEvents L_GZ_DefaultState As System.Windows.Forms.Label
+    Friend WithEvents CB_GZ_ReportOff1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel_GZ_Report2 As System.Windows.Forms.Panel
+    Friend WithEvents Num_GZ_Report_Off2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents L_GZ_Report_Off2 As System.Windows.Forms.Label
+    Friend WithEvents L_GZ_RepOff2 As System.Windows.Forms.Label
+    Friend WithEvents CB_GZ_ReportOff2 As System.Windows.Forms.ComboBox
+    Friend WithEvents MT_GZ_MAC As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents EnvoyerParMailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Action_Reseau As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip2 As System.Windows.Forms.ToolTip
+    Friend WithEvents AssocierUnCalendrierToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents L_Info_Conso As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AcquitterLesAlertesDeConsommationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents L_Res_Name As System.Windows.Forms.Label
+    Friend WithEvents T_Res_Name As System.Windows.Forms.TextBox
+    Friend WithEvents L_Comp_Date_au As System.Windows.Forms.Label
+    Friend WithEvents L_Comp_Conso As System.Windows.Forms.Label
+    Friend WithEvents L_Comp_Date_Du As System.Windows.Forms.Label
+    Friend WithEvents L_Conso As System.Windows.Forms.Label
+    Friend WithEvents Pic_Consos_40_Days As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_But_UK As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_But_FR As System.Windows.Forms.PictureBox
+    Friend WithEvents But_Add_Cat1 As System.Windows.Forms.Button
+    Friend WithEvents But_Add_Cat3 As System.Windows.Forms.Button
+    Friend WithEvents But_Add_Cat2 As System.Windows.Forms.Button
+    Friend WithEvents Menu_Categories As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents NouvelleCatégorieToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SupprimerCetteCatégorieToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Pic_Liaison_Cat2_3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Liaison_Cat1_2 As System.Windows.Forms.PictureBox
+
+End Class

@@ -1,0 +1,63 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel_TabParamGlobaux As System.Windows.Forms.Panel
+    Friend WithEvents L_TxtPanelTabParamGlobaux As System.Windows.Forms.Label
+    Friend WithEvents Panel_TabPersonnalisation As System.Windows.Forms.Panel
+    Friend WithEvents L_TxtPanelTabPersonnalisation As System.Windows.Forms.Label
+    Friend WithEvents Pic_Rect_Separateur_Noir_TV6 As System.Windows.Forms.PictureBox
+    Friend WithEvents But_Exp_Inf_res As System.Windows.Forms.Button
+    Friend WithEvents Panel_Rappel_Expiration_Cal As System.Windows.Forms.Panel
+    Friend WithEvents But_Ajout_Groupe_Calendrier As System.Windows.Forms.Button
+    Friend WithEvents But_Ajout_Calendrier As System.Windows.Forms.Button
+    Friend WithEvents Pic_ModeDistantActif As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel_Pub_gamme As System.Windows.Forms.Panel
+    Friend WithEvents Panel_Pub_garanties As System.Windows.Forms.Panel
+    Friend WithEvents Pic_Infosdlauto As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_InfosValeurConv As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel_ParamHeure As System.Windows.Forms.Panel
+    Friend WithEvents Panel_ParamMonth As System.Windows.Forms.Panel
+    Friend WithEvents But_ModeGrfk As System.Windows.Forms.Button
+    Friend WithEvents L_PrixCalcTot As System.Windows.Forms.Label
+    Friend WithEvents L_PrixCalcMoy As System.Windows.Forms.Label
+    Friend WithEvents L_Unite_heure As System.Windows.Forms.Label
+    Friend WithEvents But_Acces_Liste_Cal As System.Windows.Forms.Button
+    Friend WithEvents Panel_Cal_Associe As System.Windows.Forms.Panel
+    Friend WithEvents L_Titre_Base_Documentaire As System.Windows.Forms.Label
+    Friend WithEvents Panel_Conso_Cout_Total As System.Windows.Forms.Panel
+    Friend WithEvents Panel_Cout_Moyen As System.Windows.Forms.Panel
+    Friend WithEvents Panel_Conso_Moyenne As System.Windows.Forms.Panel
+    Friend WithEvents L_Conso_Totale_soit As System.Windows.Forms.Label
+    Friend WithEvents L_Conso_Moyenne_soit As System.Windows.Forms.Label
+    Friend WithEvents Panel_Synchro As System.Windows.Forms.Panel
+    Friend WithEvents L_PJTab As System.Windows.Forms.Label
+    Friend WithEvents Pic_Relais As System.Windows.Forms.PictureBox
+    Friend WithEvents But_AppairIfModuleUnk As System.Windows.Forms.Button
+    Friend WithEvents But_itheme As System.Windows.Forms.Button
+    Friend WithEvents But_SwitchLanOnOff As System.Windows.Forms.Button
+    Friend WithEvents But_GZ_Mode As System.Windows.Forms.Button
+    Friend WithEvents But_BtnSave As System.Windows.Forms.Button
+    Friend WithEvents But_SaveBtnBtm As System.Windows.Forms.Button
+    Friend WithEvents Panel_Separation_ModeUser_Sauveg As System.Windows.Forms.Panel
+    Friend WithEvents But_Info_Categorie As System.Windows.Forms.Button
+    Friend WithEvents Pic_Rect_Separateur_Noir_Cal3 As System.Windows.Forms.PictureBox
+    Friend WithEvents ImageListRelai As System.Windows.Forms.ImageList
+    Friend WithEvents Panel_TVRESVide As System.Windows.Forms.Panel
+    Friend WithEvents But_OpenPDFRéseau As System.Windows.Forms.Button
+    Friend WithEvents But_OpenPDFCal As System.Windows.Forms.Button
+    Friend WithEvents L_Acces_Distant As System.Windows.Forms.Label
+    Friend WithEvents Pic_Art_Relais As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel_DLConso As System.Windows.Forms.Panel
+    Friend WithEvents Check_BoxMGZRCInstall As System.Windows.Forms.CheckBox
+    Friend WithEvents But_SendInfoMGZRC As System.Windows.Forms.Button
+    Friend WithEvents Pic_Doc_App_Master_Pic As System.Windows.Forms.PictureBox
+    Friend WithEvents L_HowToAppair As System.Windows.Forms.Label
+    Friend WithEvents Pic_Param_Reseau As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Image_Conso As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Theme As System.Windows.Forms.PictureBox
+    Friend WithEvents Num_U_Res As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Timer_Cal_DDay As System.Windows.Forms.Timer
+    Friend WithEvents Panel_Tension_Perso As System.Windows.Forms.Panel
+    Friend WithEvents L_TensionVolt As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Pic_Accessory As System.Windows.Forms.PictureBox
+    Friend WithEvents TP_GZ_Accessory As System.Windows.Forms.TabPage
+    Friend WithEvents Panel_Titre_BPRF As System.Windows.Forms.Panel
+    Friend WithEvents L_Titre_BP_RF As System.Windows.Forms.Label
+    Friend WithEvents Panel_Titre_CTRF As System.Windows.Forms.Panel
+    Friend WithEvents L_Titre_CT_RF As System.Windows.Forms.Label
+    Friend WithEvents Panel_RF_Temp_Hi As System.Windows.Forms.Panel
+    Friend WithEvents Num_Accessory_Temp_High_Value As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel_Action_T_Haute As System.Windows.Forms.Panel
+    Friend WithEvents CB_Accessory_Temp_High_Config As System.Windows.Forms.ComboBox
+    Friend WithEvents But_Manage_Accessories As System.Windows.Forms.Button
+    Friend WithEvents But_TVRes_Down As System.Windows.Forms.Button
+    Friend WithEvents But_TVRes_Up As System.Windows.Forms.Button
+    Friend WithEvents L_Accessory_Button_Config As System.Windows.Forms.Label
+    Friend WithEvents Panel_Mode_FCT_Bouton As System.Windows.Forms.Panel
+    Friend WithEvents CB_Accessory_Button_Config As System.Windows.Forms.ComboBox
+    Friend WithEvents L_Accessory_Temp_Low_Config As System.Windows.Forms.Label
+    Friend WithEvents L_Accessory_Temp_High_Config As System.Windows.Forms.Label
+    Friend WithEvents Panel_RF_Temp_Lo As System.Windows.Forms.Panel
+    Friend WithEvents Num_Accessory_Temp_Low_Value As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel_Action_T_Basse As System.Windows.Forms.Panel
+    Friend WithEvents CB_Accessory_Temp_Low_Config As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel_FlowLayout1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Panel_RF_But1 As System.Windows.Forms.Panel
+    Friend WithEvents CB_RF_Button1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel_RF_But2 As System.Windows.Forms.Panel
+    Friend WithEvents CB_RF_Button2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel_RF_But3 As System.Windows.Forms.Panel
+    Friend WithEvents CB_RF_Button3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel_RF_But4 As System.Windows.Forms.Panel
+    Friend WithEvents CB_RF_Button4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel_RF_But5 As System.Windows.Forms.Panel
+    Friend WithEvents CB_RF_Button5 As System.Windows.Forms.ComboBox
+    Friend WithEvents But_RF_Button1_add As System.Windows.Forms.Button
+    Friend WithEvents But_RF_Button2_add As System.Windows.Forms.Button
+    Friend WithEvents But_RF_Button3_add As System.Windows.Forms.Button
+    Friend WithEvents But_RF_Button4_add As System.Windows.Forms.Button
+    Friend WithEvents But_RF_Button5_add As System.Windows.Forms.Button
+    Friend WithEvents Pic_But_IT As System.Windows.Forms.PictureBox
+    Friend WithEvents Check_DRA_Effacement As System.Windows.Forms.CheckBox
+    Friend WithEvents Pic_Info_dispo_Accessoires As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel_Login_Pwd As System.Windows.Forms.Panel
+    Friend WithEvents T_PassWord As System.Windows.Forms.TextBox
+    Friend WithEvents Panel_Login_Identifiant As System.Windows.Forms.Panel
+    Friend WithEvents T_Login As System.Windows.Forms.TextBox
+    Friend WithEvents TP_Chgt_Utilisateur As System.Windows.Forms.TabPage
+    Friend WithEvents Panel_GestionUser As System.Windows.Forms.Panel
+    Friend WithEvents Pic_But_Chg_User As System.Windows.Forms.PictureBox
+    Friend WithEvents L_But_Add_User As System.Windows.Forms.Label
+    Friend WithEvents Pic_But_Chg_Password As System.Windows.Forms.PictureBox
+End Class
