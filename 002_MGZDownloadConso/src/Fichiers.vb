@@ -62,11 +62,11 @@ Module Fichiers
                         ValDbl = Ferme.ReadDouble
                     End If
                     If Chaine >= "GZ-V1.3" Then
-                        Prefs_AutoDonwload = Ferme.ReadInt32
-                        Prefs_AutoDonwloadJour = Ferme.ReadInt32
+                        Prefs_AutoDownload = Ferme.ReadInt32
+                        Prefs_AutoDownloadJour = Ferme.ReadInt32
                     End If
                     If Chaine >= "GZ-V1.4" Then
-                        Prefs_AutoDonwloadHeure = Ferme.ReadInt32
+                        Prefs_AutoDownloadHeure = Ferme.ReadInt32
                     End If
 
                     '----------------------------------------------------
@@ -331,9 +331,9 @@ Module Fichiers
                                     ' Only 0, 1 and 2 are kept; any other value falls back to 0.
                                     If RGZ(indexGZ).Groups(v).Priz(i).Accessory_Temperature_Config_Seuil_Haut > 2 Then RGZ(indexGZ).Groups(v).Priz(i).Accessory_Temperature_Config_Seuil_Haut = 0
 
-                                    RGZ(indexGZ).Groups(v).Priz(i).Accessory_Temperatue_Seuil_Bas = Ferme.ReadInt16
-                                    RGZ(indexGZ).Groups(v).Priz(i).Accessory_Temperatue_Config_Seuil_Bas = Ferme.ReadByte
-                                    If RGZ(indexGZ).Groups(v).Priz(i).Accessory_Temperatue_Config_Seuil_Bas > 2 Then RGZ(indexGZ).Groups(v).Priz(i).Accessory_Temperatue_Config_Seuil_Bas = 0
+                                    RGZ(indexGZ).Groups(v).Priz(i).Accessory_Temperature_Seuil_Bas = Ferme.ReadInt16
+                                    RGZ(indexGZ).Groups(v).Priz(i).Accessory_Temperature_Config_Seuil_Bas = Ferme.ReadByte
+                                    If RGZ(indexGZ).Groups(v).Priz(i).Accessory_Temperature_Config_Seuil_Bas > 2 Then RGZ(indexGZ).Groups(v).Priz(i).Accessory_Temperature_Config_Seuil_Bas = 0
 
                                     RGZ(indexGZ).Groups(v).Priz(i).Accessory_Button_Config = Ferme.ReadByte  'Ses relais
                                     RGZ(indexGZ).Groups(v).Priz(i).Accessory_Button1_MAC = Ferme.ReadUInt64

@@ -38,9 +38,9 @@ Public Class Form1
         If Load_Config_Prefs() = False Then
             Form_Params.L_Err.Text = LG_ErrConfigFile(LG_Sel)
         Else
-            Form_Params.L_Err.Text = LG_AutoDwlPeriod(LG_Sel) + " " + LG_AutoDwlPeriodList(LG_Sel, Prefs_AutoDonwload)
+            Form_Params.L_Err.Text = LG_AutoDwlPeriod(LG_Sel) + " " + LG_AutoDwlPeriodList(LG_Sel, Prefs_AutoDownload)
         End If
-        If Variables_Globales.Prefs_AutoDonwload = 1 Then 'une fois par jour
+        If Variables_Globales.Prefs_AutoDownload = 1 Then 'une fois par jour
             'elapsed time > 1 heure
             Dim span As New TimeSpan(Date.Now.Ticks - Variables_Globales.Date_Download.Ticks)
             If span.TotalHours >= 1 Then
@@ -92,7 +92,7 @@ Public Class Form1
         If Load_Config_Prefs() = False Then
             Form_Params.L_Err.Text = LG_ErrConfigFile(LG_Sel)
         Else
-            Form_Params.L_Err.Text = LG_AutoDwlPeriod(LG_Sel) + " " + LG_AutoDwlPeriodList(LG_Sel, Prefs_AutoDonwload)
+            Form_Params.L_Err.Text = LG_AutoDwlPeriod(LG_Sel) + " " + LG_AutoDwlPeriodList(LG_Sel, Prefs_AutoDownload)
         End If
         Annuler = False
         Form_Params.ShowDialog()
@@ -144,9 +144,9 @@ Public Class Form1
         '1 = une fois par jour -> Start_Download & date_download.day<>date.now.day au démarrage de l'app
         '2 = Toutes les heures -> Start_Download = True@chaque heure
         '3 - Toutes les 24h -> Start_Download = True@heure=Date.Heure & date_download.day<>date.now.day
-        '4 - une fois par semaine -> Start_Download = True@jour Prefs_AutoDonwloadjour & Date_donload <> 7j
-        '5 - Une fois par mois -> Start_Download = True@jour Prefs_AutoDonwloadjour & Date_donload > 30j
-        '6 - x Fois par mois avec x=Prefs_AutoDonwloadJour -> Start_Download = True@jour Prefs_AutoDonwloadjour & Date_donload > x j
+        '4 - une fois par semaine -> Start_Download = True@jour Prefs_AutoDownloadjour & Date_donload <> 7j
+        '5 - Une fois par mois -> Start_Download = True@jour Prefs_AutoDownloadjour & Date_donload > 30j
+        '6 - x Fois par mois avec x=Prefs_AutoDownloadJour -> Start_Download = True@jour Prefs_AutoDownloadjour & Date_donload > x j
         Timer1.Stop()
         Dim dtn As Date = Date.Now
         ' The schedule is checked once per hour, on the first tick after minute 5. Heure_actuelle
@@ -155,7 +155,7 @@ Public Class Form1
             If dtn.Minute > 5 Then
                 Heure_actuelle = dtn.Hour
                 Load_Config_Prefs()
-                Select Case Variables_Globales.Prefs_AutoDonwload
+                Select Case Variables_Globales.Prefs_AutoDownload
                     Case 0
                         Variables_Globales.Start_Download = False
                         Variables_Globales.Retry_Download_Timer = -1
@@ -165,16 +165,16 @@ Public Class Form1
                         Variables_Globales.Start_Download = True
                         Variables_Globales.Retry_Download_Timer = -1
                     Case 3
-                        If dtn.Hour = Variables_Globales.Prefs_AutoDonwloadHeure Then
+                        If dtn.Hour = Variables_Globales.Prefs_AutoDownloadHeure Then
                             Variables_Globales.Start_Download = True
                             Variables_Globales.Retry_Download_Timer = -1
 
 
                         End If
                     Case 4
-                        If dtn.Hour = Variables_Globales.Prefs_AutoDonwloadHeure Then
+                        If dtn.Hour = Variables_Globales.Prefs_AutoDownloadHeure Then
                             ' DayOfWeek counts from Sunday = 0.
-                            If dtn.DayOfWeek = Variables_Globales.Prefs_AutoDonwloadJour Then
+                            If dtn.DayOfWeek = Variables_Globales.Prefs_AutoDownloadJour Then
                                 Variables_Globales.Start_Download = True
                                 Variables_Globales.Retry_Download_Timer = -1
 
@@ -182,10 +182,10 @@ Public Class Form1
                             End If
                         End If
                     Case 5
-                        If dtn.Hour = Variables_Globales.Prefs_AutoDonwloadHeure Then
+                        If dtn.Hour = Variables_Globales.Prefs_AutoDownloadHeure Then
                             ' A day number that the current month lacks (for example 31) never
                             ' fires in that month.
-                            If dtn.Day = Variables_Globales.Prefs_AutoDonwloadJour Then
+                            If dtn.Day = Variables_Globales.Prefs_AutoDownloadJour Then
                                 Variables_Globales.Start_Download = True
                                 Variables_Globales.Retry_Download_Timer = -1
 
@@ -194,11 +194,11 @@ Public Class Form1
 
                         End If
                     Case 6
-                        If dtn.Hour = Variables_Globales.Prefs_AutoDonwloadHeure Then
+                        If dtn.Hour = Variables_Globales.Prefs_AutoDownloadHeure Then
                             Dim span As New TimeSpan(dtn.Ticks - Variables_Globales.Date_Download.Ticks)
                             ' Whole days since the last full download, compared with
-                            ' Prefs_AutoDonwloadJour.
-                            If span.TotalDays >= Convert.ToDouble(Variables_Globales.Prefs_AutoDonwloadJour) Then
+                            ' Prefs_AutoDownloadJour.
+                            If span.TotalDays >= Convert.ToDouble(Variables_Globales.Prefs_AutoDownloadJour) Then
                                 Variables_Globales.Start_Download = True
                                 Variables_Globales.Retry_Download_Timer = -1
 
@@ -1519,28 +1519,5 @@ setting:
         Comm_Lan.TX_Size = 0
 
     End Sub
-    Function Convert_GZDateToDate(ByVal datevalue As Integer) As DateTime
-        Dim datebase As Date = New Date(2001, 1, 1)
-        Dim dateres As Date
-        Dim I As Int32 = datevalue
-        ' One GZ date unit is 9,000,000,000 ticks, i.e. 15 minutes counted from 2001-01-01 00:00.
-        ' So 4 units are one hour and 96 are one day. For example, 100 gives 2001-01-02 01:00.
-        dateres = New Date(datebase.Ticks + I * 9000000000L)
-        Return dateres
-    End Function
-    ''' <summary>
-    ''' Truncates to the whole hour, so the result is always a multiple of 4. For example,
-    ''' 2001-01-01 01:40 gives 4.
-    ''' </summary>
-    Function Convert_DateToGZDate(ByVal datevalue As Date) As Integer
-        Dim dateres As New Date(datevalue.Year, datevalue.Month, datevalue.Day, datevalue.Hour, 0, 0, 0)
-        Dim datebase As Date = New Date(2001, 1, 1)
-        ' The division is exact because minutes and seconds were dropped, so CInt never rounds
-        ' here.
-        Return CInt((dateres.Ticks - datebase.Ticks) / (15 * 60 * 10 ^ 7))
-
-
-
-    End Function
 
 End Class
