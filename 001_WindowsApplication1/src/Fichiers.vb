@@ -43,10 +43,10 @@ Module Fichiers
                 Form_LoadConfig.Left = Form1.Left + 300
                 Form_LoadConfig.Form_LoadConfig_Charg.Text = LG_LoadingNetwork(LG_Sel)
                 Form_LoadConfig.Load_FormConfig_Num_Res.Text = ""
-                Form_LoadConfig.Pic_FormConfig_LogoMySelviVik.Name = ""
+                Form_LoadConfig.Pic_FormConfig_LogoMyGreenPriz.Name = ""
                 Form_LoadConfig.Show()
-                Form_LoadConfig.Pic_FormConfig_LogoMySelviVik.Visible = True
-                Form_LoadConfig.Pic_FormConfig_LogoMySelviVik.Refresh()
+                Form_LoadConfig.Pic_FormConfig_LogoMyGreenPriz.Visible = True
+                Form_LoadConfig.Pic_FormConfig_LogoMyGreenPriz.Refresh()
                 Form_LoadConfig.Form_LoadConfig_Charg.Refresh()
                 Form_LoadConfig.Load_FormConfig_Num_Res.Text = String.Format(LG_LoadingNetworkCount(LG_Sel), 0, FichiersRGZ.Length)
                 Form_LoadConfig.Load_FormConfig_Num_Res.Refresh()
@@ -57,7 +57,7 @@ Module Fichiers
                 Form_LoadConfig.Load_FormConfig_Num_Res.Refresh()
             Next
             Form_LoadConfig.Hide()
-            Form_LoadConfig.Pic_FormConfig_LogoMySelviVik.Visible = False
+            Form_LoadConfig.Pic_FormConfig_LogoMyGreenPriz.Visible = False
         End If
     End Sub
 
@@ -582,10 +582,10 @@ Module Fichiers
             Form_LoadConfig.Left = Form1.Left + 300
             Form_LoadConfig.Form_LoadConfig_Charg.Text = LG_SavingNetwork(LG_Sel)
             Form_LoadConfig.Load_FormConfig_Num_Res.Text = ""
-            Form_LoadConfig.Pic_FormConfig_LogoMySelviVik.Name = ""
+            Form_LoadConfig.Pic_FormConfig_LogoMyGreenPriz.Name = ""
             Form_LoadConfig.Show()
-            Form_LoadConfig.Pic_FormConfig_LogoMySelviVik.Visible = True
-            Form_LoadConfig.Pic_FormConfig_LogoMySelviVik.Refresh()
+            Form_LoadConfig.Pic_FormConfig_LogoMyGreenPriz.Visible = True
+            Form_LoadConfig.Pic_FormConfig_LogoMyGreenPriz.Refresh()
             Form_LoadConfig.Form_LoadConfig_Charg.Refresh()
             Form_LoadConfig.Load_FormConfig_Num_Res.Text = String.Format(LG_LoadingNetworkCount(LG_Sel), 0, RGZ_Count)
             Form_LoadConfig.Load_FormConfig_Num_Res.Refresh()
@@ -749,7 +749,7 @@ Module Fichiers
                 Form_LoadConfig.Load_FormConfig_Num_Res.Refresh()
             Next
             Form_LoadConfig.Hide()
-            Form_LoadConfig.Pic_FormConfig_LogoMySelviVik.Visible = False
+            Form_LoadConfig.Pic_FormConfig_LogoMyGreenPriz.Visible = False
         End If
         Return True
     End Function
@@ -968,6 +968,79 @@ Fin_Recherche:
         Catch ex As Exception
             Return (False)
         End Try
+    End Function
+
+    '****************************************************************
+    '       Reading a Calendar back, as Save_Calendrier writes it
+    '****************************************************************
+    Private Function Lire_Calendrier(ByVal FileName As String, ByVal Cal(,,) As Byte, ByRef Date_Deb As DateTime, ByRef Date_Modif As DateTime, ByRef Params As Byte, ByRef Work_Start As Integer, ByRef Work_End As Integer, ByRef Work_Week As Byte, ByRef Week_Count As Integer, ByRef Holidays As String) As Boolean
+        Lire_Calendrier = False
+        If Not (File.Exists(FileName)) Then Exit Function
+        Try
+            Using fs As New System.IO.FileStream(FileName, IO.FileMode.Open, FileAccess.Read), b As New System.IO.BinaryReader(fs)
+                If b.ReadString.Substring(0, 4) <> "GZ-V" Then Exit Function
+                Date_Deb = New DateTime(b.ReadInt64)
+                Date_Modif = New DateTime(b.ReadInt64)
+                Params = b.ReadByte
+                Work_Start = b.ReadInt32
+                Work_End = b.ReadInt32
+                Work_Week = b.ReadByte
+                Week_Count = b.ReadInt32
+                Array.Clear(Cal, 0, Cal.Length)
+                For w As Integer = 0 To Week_Count - 1
+                    For d1 As Integer = 0 To 6
+                        For d2 As Integer = 0 To 95
+                            Cal(w, d1, d2) = b.ReadByte
+                        Next
+                    Next
+                Next
+                Holidays = b.ReadString
+                If Holidays = "#" Then Holidays = ""
+            End Using
+            Lire_Calendrier = True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Weeks elapsed from the calendar's first Monday to now, within the 159 weeks it holds.
+    ''' </summary>
+    Private Function Semaine_En_Cours(ByVal Date_Deb As DateTime) As Integer
+        Dim w As Integer = CInt(Fix((Date.Now - Date_Deb).TotalDays / 7))
+        Return Math.Min(Math.Max(w, 0), 158)
+    End Function
+
+    ''' <summary>
+    ''' Loads the calendar being edited; Calendar_Name then holds its path, as renaming expects.
+    ''' </summary>
+    Public Function Load_Calendrier(ByVal FileName As String) As Boolean
+        Dim Week_Count As Integer
+        Load_Calendrier = Lire_Calendrier(FileName, Calendar, Calendar_DateDébut, Calendar_DateModification, Calendar_Params, Calendar_Work_Start, Calendar_Work_End, Calendar_Work_Week, Week_Count, Calendar_Holidays_FileName)
+        If Load_Calendrier Then
+            Calendar_WeekEnd = Week_Count - 1
+            Calendar_DateLastAction = Calendar_DateDébut.AddDays(7 * Calendar_WeekEnd + 6)
+            Calendar_WeekInProgress = Semaine_En_Cours(Calendar_DateDébut)
+            Calendar_DateNow = Calendar_DateDébut.AddDays(7 * Calendar_WeekInProgress)
+            Calendar_Name = FileName
+            Calendar_Modified = False
+        End If
+    End Function
+
+    ''' <summary>
+    ''' Loads a calendar into the Calendar_Send globals for a synchronisation.
+    ''' </summary>
+    Public Function Load_Calendrier_For_Send(ByVal FileName As String) As Boolean
+        Dim Week_Count, Work_Start, Work_End As Integer
+        Dim Params, Work_Week As Byte
+        Dim Holidays As String = ""
+        Load_Calendrier_For_Send = Lire_Calendrier(FileName, Calendar_Send, Calendar_Send_DateDébut, Calendar_Send_DateModification, Params, Work_Start, Work_End, Work_Week, Week_Count, Holidays)
+        If Load_Calendrier_For_Send Then
+            Calendar_Send_WeekEnd = Week_Count - 1
+            Calendar_Send_DateLastAction = Calendar_Send_DateDébut.AddDays(7 * Calendar_Send_WeekEnd + 6)
+            Calendar_Send_WeekInProgress = Semaine_En_Cours(Calendar_Send_DateDébut)
+            Calendar_Send_DateNow = Calendar_Send_DateDébut.AddDays(7 * Calendar_Send_WeekInProgress)
+        End If
     End Function
 
     '****************************************************************

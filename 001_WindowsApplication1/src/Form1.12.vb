@@ -33,13 +33,13 @@ Partial Public Class Form1
                 If RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz_Count < 101 Then
                     But_Add_Priz.Enabled = True
                     If Privilege = 1 Then
-                        AjouterUneGreenPrizEsclaveToolStripMenu.Enabled = True
+                        AjouterUneSelviVikEsclaveToolStripMenu.Enabled = True
                     Else
-                        AjouterUneGreenPrizEsclaveToolStripMenu.Enabled = False
+                        AjouterUneSelviVikEsclaveToolStripMenu.Enabled = False
                     End If
                 Else
                     But_Add_Priz.Enabled = False
-                    AjouterUneGreenPrizEsclaveToolStripMenu.Enabled = False
+                    AjouterUneSelviVikEsclaveToolStripMenu.Enabled = False
                 End If
                 If GZ_sel >= 0 Then
                     SupprimerLeRéseauToolStripMenuItem1.Enabled = False
@@ -53,17 +53,17 @@ Partial Public Class Form1
                     ' The outlet at index 0 never gets the delete item enabled.
                     If GZ_sel > 0 Then 'on masque le bouton supprimer si defaut
                         If Privilege = 1 Then
-                            SupprimerLaGreenPrizToolStripMenuItem1.Enabled = True
+                            SupprimerLaSelviVikToolStripMenuItem1.Enabled = True
                         Else
-                            SupprimerLaGreenPrizToolStripMenuItem1.Enabled = False
+                            SupprimerLaSelviVikToolStripMenuItem1.Enabled = False
                         End If
                     Else
-                        SupprimerLaGreenPrizToolStripMenuItem1.Enabled = False
+                        SupprimerLaSelviVikToolStripMenuItem1.Enabled = False
                     End If
                     ToolStripMenuItem4.Text = LG_GZ_AfficherProprietesGZ(LG_Sel)
                 Else
                     Panel_GZ_Properties.Visible = False
-                    SupprimerLaGreenPrizToolStripMenuItem1.Enabled = False
+                    SupprimerLaSelviVikToolStripMenuItem1.Enabled = False
 
                     If Privilege = 1 Then
                         AssocierUnCalendrierToolStripMenuItem.Enabled = True
@@ -89,8 +89,8 @@ Partial Public Class Form1
                 SynchroUSBToolStripMenuItem.Text = LG_GZ_SynchroniserLesGreenPrizResUSB(LG_Sel)
                 SynchroUSBToolStripMenuItem.Enabled = False
                 But_Add_Priz.Enabled = False
-                AjouterUneGreenPrizEsclaveToolStripMenu.Enabled = False
-                SupprimerLaGreenPrizToolStripMenuItem1.Enabled = False
+                AjouterUneSelviVikEsclaveToolStripMenu.Enabled = False
+                SupprimerLaSelviVikToolStripMenuItem1.Enabled = False
                 Panel_GZ_Group_Properties.Visible = False
                 Panel_GZ_Properties.Visible = False
                 If Privilege = 1 Then
@@ -112,8 +112,8 @@ Partial Public Class Form1
             But_Add_GZ_Group.Enabled = False
             AjouterUnGroupeToolStripMenuItem1.Enabled = False
             But_Add_Priz.Enabled = False
-            AjouterUneGreenPrizEsclaveToolStripMenu.Enabled = False
-            SupprimerLaGreenPrizToolStripMenuItem1.Enabled = False
+            AjouterUneSelviVikEsclaveToolStripMenu.Enabled = False
+            SupprimerLaSelviVikToolStripMenuItem1.Enabled = False
             AssocierUnCalendrierToolStripMenuItem.Enabled = False
             AssocierUnCalendrierToolStripMenuItem.Text = LG_GZ_AssocierUnCalendrier(LG_Sel)
             SynchroLANToolStripMenuItem.Enabled = False

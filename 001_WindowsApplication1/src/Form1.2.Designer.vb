@@ -105,7 +105,7 @@ Partial Class Form1
         CType(Me.Pic_Tab_Reseau, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Pic_Tab_Calendrier, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Pic_Tab_Conso, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.Pic_LogoMyGreenPriz, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Pic_LogoMySelviVik, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'TabControl1

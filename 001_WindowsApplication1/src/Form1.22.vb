@@ -1,4 +1,3 @@
-Imports System.Text.UTF8Encoding
 Imports System
 Imports Microsoft.Win32
 

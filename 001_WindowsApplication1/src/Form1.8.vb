@@ -268,14 +268,14 @@ Partial Public Class Form1
 
         AjouterUnRéseauToolStripMenuItem1.Text = LG_GZ_AjouterUnRéseau(LG_Sel)
         SupprimerLeRéseauToolStripMenuItem1.Text = LG_GZ_SupprimerLeRéseau(LG_Sel)
-        AjouterUnGroupeToolStripMenuItem1.Text = LG_GZ_AjouterUnGroupeDeSelviVik(LG_Sel)
+        AjouterUnGroupeToolStripMenuItem1.Text = LG_GZ_AjouterUnGroupeDeGreenPriz(LG_Sel)
         SupprimerLeGroupeToolStripMenuItem1.Text = LG_GZ_SupprimerLeGroupe(LG_Sel)
-        AjouterUneSelviVikEsclaveToolStripMenu.Text = LG_GZ_AjouterUneSelviVikEsclave(LG_Sel)
-        SupprimerLaSelviVikToolStripMenuItem1.Text = LG_GZ_SupprimerLaSelviVik(LG_Sel)
+        AjouterUneSelviVikEsclaveToolStripMenu.Text = LG_GZ_AjouterUneGreenPrizEsclave(LG_Sel)
+        SupprimerLaSelviVikToolStripMenuItem1.Text = LG_GZ_SupprimerLaGreenPriz(LG_Sel)
 
         SynchroniserToolStripMenuItem.Text = LG_Synchroniser(LG_Sel)
         AssocierUnCalendrierToolStripMenuItem.Text = LG_GZ_AssocierUnCalendrier(LG_Sel)
-        SynchroKEYToolStripMenuItem.Text = LG_GZ_SynchroniserLesSelviVikUSBKey(LG_Sel)
+        SynchroKEYToolStripMenuItem.Text = LG_GZ_SynchroniserLesGreenPrizUSBKey(LG_Sel)
 
         ToutDévelopperToolStripMenuItem.Text = LG_But_TVRes_Plus(LG_Sel)
         ToutRéduireToolStripMenuItem.Text = LG_But_TVRes_Moins(LG_Sel)
@@ -403,8 +403,8 @@ Partial Public Class Form1
 
 
         ToolTip1.SetToolTip(But_Add_Reseau, LG_GZ_AjouterUnRéseau(LG_Sel))
-        ToolTip1.SetToolTip(But_Add_GZ_Group, LG_GZ_AjouterUnGroupeDeSelviVik(LG_Sel))
-        ToolTip1.SetToolTip(But_Add_Priz, LG_GZ_AjouterUneSelviVikEsclave(LG_Sel))
+        ToolTip1.SetToolTip(But_Add_GZ_Group, LG_GZ_AjouterUnGroupeDeGreenPriz(LG_Sel))
+        ToolTip1.SetToolTip(But_Add_Priz, LG_GZ_AjouterUneGreenPrizEsclave(LG_Sel))
         ToolTip1.SetToolTip(But_SetDate, LG_But_SetDate(LG_Sel))
         ToolTip1.SetToolTip(But_Forcer_MA_Temp, LG_But_ForcerMA(LG_Sel))
         ToolTip1.SetToolTip(But_TVRes_Plus, LG_But_TVRes_Plus(LG_Sel))

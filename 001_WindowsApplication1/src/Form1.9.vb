@@ -84,7 +84,7 @@ Partial Public Class Form1
                             ' to Nb_Location) creates the node for Location(loc - 1) and fills it.
                             ' A socket whose Location_Index is above Nb_Location meets the test on
                             ' every pass.
-                            For loc = 0 To RGZ(gz).Groups(i).Nb_Location
+                            For loc As Integer = 0 To RGZ(gz).Groups(i).Nb_Location
                                 If loc > 0 Then
                                     cmpt_GroupsOn = cmpt_GroupsOn + 1
                                     nod_2_grp_aff = New TreeNode(RGZ(gz).Groups(i).Location(loc - 1).Name)
@@ -167,7 +167,7 @@ Partial Public Class Form1
                         ' order and with the same match test as Create_TV_Reseau. Nodes are
                         ' reached by position, so any difference sets icons on the wrong node or
                         ' indexes past the end.
-                        For loc = 0 To RGZ(yy).Groups(i).Nb_Location
+                        For loc As Integer = 0 To RGZ(yy).Groups(i).Nb_Location
                             Req_New_Calendar_Modif = False
                             Cons_on_Modif = False
                             If loc > 0 Then

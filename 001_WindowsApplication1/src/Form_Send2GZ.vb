@@ -32,6 +32,18 @@ Public Class Form_Send2GZ
     Private Const Cal_Status_Ok As Integer = 2
     Private Const cal_Status_Expired As Integer = 1
     Private Const Cal_Status_Err As Integer = 0
+    ''' <summary>
+    ''' Results of the USB cable and USB key exchanges, read like the LAN ones: 0 success,
+    ''' 3 no answer, anything else a failure; -1 is kept for "pending".
+    ''' </summary>
+    Enum Resultat_USBDEV As Integer
+        COMM_USBDEV_OK = 0
+        COMM_USBKEY_OK = 0
+        COMM_USBDEV_ERR_CODE = 2
+        COMM_USB_NO_ANSWER = 3
+        COMM_USBKEY_ERR_NOKEY = 4
+        COMM_USBKEY_ERR_WRITEFILE = 5
+    End Enum
 
     ''' <summary>
     ''' One exchange: target address, frame to send, reply buffer and result. Result is −1 while

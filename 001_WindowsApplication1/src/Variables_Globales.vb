@@ -127,6 +127,60 @@ Module Variables_Globales
     ''' Indexes 0 to 11, twelve slots, so every GZ_TYPE_ value from 0 to 10 fits as an index.
     ''' </summary>
     Public ImageList_Type_GZ(11) As Image
+    ''' <summary>
+    ''' Slots of ImageList_Type_GZ, in the order of the Ima_Index that Get_GZ_Type returns.
+    ''' </summary>
+    Public Enum Type_GZ As Integer
+        GZ = 0
+        PM = 1
+        VSC = 2
+        GABSC = 3
+        GABSB = 4
+        GABS2 = 5
+        GABS1 = 6
+        GB_SO = 7
+        GMRSC = 8
+        GMRDC = 9
+        GMRDC25 = 10
+        GB_SOD = 11
+    End Enum
+    ''' <summary>
+    ''' Load type of a plug, stored in Str_priz.Type. That field also holds 0 and 6 for the masters
+    ''' and 10 for three-phase, and a new outlet starts at 1 ("1 pour 1000W" in Form_AssocierGZ.3),
+    ''' so these values start at 1 and leave out 0, 6 and 10.
+    ''' </summary>
+    Public Enum TypePriz As Integer
+        Smart_Mono_1000 = 1
+        Moteur = 2
+        Smart_Mono_3000 = 3
+        Radiateur_Panel = 4
+        Radiateur_Horizon = 5
+        Radiateur_Galawave_500_1000 = 7
+        Radiateur_Vierge_Fonte = 8
+        Smart_Mono_3300 = 9
+        Radiateur_Plus = 11
+        Radiateur_SFactory_7 = 12
+    End Enum
+    ''' <summary>
+    ''' Picture states of Set_Picto_Etat for a network: 0 green, 1 orange, 2 red.
+    ''' </summary>
+    Public Enum Etat_GZ As Integer
+        Ok = 0
+        Inconnu = 1
+        Erreur = 2
+    End Enum
+    ''' <summary>
+    ''' Pages of TabControl1.
+    ''' </summary>
+    Public Enum Onglets As Integer
+        Accueil = 0
+        Reseau = 1
+        Calendrier = 2
+        Conso = 3
+        Prefs = 4
+        Aide = 5
+        Chgt_Utilisateur = 6
+    End Enum
 
 
     'Parametre associé a un groupe
