@@ -211,11 +211,11 @@ Generation_new:
 
             New_Folder_Files = FolderBrowserDialog1.SelectedPath
 
-            ' Only paths of at least 12 characters are compared to the suffix.
-            If New_Folder_Files.Length > 11 Then
-                test = New_Folder_Files.Substring(New_Folder_Files.Length - 12, 12).ToUpper
-                If New_Folder_Files.Substring(New_Folder_Files.Length - 12, 12).ToUpper = "\GARVABEX" Then
-                    New_Folder_Files = New_Folder_Files.Substring(0, New_Folder_Files.Length - 12)
+            ' Only paths of at least 11 characters are compared to the suffix.
+            If New_Folder_Files.Length > 10 Then
+                test = New_Folder_Files.Substring(New_Folder_Files.Length - 11, 11).ToUpper
+                If New_Folder_Files.Substring(New_Folder_Files.Length - 11, 11).ToUpper = "\MYSELVIVIK" Then
+                    New_Folder_Files = New_Folder_Files.Substring(0, New_Folder_Files.Length - 11)
                 End If
             End If
 

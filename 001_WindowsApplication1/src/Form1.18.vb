@@ -56,16 +56,16 @@ LOOP_CREAT_CALENDAR_GROUP:
         ' sanitised name is stored and shown, and its length still fits MaxLength.
         Str = Str.Replace("/", "_").Replace("\", "_").Replace(":", "_").Replace("*", "_").Replace("?", "_").Replace(Chr(34), "'").Replace("|", "_").Replace("<", "{").Replace(">", "}")
         ' A duplicate group is detected by its folder already existing on disk.
-        If Not IO.Directory.Exists(Folder_Files & "\MyGreenPriz\Calendar\" & Str) Then
+        If Not IO.Directory.Exists(Folder_Files & "\MySelviVik\Calendar\" & Str) Then
             'create Record
             Try
-                IO.Directory.CreateDirectory(Folder_Files & "\MyGreenPriz\Calendar\" & Str)
+                IO.Directory.CreateDirectory(Folder_Files & "\MySelviVik\Calendar\" & Str)
 
                 Calendar_Groups_Count += 1
                 ReDim Preserve Calendar_Groups(0 To Calendar_Groups_Count - 1)
                 Calendar_Groups(Calendar_Groups_Count - 1).Count = 0
                 Calendar_Groups(Calendar_Groups_Count - 1).Name = Str
-                Calendar_Groups(Calendar_Groups_Count - 1).Path = Folder_Files & "\MyGreenPriz\Calendar\" & Str
+                Calendar_Groups(Calendar_Groups_Count - 1).Path = Folder_Files & "\MySelviVik\Calendar\" & Str
 
                 ' A Cal_sel of -1 means a group is selected without a calendar. Renaming relies on
                 ' this to choose a group rename.
@@ -359,7 +359,7 @@ LOOP_CREAT_CALENDAR:
                     Old_PathName = Calendar_Name
                     If New_Name <> Calendar_Groups(GroupCal_sel).Calendar_Infos(Cal_sel).Name AndAlso New_Name <> "" Then
                         Try
-                            New_pathname = Folder_Files & "\MyGreenPriz\Calendar\" & Calendar_Groups(GroupCal_sel).Name & "\" & New_Name & ".cfg"
+                            New_pathname = Folder_Files & "\MySelviVik\Calendar\" & Calendar_Groups(GroupCal_sel).Name & "\" & New_Name & ".cfg"
                             ' The file is moved first. If the move throws, the catch skips every
                             ' update below, so memory, sockets and tree keep the old name.
                             IO.File.Move(Old_PathName, New_pathname)
@@ -412,7 +412,7 @@ LOOP_CREAT_CALENDAR:
                     If New_GZ_Name <> TV_Calendriers.SelectedNode.Text AndAlso New_GZ_Name <> "" Then
                         ' The rename is refused with a beep when a folder with the new name
                         ' already exists.
-                        If Not IO.Directory.Exists(Folder_Files & "\MyGreenPriz\Calendar\" & New_GZ_Name) Then
+                        If Not IO.Directory.Exists(Folder_Files & "\MySelviVik\Calendar\" & New_GZ_Name) Then
                             If Rename_Calendar(TV_Calendriers.SelectedNode.Text, New_GZ_Name) Then
                                 TV_Calendriers.SelectedNode.Text = New_GZ_Name
                                 Form_Sel_Calendar.Creat_TreeView()
@@ -447,7 +447,7 @@ LOOP_CREAT_CALENDAR:
                 If Calendar_Groups(i).Name = CalendarGroupName Then
                     'Renamer le fichier spécifique
                     P = Calendar_Groups(i).Name
-                    PAth = Folder_Files & "\MyGreenPriz\Calendar\"
+                    PAth = Folder_Files & "\MySelviVik\Calendar\"
                     If IO.Directory.Exists(PAth & P) Then
                         Try
                             Rename(PAth & P, PAth & NewName)

@@ -714,7 +714,7 @@ Partial Public Class Form1
         ' the user.
         Try
             System.Diagnostics.Process.Start("http://www.vendor.example/notice/utilisez/personnalisation/creer-et-utiliser-un-theme-personnalise/")
-            Dim REad_My_Path_Theme As String = Folder_Files & "\MyGreenPriz\Themes\Lisez-moi.html"
+            Dim REad_My_Path_Theme As String = Folder_Files & "\MySelviVik\Themes\Lisez-moi.html"
         Catch ex As Exception
 
         End Try

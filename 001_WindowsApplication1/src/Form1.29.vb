@@ -454,7 +454,7 @@ Partial Public Class Form1
 
         Try
             ' On ouvre la base de registre (REGEDIT)
-            Objregkey = Registry.CurrentUser.CreateSubKey("Software\MyGreenPriz\FormV2")
+            Objregkey = Registry.CurrentUser.CreateSubKey("Software\MySelviVik\FormV2")
             Firmware_Message = Objregkey.GetValue("Firmware_Message", "")
             ' An empty value means the updater has not answered yet, so the timer keeps polling;
             ' any non-empty value stops it, even one matching none of the cases below.
@@ -603,7 +603,7 @@ Partial Public Class Form1
         If File.Exists(My.Application.Info.DirectoryPath & "\DnlRom.exe") Then
             Try
 
-                Objregkey = Registry.CurrentUser.CreateSubKey("Software\MyGreenPriz\FormV2")
+                Objregkey = Registry.CurrentUser.CreateSubKey("Software\MySelviVik\FormV2")
                 ' The old answer is cleared before launching, so the polling timer cannot act on a
                 ' stale message from an earlier run.
                 Objregkey.SetValue("Firmware_Message", "")

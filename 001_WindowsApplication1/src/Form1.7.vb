@@ -27,7 +27,7 @@ Partial Public Class Form1
 
         Try
 
-            Dim add As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\GarvaBex\FormV2")
+            Dim add As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\MySelviVik\FormV2")
 
             add.SetValue("Me_Left", Me.Left)
             add.SetValue("Me_Top", Me.Top)
@@ -75,7 +75,7 @@ Partial Public Class Form1
     Public Sub Save_Config_Version()
         Try
 
-            Dim add As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\GarvaBex\FormV2")
+            Dim add As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\MySelviVik\FormV2")
 
             add.SetValue("MGZ_Version", Version)
 
@@ -94,7 +94,7 @@ Partial Public Class Form1
 
         Dim RegKey As String
 
-        RegKey = "Software\GarvaBex\FormV2"
+        RegKey = "Software\MySelviVik\FormV2"
 
         Dim add As RegistryKey
 
@@ -102,10 +102,10 @@ Partial Public Class Form1
 
             add = Registry.CurrentUser.OpenSubKey(RegKey)
             If add.GetValue("Files_Folder", "") = "" Then
-                RegKey = "Software\GarvaBex\Form"
+                RegKey = "Software\MySelviVik\Form"
             End If
         Catch ex As Exception
-            RegKey = "Software\GarvaBex\Form"
+            RegKey = "Software\MySelviVik\Form"
         End Try
 
 
@@ -204,14 +204,14 @@ Partial Public Class Form1
 
             ' Firmware goes under the user-chosen Folder_Files. Notice, Themes, Holidays and
             ' Config go under the Documents folder held in macgz_DOC.
-            If Not IO.Directory.Exists(Folder_Files + "\GarvaBex\Firmware") Then
+            If Not IO.Directory.Exists(Folder_Files + "\MySelviVik\Firmware") Then
                 check_file = True
             End If
 
             If check_file = True Then
                 If System.IO.Directory.Exists(My.Application.Info.DirectoryPath & "\Firmware") Then
                     Try
-                        My.Computer.FileSystem.CopyDirectory(My.Application.Info.DirectoryPath & "\Firmware", Folder_Files + "\GarvaBex\Firmware", True)
+                        My.Computer.FileSystem.CopyDirectory(My.Application.Info.DirectoryPath & "\Firmware", Folder_Files + "\MySelviVik\Firmware", True)
                     Catch ex As Exception
 
                     End Try
@@ -219,7 +219,7 @@ Partial Public Class Form1
             End If
 
 
-            macgz_DOC = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\GarvaBex"
+            macgz_DOC = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\MySelviVik"
 
             If Not IO.Directory.Exists(macgz_DOC & "\Notice") Then
                 If System.IO.Directory.Exists(My.Application.Info.DirectoryPath & "\Notice") Then
@@ -267,10 +267,10 @@ Partial Public Class Form1
 
                                     ' When Folder_Files points elsewhere, the holiday lists are
                                     ' also copied there under the same rule.
-                                    If Folder_Files + "\GarvaBex" <> macgz_DOC Then
-                                        If Not System.IO.File.Exists(Folder_Files + "\GarvaBex\Holidays\" & cell) Or cell.ToUpper = "HOLIDAYSTEMPLATE.TXT" Then
+                                    If Folder_Files + "\MySelviVik" <> macgz_DOC Then
+                                        If Not System.IO.File.Exists(Folder_Files + "\MySelviVik\Holidays\" & cell) Or cell.ToUpper = "HOLIDAYSTEMPLATE.TXT" Then
                                             Try
-                                                My.Computer.FileSystem.CopyFile(Files(i), Folder_Files + "\GarvaBex\Holidays\" & cell, True)
+                                                My.Computer.FileSystem.CopyFile(Files(i), Folder_Files + "\MySelviVik\Holidays\" & cell, True)
                                             Catch ex As Exception
 
                                             End Try

@@ -47,7 +47,7 @@ Public Class Form_SendMailFile
 
         ' The CSV path is stored before sending, so closing the form deletes the file even when
         ' sending fails.
-        NomFichier = Folder_Files + "\GarvaBex\" + RGZ(ResGZConso_sel).Name + ".csv"
+        NomFichier = Folder_Files + "\MySelviVik\" + RGZ(ResGZConso_sel).Name + ".csv"
         Save_Conso_Csv(NomFichier)
 
         UserAdr = Form_Add_User.Decoder_String(Users(User_Selected).login)

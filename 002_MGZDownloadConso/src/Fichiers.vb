@@ -18,13 +18,13 @@ Module Fichiers
         Load_Config_Prefs = False
 
         ' A missing folder or file returns False without changing any preference.
-        If System.IO.Directory.Exists(Folder_Files & "\MyGreenPriz\Config\") = False Then
+        If System.IO.Directory.Exists(Folder_Files & "\MySelviVik\Config\") = False Then
             Exit Function
         End If
 
-        If System.IO.File.Exists(Folder_Files & "\MyGreenPriz\Config\Preferences.cfg") Then
+        If System.IO.File.Exists(Folder_Files & "\MySelviVik\Config\Preferences.cfg") Then
             Try
-                Fichier = New System.IO.FileStream(Folder_Files & "\MyGreenPriz\Config\Preferences.cfg", System.IO.FileMode.Open)
+                Fichier = New System.IO.FileStream(Folder_Files & "\MySelviVik\Config\Preferences.cfg", System.IO.FileMode.Open)
                 Ferme = New System.IO.BinaryReader(Fichier)
 
 
@@ -94,11 +94,11 @@ Module Fichiers
 
         RGZ_Count = 0
 
-        If System.IO.Directory.Exists(Folder_Files & "\MyGreenPriz\Network") Then
+        If System.IO.Directory.Exists(Folder_Files & "\MySelviVik\Network") Then
             Dim Contenu() As String
             ' GetFileSystemEntries also returns folders that match the pattern.
             ' Load_New_Config_Reseaux skips them because File.Exists is False for a folder.
-            Contenu = System.IO.Directory.GetFileSystemEntries(Folder_Files & "\MyGreenPriz\Network\", "*.cfg")
+            Contenu = System.IO.Directory.GetFileSystemEntries(Folder_Files & "\MySelviVik\Network\", "*.cfg")
             If Contenu.Length > 0 Then
                 For val = 0 To Contenu.Length - 1
                     Load_New_Config_Reseaux(Contenu(val))
@@ -360,7 +360,7 @@ Module Fichiers
 
                     ' This is the same path Save_Consos writes, so the consumption saved for a
                     ' gateway is read back through its Name on the next load.
-                    strFichier = Folder_Files & "\MyGreenPriz\DlConsos\" & RGZ(indexGZ).Name & ".cfg"
+                    strFichier = Folder_Files & "\MySelviVik\DlConsos\" & RGZ(indexGZ).Name & ".cfg"
                     'Load des consos de la passerelle
                     ConsosGZ_Count = 0
                     Load_Consos(strFichier)
@@ -515,11 +515,11 @@ Module Fichiers
 
         Save_Consos = True
 
-        If System.IO.Directory.Exists(Folder_Files & "\MyGreenPriz\DlConsos\") = False Then
+        If System.IO.Directory.Exists(Folder_Files & "\MySelviVik\DlConsos\") = False Then
             Try
                 ' A failed creation is ignored here; opening the file below then throws and the
                 ' result becomes False.
-                System.IO.Directory.CreateDirectory(Folder_Files & "\MyGreenPriz\DlConsos\")
+                System.IO.Directory.CreateDirectory(Folder_Files & "\MySelviVik\DlConsos\")
             Catch ex As Exception
 
             End Try
@@ -533,7 +533,7 @@ Module Fichiers
                     '-----------------------------------------------------
                     'Adresse
                     '---------------------------------------------
-                    Fichier = New System.IO.FileStream(Folder_Files & "\MyGreenPriz\DlConsos\" & RGZ(MemI).Name & ".cfg", System.IO.FileMode.Create)
+                    Fichier = New System.IO.FileStream(Folder_Files & "\MySelviVik\DlConsos\" & RGZ(MemI).Name & ".cfg", System.IO.FileMode.Create)
                     Ferme = New System.IO.BinaryWriter(Fichier)
 
                     '----------------------------------------------
@@ -721,7 +721,7 @@ Module Fichiers
 
 #Region "Fichier Version"
     ''' <summary>
-    ''' Writes Version1 and the computer name to ID.bin, replacing the file each time. Every error
+    ''' Writes Version_Dnl_Conso and the computer name to ID.bin, replacing the file each time. Every error
     ''' is ignored.
     ''' </summary>
     Public Sub Save_Soft_Version()
@@ -730,9 +730,9 @@ Module Fichiers
         Dim StrRef As String
 
 
-        If System.IO.Directory.Exists(Folder_Files & "\MyGreenPriz\DlConsos\") = False Then
+        If System.IO.Directory.Exists(Folder_Files & "\MySelviVik\DlConsos\") = False Then
             Try
-                System.IO.Directory.CreateDirectory(Folder_Files & "\MyGreenPriz\DlConsos\")
+                System.IO.Directory.CreateDirectory(Folder_Files & "\MySelviVik\DlConsos\")
             Catch ex As Exception
 
             End Try
@@ -743,11 +743,11 @@ Module Fichiers
         If StrRef = "" Then StrRef = "?"
 
         Try
-            Fichier = New System.IO.FileStream(Folder_Files & "\MyGreenPriz\DlConsos\ID.bin", System.IO.FileMode.Create)
+            Fichier = New System.IO.FileStream(Folder_Files & "\MySelviVik\DlConsos\ID.bin", System.IO.FileMode.Create)
             Ferme = New System.IO.BinaryWriter(Fichier)
 
             Try
-                Ferme.Write(Version1)
+                Ferme.Write(Version_Dnl_Conso)
                 Ferme.Write(StrRef)
             Catch ex As Exception
 
