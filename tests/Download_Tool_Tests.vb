@@ -26,4 +26,37 @@ Public Class Download_Tool_Tests
         Assert.Equal(1234, MGZ_DownloadConso.Variables_Globales.Retry_Download_Timer)
         F.Dispose()
     End Sub
+    <Fact>
+    Public Sub The_Schedule_Saved_By_The_Manager_Is_Read_And_Shown_In_The_Settings_Dialog()
+        Dim Dossier As String = Manager_Start_Tests.Dossier_Temporaire()
+        WindowsApplication1.Fichiers.Folder_Files = Dossier
+        WindowsApplication1.Variables_Globales.Prefs_AutoDownload = WindowsApplication1.Variables_Globales.AUTODOWNLOAD_WEEKLY
+        WindowsApplication1.Variables_Globales.Prefs_AutoDownloadJour = 3
+        WindowsApplication1.Variables_Globales.Prefs_AutoDownloadHeure = 21
+        Assert.True(WindowsApplication1.Fichiers.Save_Config_Prefs())
+
+        MGZ_DownloadConso.Variables_Globales.Folder_Files = Dossier
+        MGZ_DownloadConso.Variables_Globales.LG_Sel = 1
+        Assert.True(MGZ_DownloadConso.Fichiers.Load_Config_Prefs())
+        Assert.Equal(4, MGZ_DownloadConso.Variables_Globales.Prefs_AutoDownload)
+        Assert.Equal(3, MGZ_DownloadConso.Variables_Globales.Prefs_AutoDownloadJour)
+        Assert.Equal(21, MGZ_DownloadConso.Variables_Globales.Prefs_AutoDownloadHeure)
+
+        Dim P As New MGZ_DownloadConso.Form_Params
+        P.Show()
+        P.But_Ok.PerformClick()
+        Assert.Equal("Automatic download: once a week", P.L_Err.Text)
+        Assert.Equal(Dossier, CStr(Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\MySelviVik\FormV2").GetValue("GZDC_CFG_Folder")))
+    End Sub
+
+    <Fact>
+    Public Sub Without_Preferences_The_Settings_Dialog_Shows_The_Error()
+        MGZ_DownloadConso.Variables_Globales.Folder_Files = Manager_Start_Tests.Dossier_Temporaire()
+        MGZ_DownloadConso.Variables_Globales.LG_Sel = 0
+        Assert.False(MGZ_DownloadConso.Fichiers.Load_Config_Prefs())
+        Dim P As New MGZ_DownloadConso.Form_Params
+        P.Show()
+        P.But_Ok.PerformClick()
+        Assert.Equal(MGZ_DownloadConso.Langue.LG_ErrConfigFile(0), P.L_Err.Text)
+    End Sub
 End Class

@@ -8,7 +8,7 @@ Public Module Utils
     ''' </summary>
     Public Function Intercaler_Espaces(ByVal Texte As String) As String
         If String.IsNullOrEmpty(Texte) Then Return ""
-        Return String.Join(" ", Texte.ToCharArray())
+        Return String.Join(" ", Texte.Select(Function(c) c.ToString()))
     End Function
     ''' <summary>
     ''' 0..99 to packed BCD: 45 gives &amp;H45.
