@@ -1206,7 +1206,7 @@ Fin_Recherche:
             End Try
         End If
         Try
-            Dim fs As New System.IO.FileStream(Folder_Files & "\MySelviVik\Config\Mgzu.cfg", IO.FileMode.Create)
+            Dim fs As New System.IO.FileStream(Folder_Files & "\MySelviVik\Config\MGZU.cfg", IO.FileMode.Create)
             Dim b As New System.IO.BinaryWriter(fs)
 
             b.Write("MGZU-V1.0")

@@ -577,7 +577,7 @@ Partial Public Class Form1
         ' Both paths are built before the shift below, because afterwards RGZ(ResGZ_sel) holds the
         ' next network. Requires ResGZ_sel to be a valid index.
         Dim Fich_GZ As String = Folder_Files & "\MySelviVik\Network\" & RGZ(ResGZ_sel).Name & ".cfg"
-        Dim Fich_GZ2 As String = Folder_Files & "\MySelviVik\DLConsos\" & RGZ(ResGZ_sel).Name & ".cfg"
+        Dim Fich_GZ2 As String = Folder_Files & "\MySelviVik\DlConsos\" & RGZ(ResGZ_sel).Name & ".cfg"
         Dim i As Integer
 
         If RGZ_Count > 1 Then

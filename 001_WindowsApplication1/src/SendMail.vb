@@ -2,8 +2,8 @@ Imports System.Net
 Imports System.Net.Mail
 
 ''' <summary>
-''' Sends a mail through the user's SMTP server: "host" or "host:port" (25 by default). TLS is
-''' asked for on any port other than 25. Returns False on any failure.
+''' Sends a mail through the user's SMTP server: "host" or "host:port" (25 by default). STARTTLS is
+''' asked for on the submission port 587. Returns False on any failure.
 ''' </summary>
 Public Module SendMail
     Public Function Envoyer_Mail(ByVal Smtp As String, ByVal UserName As String, ByVal PassWord As String, ByVal Mail_From As String, ByVal Mail_To As String, ByVal Subject As String, ByVal Body As String, ByVal Attachment As String) As Boolean
@@ -20,7 +20,7 @@ Public Module SendMail
                 End If
                 Using Client As New SmtpClient(Host, Port)
                     If UserName <> "" Then Client.Credentials = New NetworkCredential(UserName, PassWord)
-                    Client.EnableSsl = (Port <> 25)
+                    Client.EnableSsl = (Port = 587)
                     Client.Send(Message)
                 End Using
             End Using

@@ -1,0 +1,101 @@
+Imports System.Reflection
+
+''' <summary>
+''' The home screen: logging in, users, the language flags and the mails.
+''' </summary>
+Public Class Login_Tests
+    Private Shared Function Manager() As WindowsApplication1.Form1
+        Dim Cle = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\MySelviVik\FormV2")
+        Cle.SetValue("langue_Sel", 0)
+        Cle.SetValue("Files_Folder", Manager_Start_Tests.Dossier_Temporaire())
+        WindowsApplication1.Variables_Globales.Nb_Users = 0
+        WindowsApplication1.Variables_Globales.Users = Nothing
+        Dim F As WindowsApplication1.Form1 = WindowsApplication1.My.MyProject.Forms.Form1
+        F.Show()
+        F.UnlogUser(True)
+        Application.DoEvents()
+        Return F
+    End Function
+
+    Private Shared Sub Evenement(ByVal Controle As Control, ByVal Methode As String, ByVal Args As EventArgs)
+        GetType(Control).GetMethod(Methode, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Controle, New Object() {Args})
+    End Sub
+
+    Private Shared Sub Entree(ByVal Boite As TextBox)
+        Evenement(Boite, "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Return)))
+    End Sub
+
+    <Fact>
+    Public Sub Admin_Logs_In_On_A_New_Install_And_A_Wrong_Password_Is_Refused()
+        Dim F = Manager()
+        F.T_Login.Text = "admin"
+        Assert.False(F.Pic_Home_But_Ok.Enabled)
+        F.T_PassWord.Text = "faux"
+        Assert.True(F.Pic_Home_But_Ok.Enabled)
+        Evenement(F.Pic_Home_But_Ok, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Assert.Equal(WindowsApplication1.Langue.LG_Err_Log(0), F.L_Err_log.Text)
+        Assert.True(F.Panel_BigAccueil.Visible)
+
+        F.T_PassWord.Text = "admin"
+        Entree(F.T_PassWord)
+        Assert.False(F.Panel_BigAccueil.Visible)
+        Assert.True(F.Pic_Tab_Reseau.Visible)
+        Assert.Equal("Admin", WindowsApplication1.Variables_Globales.User_Loged)
+    End Sub
+
+    <Fact>
+    Public Sub A_User_Added_Logs_In_With_Its_Privilege_After_A_Restart()
+        Dim F = Manager()
+        F.T_Login.Text = "admin"
+        F.T_PassWord.Text = "admin"
+        Entree(F.T_PassWord)
+        Dim U As New WindowsApplication1.Form_Add_User
+        U.Mode = "ADDUSER"
+        U.Show()
+        U.T_Login.Text = "Paul"
+        U.T_User_Password1.Text = "secret"
+        U.T_User_Password2.Text = "secret"
+        U.Combo_privilege.SelectedIndex = 1
+        Assert.True(U.Memorize_USer())
+        U.Dispose()
+        WindowsApplication1.Fichiers.Save_Users()
+
+        WindowsApplication1.Variables_Globales.Nb_Users = 0
+        WindowsApplication1.Fichiers.Load_Users()
+        F.UnlogUser(True)
+        F.T_Login.Text = "Paul"
+        F.T_PassWord.Text = "admin"
+        Entree(F.T_PassWord)
+        Assert.True(F.Panel_BigAccueil.Visible)
+        F.T_PassWord.Text = "secret"
+        Entree(F.T_PassWord)
+        Assert.False(F.Panel_BigAccueil.Visible)
+        Assert.Equal("Paul", WindowsApplication1.Variables_Globales.User_Loged)
+        Assert.Equal(2, WindowsApplication1.Variables_Globales.Privilege)
+    End Sub
+
+    <Fact>
+    Public Sub A_Flag_Switches_The_Language()
+        Dim F = Manager()
+        Evenement(F.Pic_But_DE, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Assert.Equal(2, WindowsApplication1.Langue.LG_Sel)
+        Assert.Equal("Passwort", F.L_PassWord.Text)
+        Evenement(F.Pic_But_FR, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Assert.Equal("Mot de passe", F.L_PassWord.Text)
+    End Sub
+
+    <Fact>
+    Public Sub The_Test_Mail_Reaches_The_SMTP_Server()
+        Dim Serveur As New Smtp_Sink
+        WindowsApplication1.Langue.LG_Sel = 1
+        Assert.True(WindowsApplication1.SendMail.Envoyer_Mail("127.0.0.1:" & Serveur.Port, "paul", "pw", "paul@example.org", "paul@example.org", "Test", "Hello Paul", ""))
+        Dim Recu As String = Serveur.Message(10000)
+        Assert.Contains("Subject: Test", Recu)
+        Assert.Contains("Hello Paul", Recu)
+    End Sub
+
+    <Fact>
+    Public Sub A_Mail_To_A_Server_That_Does_Not_Answer_Fails()
+        Assert.False(WindowsApplication1.SendMail.Envoyer_Mail("127.0.0.1:1", "", "", "a@example.org", "b@example.org", "x", "y", ""))
+    End Sub
+End Class
