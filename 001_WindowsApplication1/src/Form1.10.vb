@@ -152,7 +152,7 @@ Partial Public Class Form1
         T_GroupName.SelectAll()
     End Sub
 
-    Private Sub But_Del_GZ_Group_Click(sender As Object, e As EventArgs)
+    Private Sub But_Del_GZ_Group_Click(sender As Object, e As EventArgs) Handles But_Sup_Groupe.Click
         Del_GZ_Group()
         ' Both delete handlers run the same pair of calls, so keep them matched.
         CheckIfNewInstall()   ' pour les deux

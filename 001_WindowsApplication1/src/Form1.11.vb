@@ -163,7 +163,7 @@ Partial Public Class Form1
 
 #Region "Detection Des Trames Sur Changement Dans Arbre Reseau"
 
-    Private Sub But_Del_Priz_Click(sender As Object, e As EventArgs)
+    Private Sub But_Del_Priz_Click(sender As Object, e As EventArgs) Handles But_Sup_Module.Click
 
         Del_Priz()
         CheckIfNewInstall()

@@ -59,7 +59,7 @@ Partial Public Class Form1
         TV_Reseau_Set_Pictos()
     End Sub
 
-    Private Sub SuprLoc_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub SuprLoc_Click(sender As System.Object, e As System.EventArgs) Handles But_Sup_Localisation.Click
         ' LocGZ_Sel is 1-based here, in the same scale as Location_Index, hence the -1 to reach
         ' the 0-based Location array.
         If LocGZ_Sel >= 1 Then
@@ -130,7 +130,7 @@ Partial Public Class Form1
         Aff_Priz_Infos()
     End Sub
 
-    Private Sub ToolStripMenuItem4_Click_1(sender As System.Object, e As System.EventArgs) Handles Actions_GZ_Renommer.Click
+    Private Sub ToolStripMenuItem4_Click_1(sender As System.Object, e As System.EventArgs) Handles Actions_GZ_Renommer.Click, But_Renommer.Click
         Dim R As Integer
         Dim Group As Integer
         TabControl_GZ_infos_modules.SelectedIndex = 0 ' on affiche la page 2 qui permet de modifier les noms de GZ
@@ -230,7 +230,7 @@ Try_Again:
         End If
     End Sub
 
-    Private Sub AssocierUnCalendrierToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AssocierUnCalendrierToolStripMenuItem.Click
+    Private Sub AssocierUnCalendrierToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AssocierUnCalendrierToolStripMenuItem.Click, But_AssocierCalTVRes.Click
         Dim G, Z As Integer
         Dim resultat As DialogResult
         ' Associer un calendrier à

@@ -357,7 +357,7 @@ Partial Public Class Form1
     ''' After the log dialog closes, the tree icons are refreshed only when the firmware check
     ''' returns True. Plug info is refreshed only with a plug selected.
     ''' </summary>
-    Private Sub ToolStripMenuItem4_Click_2(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem4.Click
+    Private Sub ToolStripMenuItem4_Click_2(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem4.Click, But_Aff_Prop_Mod.Click
         Form_Log_GZ.ShowDialog()
         If Control_GZ_Firmware() = True Then TV_Reseau_Set_Pictos()
         If GZ_sel >= 0 Then Aff_Priz_Infos()

@@ -176,9 +176,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' All three buttons only hide the right-click panel and change no other state.
+    ''' Every button of the right-click panel hides it; its own action runs in its other handler.
     ''' </summary>
-    Private Sub ClosePanelClicDroitReseaux_Click(sender As System.Object, e As System.EventArgs) Handles But_ClosePanelClicDroitReseaux.Click, But_Exp_Inf_res.Click, But_Res_Prefs_group_menu.Click
+    Private Sub ClosePanelClicDroitReseaux_Click(sender As System.Object, e As System.EventArgs) Handles But_ClosePanelClicDroitReseaux.Click, But_Exp_Inf_res.Click, But_Res_Prefs_group_menu.Click, But_Sup_Reseau.Click, But_Sup_Groupe.Click, But_Sup_Module.Click, But_Sup_Localisation.Click, But_Renommer.Click, But_Sync_Res.Click, But_Sync_USB.Click, But_Sync_Clef_USB.Click, But_AssocierCalTVRes.Click, But_Aff_Prop_Mod.Click
         Panel_Click_Droit_Res_Level3.Visible = False
     End Sub
 

@@ -10,7 +10,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region "Synchro SelviVik"
-    Private Sub SynchroLANToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SynchroLANToolStripMenuItem.Click
+    Private Sub SynchroLANToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SynchroLANToolStripMenuItem.Click, But_Sync_Res.Click
         Form_Send2GZ.Sync_Res = ResGZ_sel
         Form_Send2GZ.Sync_Group = GroupGZ_sel
         Form_Send2GZ.Com_Type = "LAN"
@@ -21,7 +21,7 @@ Partial Public Class Form1
         Aff_Priz_Infos()
     End Sub
 
-    Private Sub SynchroUSBToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SynchroUSBToolStripMenuItem.Click
+    Private Sub SynchroUSBToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SynchroUSBToolStripMenuItem.Click, But_Sync_USB.Click
         Form_Send2GZ.Sync_Res = ResGZ_sel
         Form_Send2GZ.Sync_Group = GroupGZ_sel
         Form_Send2GZ.Com_Type = "USB"
@@ -30,7 +30,7 @@ Partial Public Class Form1
         Aff_Priz_Infos()
     End Sub
 
-    Private Sub SynchroKEYToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SynchroKEYToolStripMenuItem.Click
+    Private Sub SynchroKEYToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SynchroKEYToolStripMenuItem.Click, But_Sync_Clef_USB.Click
         ' The USB key transfer is not tied to a selection, so -1 is passed for both the network
         ' and the group.
         Form_Send2GZ.Sync_Res = -1
@@ -563,7 +563,7 @@ Partial Public Class Form1
     '--------------------------------
     ' Suprimer Reseau
     '--------------------------------
-    Private Sub But_Del_Reseau_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub But_Del_Reseau_Click(sender As System.Object, e As System.EventArgs) Handles But_Sup_Reseau.Click
         Del_Reseau()
     End Sub
     Private Sub SupprimerLeRéseauToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles SupprimerLeRéseauToolStripMenuItem1.Click

@@ -15,7 +15,6 @@ Public Class Form_CreatePassword
         But_Quit.Text = LG_Cancel(LG_Sel)
         But_Ok.Text = LG_Ok(LG_Sel)
         L_Commentaire.Text = ""
-        L_Password2.ForeColor = Color.White
         Password_result = ""
         T_Password1.Text = ""
         T_Password2.Text = ""
@@ -26,7 +25,14 @@ Public Class Form_CreatePassword
     End Sub
 
     Private Sub But_Ok_Click(sender As Object, e As System.EventArgs) Handles But_Ok.Click
-        If T_Password1.Text <> T_Password2.Text Then
+        L_Password1.ForeColor = Color.White
+        L_Password2.ForeColor = Color.White
+        If T_Password1.Text = "" Then
+            L_Password1.ForeColor = Color.Red
+            T_Password1.Focus()
+            Beep()
+            Me.DialogResult = System.Windows.Forms.DialogResult.None
+        ElseIf T_Password1.Text <> T_Password2.Text Then
             L_Password2.ForeColor = Color.Red
             L_Commentaire.Text = LG_CreatePassword2(LG_Sel)
             T_Password2.Focus()

@@ -1,0 +1,56 @@
+''' <summary>
+''' The network tab: networks, groups and plugs built from the buttons, the tree's right-click
+''' panel, save and load.
+''' </summary>
+Public Class Network_Tests
+    Private Shared Function Reseau_Avec_Deux_Prises() As WindowsApplication1.Form1
+        Dim F = Connecter_Admin()
+        F.TabControl1.SelectedIndex = WindowsApplication1.Variables_Globales.Onglets.Reseau
+        Application.DoEvents()
+        Repondre("Form_New_Network", Sub(D)
+                                        CType(D, WindowsApplication1.Form_New_Network).L_inputname_New.Text = "Maison"
+                                        D.DialogResult = DialogResult.OK
+                                    End Sub)
+        Cliquer(F.But_Add_Reseau)
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0).Nodes(0)
+        Cliquer(F.But_Add_Priz)
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0).Nodes(0)
+        Cliquer(F.But_Add_Priz)
+        Return F
+    End Function
+
+    <Fact>
+    Public Sub A_Network_Built_And_Renamed_Is_Saved_And_Loaded_Back()
+        Dim F = Reseau_Avec_Deux_Prises()
+        Assert.Equal(1, WindowsApplication1.Variables_Globales.RGZ_Count)
+        Assert.Equal(1, WindowsApplication1.Variables_Globales.RGZ(0).Groups_Count)
+        Assert.Equal(3, WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz_Count)
+
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0)
+        Repondre("Form_NewGZ", Sub(D)
+                                   CType(D, WindowsApplication1.Form_NewGZ).L_inputname_New.Text = "Chalet"
+                                   D.DialogResult = DialogResult.OK
+                               End Sub)
+        Cliquer(F.But_Renommer)
+        Assert.Equal("Chalet", WindowsApplication1.Variables_Globales.RGZ(0).Name)
+
+        Assert.True(WindowsApplication1.Fichiers.Save_Config_Reseaux())
+        WindowsApplication1.Variables_Globales.RGZ_Count = 0
+        WindowsApplication1.Variables_Globales.RGZ = Nothing
+        WindowsApplication1.Fichiers.Load_Config_Reseaux()
+        Assert.Equal(1, WindowsApplication1.Variables_Globales.RGZ_Count)
+        Assert.Equal("Chalet", WindowsApplication1.Variables_Globales.RGZ(0).Name)
+        Assert.Equal(3, WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz_Count)
+    End Sub
+
+    <Fact>
+    Public Sub A_Plug_Is_Deleted_From_The_Right_Click_Panel()
+        Dim F = Reseau_Avec_Deux_Prises()
+        F.Create_TV_Reseau()
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0).Nodes(0).Nodes(2)
+        Repondre_Message(DialogResult.Yes)
+        Cliquer(F.But_Sup_Module)
+        Assert.Equal(2, WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz_Count)
+        Assert.False(F.Panel_Click_Droit_Res_Level3.Visible)
+    End Sub
+End Class
