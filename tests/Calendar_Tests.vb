@@ -18,6 +18,10 @@ Public Class Calendar_Tests
 
     <Fact>
     Public Sub A_Saved_Calendar_Loads_Back_Unchanged()
+        Executer(Sub() A_Saved_Calendar_Loads_Back_Unchanged_Corps())
+    End Sub
+
+    Private Sub A_Saved_Calendar_Loads_Back_Unchanged_Corps()
         Dim Fichier As String = IO.Path.Combine(Manager_Start_Tests.Dossier_Temporaire(), "Bureau.cfg")
         Calendrier_Exemple()
         Dim Debut As Date = WindowsApplication1.Variables_Globales.Calendar_DateDébut
@@ -45,6 +49,10 @@ Public Class Calendar_Tests
 
     <Fact>
     Public Sub A_File_That_Is_Not_A_Calendar_Is_Refused()
+        Executer(Sub() A_File_That_Is_Not_A_Calendar_Is_Refused_Corps())
+    End Sub
+
+    Private Sub A_File_That_Is_Not_A_Calendar_Is_Refused_Corps()
         Dim Fichier As String = IO.Path.Combine(Manager_Start_Tests.Dossier_Temporaire(), "Autre.cfg")
         IO.File.WriteAllText(Fichier, "Bonjour")
         Assert.False(WindowsApplication1.Fichiers.Load_Calendrier(Fichier))
@@ -53,6 +61,10 @@ Public Class Calendar_Tests
 
     <Fact>
     Public Sub The_Calendar_List_Holds_Each_Group_Folder_And_Its_Calendars()
+        Executer(Sub() The_Calendar_List_Holds_Each_Group_Folder_And_Its_Calendars_Corps())
+    End Sub
+
+    Private Sub The_Calendar_List_Holds_Each_Group_Folder_And_Its_Calendars_Corps()
         WindowsApplication1.Fichiers.Folder_Files = Manager_Start_Tests.Dossier_Temporaire()
         Dim Groupe As String = WindowsApplication1.Fichiers.Folder_Files & "\MySelviVik\Calendar\Bureaux"
         IO.Directory.CreateDirectory(Groupe)

@@ -6,6 +6,10 @@
 Public Class Download_Tool_Tests
     <Fact>
     Public Sub Settings_Saved_In_The_Registry_Are_Read_Back_At_Start()
+        Executer(Sub() Settings_Saved_In_The_Registry_Are_Read_Back_At_Start_Corps())
+    End Sub
+
+    Private Sub Settings_Saved_In_The_Registry_Are_Read_Back_At_Start_Corps()
         Dim F As New MGZ_DownloadConso.Form1
         F.Load_Config_Form()
         MGZ_DownloadConso.Variables_Globales.Folder_Files = IO.Path.GetTempPath()
@@ -28,6 +32,10 @@ Public Class Download_Tool_Tests
     End Sub
     <Fact>
     Public Sub The_Schedule_Saved_By_The_Manager_Is_Read_And_Shown_In_The_Settings_Dialog()
+        Executer(Sub() The_Schedule_Saved_By_The_Manager_Is_Read_And_Shown_In_The_Settings_Dialog_Corps())
+    End Sub
+
+    Private Sub The_Schedule_Saved_By_The_Manager_Is_Read_And_Shown_In_The_Settings_Dialog_Corps()
         Dim Dossier As String = Manager_Start_Tests.Dossier_Temporaire()
         WindowsApplication1.Fichiers.Folder_Files = Dossier
         WindowsApplication1.Variables_Globales.Prefs_AutoDownload = WindowsApplication1.Variables_Globales.AUTODOWNLOAD_WEEKLY
@@ -51,6 +59,10 @@ Public Class Download_Tool_Tests
 
     <Fact>
     Public Sub Without_Preferences_The_Settings_Dialog_Shows_The_Error()
+        Executer(Sub() Without_Preferences_The_Settings_Dialog_Shows_The_Error_Corps())
+    End Sub
+
+    Private Sub Without_Preferences_The_Settings_Dialog_Shows_The_Error_Corps()
         MGZ_DownloadConso.Variables_Globales.Folder_Files = Manager_Start_Tests.Dossier_Temporaire()
         MGZ_DownloadConso.Variables_Globales.LG_Sel = 0
         Assert.False(MGZ_DownloadConso.Fichiers.Load_Config_Prefs())

@@ -27,6 +27,10 @@ Public Class Login_Tests
 
     <Fact>
     Public Sub Admin_Logs_In_On_A_New_Install_And_A_Wrong_Password_Is_Refused()
+        Executer(Sub() Admin_Logs_In_On_A_New_Install_And_A_Wrong_Password_Is_Refused_Corps())
+    End Sub
+
+    Private Sub Admin_Logs_In_On_A_New_Install_And_A_Wrong_Password_Is_Refused_Corps()
         Dim F = Manager()
         F.T_Login.Text = "admin"
         Assert.False(F.Pic_Home_But_Ok.Enabled)
@@ -45,6 +49,10 @@ Public Class Login_Tests
 
     <Fact>
     Public Sub A_User_Added_Logs_In_With_Its_Privilege_After_A_Restart()
+        Executer(Sub() A_User_Added_Logs_In_With_Its_Privilege_After_A_Restart_Corps())
+    End Sub
+
+    Private Sub A_User_Added_Logs_In_With_Its_Privilege_After_A_Restart_Corps()
         Dim F = Manager()
         F.T_Login.Text = "admin"
         F.T_PassWord.Text = "admin"
@@ -76,6 +84,10 @@ Public Class Login_Tests
 
     <Fact>
     Public Sub A_Flag_Switches_The_Language()
+        Executer(Sub() A_Flag_Switches_The_Language_Corps())
+    End Sub
+
+    Private Sub A_Flag_Switches_The_Language_Corps()
         Dim F = Manager()
         Evenement(F.Pic_But_DE, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
         Assert.Equal(2, WindowsApplication1.Langue.LG_Sel)
@@ -86,6 +98,10 @@ Public Class Login_Tests
 
     <Fact>
     Public Sub The_Test_Mail_Reaches_The_SMTP_Server()
+        Executer(Sub() The_Test_Mail_Reaches_The_SMTP_Server_Corps())
+    End Sub
+
+    Private Sub The_Test_Mail_Reaches_The_SMTP_Server_Corps()
         Dim Serveur As New Smtp_Sink
         WindowsApplication1.Langue.LG_Sel = 1
         Assert.True(WindowsApplication1.SendMail.Envoyer_Mail("127.0.0.1:" & Serveur.Port, "paul", "pw", "paul@example.org", "paul@example.org", "Test", "Hello Paul", ""))
@@ -96,6 +112,10 @@ Public Class Login_Tests
 
     <Fact>
     Public Sub A_Mail_To_A_Server_That_Does_Not_Answer_Fails()
+        Executer(Sub() A_Mail_To_A_Server_That_Does_Not_Answer_Fails_Corps())
+    End Sub
+
+    Private Sub A_Mail_To_A_Server_That_Does_Not_Answer_Fails_Corps()
         Assert.False(WindowsApplication1.SendMail.Envoyer_Mail("127.0.0.1:1", "", "", "a@example.org", "b@example.org", "x", "y", ""))
     End Sub
 End Class

@@ -10,6 +10,10 @@ Public Class Manager_Start_Tests
     <InlineData(3, "Contraseña")>
     <InlineData(4, "Password")>
     Public Sub The_Manager_Starts_To_Its_Login_Screen_In_Each_Language(ByVal Langue As Integer, ByVal Texte_Mot_De_Passe As String)
+        Executer(Sub() The_Manager_Starts_To_Its_Login_Screen_In_Each_Language_Corps(Langue, Texte_Mot_De_Passe))
+    End Sub
+
+    Private Sub The_Manager_Starts_To_Its_Login_Screen_In_Each_Language_Corps(ByVal Langue As Integer, ByVal Texte_Mot_De_Passe As String)
         Dim Cle = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\MySelviVik\FormV2")
         Cle.SetValue("langue_Sel", Langue)
         Cle.SetValue("Files_Folder", Dossier_Temporaire())

@@ -21,6 +21,10 @@ Public Class Network_Tests
 
     <Fact>
     Public Sub A_Network_Built_And_Renamed_Is_Saved_And_Loaded_Back()
+        Executer(Sub() A_Network_Built_And_Renamed_Is_Saved_And_Loaded_Back_Corps())
+    End Sub
+
+    Private Sub A_Network_Built_And_Renamed_Is_Saved_And_Loaded_Back_Corps()
         Dim F = Reseau_Avec_Deux_Prises()
         Assert.Equal(1, WindowsApplication1.Variables_Globales.RGZ_Count)
         Assert.Equal(1, WindowsApplication1.Variables_Globales.RGZ(0).Groups_Count)
@@ -45,6 +49,10 @@ Public Class Network_Tests
 
     <Fact>
     Public Sub A_Plug_Is_Deleted_From_The_Right_Click_Panel()
+        Executer(Sub() A_Plug_Is_Deleted_From_The_Right_Click_Panel_Corps())
+    End Sub
+
+    Private Sub A_Plug_Is_Deleted_From_The_Right_Click_Panel_Corps()
         Dim F = Reseau_Avec_Deux_Prises()
         F.Create_TV_Reseau()
         F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0).Nodes(0).Nodes(2)

@@ -164,6 +164,7 @@ LOOP_CREAT_CALENDAR:
             Cal_sel = Calendar_Groups(GroupCal_sel).Count - 1
             Calendar_Groups(GroupCal_sel).Calendar_Infos(Cal_sel).Path = Calendar_Groups(GroupCal_sel).Path & "\" & Calendar_Name & ".cfg"
             Calendar_Groups(GroupCal_sel).Calendar_Infos(Cal_sel).Name = Calendar_Name
+            Calendar_Name = Calendar_Groups(GroupCal_sel).Calendar_Infos(Cal_sel).Path
 
             TV_Calendriers.SelectedNode = TV_Calendriers.Nodes(GroupCal_sel).Nodes(Cal_sel)
 

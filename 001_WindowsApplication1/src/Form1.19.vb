@@ -1,7 +1,7 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Actions_Calendar_Del_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Actions_Calendar_Del1.Click
+    Private Sub Actions_Calendar_Del_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Actions_Calendar_Del1.Click, But_Actions_Calendar_Del.Click
 
         Panel_OptionsActionsCalTreeView.Visible = False
         ' DefaultButton2 makes No the default answer.

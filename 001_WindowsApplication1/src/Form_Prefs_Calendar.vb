@@ -133,7 +133,7 @@ Public Class Form_Prefs_Calendar
                     ' A file whose info cannot be read is skipped, and the rest are still listed.
                     Try
                         File_Name = Supprimer_Extension_Fichier(My.Computer.FileSystem.GetFileInfo(Fichiers_Holidays(i)).Name)
-                        If File_Name.ToUpper = "HOLIDAYSTEMPLATE.TXT" Then Continue For
+                        If File_Name.ToUpper = "HOLIDAYSTEMPLATE" Then Continue For
                         ' The path is overwritten in place by the bare name. Later lookups compare
                         ' names, not paths.
                         Fichiers_Holidays(i) = File_Name
