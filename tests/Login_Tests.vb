@@ -5,13 +5,7 @@ Imports System.Reflection
 ''' </summary>
 Public Class Login_Tests
     Private Shared Function Manager() As WindowsApplication1.Form1
-        Dim Cle = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\MySelviVik\FormV2")
-        Cle.SetValue("langue_Sel", 0)
-        Cle.SetValue("Files_Folder", Manager_Start_Tests.Dossier_Temporaire())
-        WindowsApplication1.Variables_Globales.Nb_Users = 0
-        WindowsApplication1.Variables_Globales.Users = Nothing
-        Dim F As WindowsApplication1.Form1 = WindowsApplication1.My.MyProject.Forms.Form1
-        F.Show()
+        Dim F As WindowsApplication1.Form1 = Connecter_Admin()
         F.UnlogUser(True)
         Application.DoEvents()
         Return F
@@ -37,7 +31,7 @@ Public Class Login_Tests
         F.T_PassWord.Text = "faux"
         Assert.True(F.Pic_Home_But_Ok.Enabled)
         Evenement(F.Pic_Home_But_Ok, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-        Assert.Equal(WindowsApplication1.Langue.LG_Err_Log(0), F.L_Err_log.Text)
+        Assert.Equal(WindowsApplication1.Langue.LG_Err_Log(WindowsApplication1.Langue.LG_Sel), F.L_Err_log.Text)
         Assert.True(F.Panel_BigAccueil.Visible)
 
         F.T_PassWord.Text = "admin"

@@ -9,7 +9,7 @@ TEST_HOME="$(mktemp -d)"
 OUT="$(mktemp)"
 set +e
 (cd tests/bin/Debug/net48 && HOME="$TEST_HOME" MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" \
-    mono "$RUNNER" Tests.dll -noshadow -parallel none) 2>&1 | tee "$OUT"
+    mono "$RUNNER" Tests.dll -noshadow -noappdomain -parallel none) 2>&1 | tee "$OUT"
 set -e
 python3 - "$OUT" <<'PY'
 import re, sys

@@ -149,6 +149,10 @@ Public Class Form_Send2GZ
         ' a full calendar page of 279 bytes.
         ReDim Comm_Lan.RX_Buf(220)
         ReDim Comm_Lan.TX_Buf(300)
+        ' Calendar: 8 pages of 256 bytes for each of the 159 weeks, plus the page the last end
+        ' marker may run into. Smartphone: one 194-byte page per plug, plus the group and end pages.
+        ReDim Cal_Flash(8 * 159, 255)
+        ReDim Smartphone_Flash_Buf(MAX_GZ + 1, 193)
 
         'Récup date de début de synchro
         Date_Synch = Date.Now

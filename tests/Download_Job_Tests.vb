@@ -1,0 +1,90 @@
+''' <summary>
+''' Consumption downloaded from the stand-in master plug by the tray tool, handed over in
+''' DlConsos and merged by the manager at its next start.
+''' </summary>
+Public Class Download_Job_Tests
+    Public Shared Function Demarrer_Prise() As Integer
+        Dim Libre As New Net.Sockets.UdpClient(0)
+        Dim Port As Integer = CType(Libre.Client.LocalEndPoint, Net.IPEndPoint).Port
+        Libre.Close()
+        Dim Fil As New Threading.Thread(Sub() MasterPlug.MasterPlug.Main(New String() {Port.ToString}))
+        Fil.IsBackground = True
+        Fil.Start()
+        Threading.Thread.Sleep(300)
+        Return Port
+    End Function
+
+    ''' <summary>
+    ''' A network saved by the manager with one group whose master (firmware 3) is at Port.
+    ''' </summary>
+    Public Shared Function Reseau_Sur_Prise(ByVal Port As Integer) As WindowsApplication1.Form1
+        Dim F = Connecter_Admin()
+        F.TabControl1.SelectedIndex = WindowsApplication1.Variables_Globales.Onglets.Reseau
+        Application.DoEvents()
+        Repondre("Form_New_Network", Sub(D)
+                                        CType(D, WindowsApplication1.Form_New_Network).L_inputname_New.Text = "Maison"
+                                        D.DialogResult = DialogResult.OK
+                                    End Sub)
+        Cliquer(F.But_Add_Reseau)
+        With WindowsApplication1.Variables_Globales.RGZ(0).Groups(0)
+            .IP = "127.0.0.1"
+            .Port = Port
+            .Priz(0).MAC = &HDCAD9E000001UL
+            .Priz(0).Hi_Firmware = 3
+            .Priz(0).Lo_Firmware = 5
+        End With
+        Assert.True(WindowsApplication1.Fichiers.Save_Config_Reseaux())
+        Return F
+    End Function
+
+    ''' <summary>
+    ''' The tray tool started on the manager's data folder, as its settings hold it.
+    ''' </summary>
+    Public Shared Function Outil_Demarre() As MGZ_DownloadConso.Form1
+        Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\MySelviVik\FormV2").SetValue("GZDC_CFG_Folder", WindowsApplication1.Fichiers.Folder_Files)
+        Dim Outil As New MGZ_DownloadConso.Form1
+        Outil.Show()
+        Outil.Timer1.Stop()
+        Return Outil
+    End Function
+
+    <Fact>
+    Public Sub Consumption_Downloaded_By_The_Tray_Tool_Is_Merged_By_The_Manager()
+        Executer(Sub() Consumption_Downloaded_By_The_Tray_Tool_Is_Merged_By_The_Manager_Corps())
+    End Sub
+
+    Private Sub Consumption_Downloaded_By_The_Tray_Tool_Is_Merged_By_The_Manager_Corps()
+        Dim Port As Integer = Demarrer_Prise()
+        Reseau_Sur_Prise(Port)
+        Dim Outil As MGZ_DownloadConso.Form1 = Outil_Demarre()
+        Outil.Download(True)
+        Assert.Equal(-1, MGZ_DownloadConso.Variables_Globales.Retry_Download_Timer)
+        Assert.True(MGZ_DownloadConso.Variables_Globales.RGZ(0).Groups(0).Priz(0).Conso_Count > 0)
+        Assert.True(MGZ_DownloadConso.Fichiers.Save_Consos())
+        Outil.Dispose()
+
+        WindowsApplication1.Variables_Globales.RGZ_Count = 0
+        WindowsApplication1.Fichiers.Load_Config_Reseaux()
+        Dim Prise = WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0)
+        Assert.True(Prise.Conso_Count >= 8)
+        Assert.Equal(MGZ_DownloadConso.Variables_Globales.RGZ(0).Groups(0).Priz(0).Conso_Count, Prise.Conso_Count)
+        Assert.Equal(WindowsApplication1.Utils.Convert_DateToGZDate(Date.Now), Prise.Conso_Last_GZDate)
+        Assert.True(Prise.Conso(Prise.Conso_Count - 2).Energy1.ValueP1_00 > 0)
+    End Sub
+
+    <Fact>
+    Public Sub A_Download_Without_Answer_Keeps_The_Retry_Pending()
+        Executer(Sub() A_Download_Without_Answer_Keeps_The_Retry_Pending_Corps())
+    End Sub
+
+    Private Sub A_Download_Without_Answer_Keeps_The_Retry_Pending_Corps()
+        Dim Libre As New Net.Sockets.UdpClient(0)
+        Dim Port As Integer = CType(Libre.Client.LocalEndPoint, Net.IPEndPoint).Port
+        Libre.Close()
+        Reseau_Sur_Prise(Port)
+        Dim Outil As MGZ_DownloadConso.Form1 = Outil_Demarre()
+        Outil.Download(True)
+        Assert.Equal(1800, MGZ_DownloadConso.Variables_Globales.Retry_Download_Timer)
+        Outil.Dispose()
+    End Sub
+End Class
