@@ -1025,6 +1025,8 @@ setting:
                         addr = (Conso_Offset - (nehours - 1))
                         If addr < 0 Then addr += &H3C0
                     Else
+                        ' A data reply to the header request: no block address yet, as 001 reads it.
+                        If addr = -1 Then Return 3
 
                         If Comm_Lan.RX_Buf(17) > 0 Then
                             Dim a As Integer
@@ -1341,6 +1343,8 @@ setting:
                         If Conso_Count > &H3C0 Then Conso_Count = &H3C0
                         addr = Conso_Offset
                     Else
+                        ' A data reply to the header request: no block address yet, as 001 reads it.
+                        If addr = -1 Then Return 3
                         ' Byte 17 gives the number of phases in the record. Values outside 1 to 3
                         ' leave the record unchanged, yet the function still returns 0.
                         If Comm_Lan.RX_Buf(17) > 0 AndAlso Comm_Lan.RX_Buf(17) < 4 Then

@@ -1,0 +1,48 @@
+''' <summary>
+''' Synchronisation over the network with the stand-in master plug.
+''' </summary>
+Public Class Sync_Tests
+    <Fact>
+    Public Sub A_Group_Is_Synchronised_Over_The_Network()
+        Executer(Sub() A_Group_Is_Synchronised_Over_The_Network_Corps())
+    End Sub
+
+    Private Sub A_Group_Is_Synchronised_Over_The_Network_Corps()
+        Dim Port As Integer = Download_Job_Tests.Demarrer_Prise()
+        Dim F = Download_Job_Tests.Reseau_Sur_Prise(Port)
+        Dim Maitre = WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0)
+        Maitre.Require_Upload_Cfg = True
+        Maitre.Require_Upload_InfoGZ = True
+        WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0) = Maitre
+        F.Create_TV_Reseau()
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0).Nodes(0)
+        Cliquer(F.But_Sync_Res)
+        Assert.False(WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Require_Upload_Cfg)
+        Dim Etat As MasterPlug.MasterPlug.Prise = MasterPlug.MasterPlug.Prises(&H9E000001UI)
+        Assert.True(Etat.Configurations >= 1)
+        Assert.True(Etat.Pages_Smartphone >= 2)
+    End Sub
+
+    <Fact>
+    Public Sub The_Status_Window_Shows_The_Firmware_And_Signal_Of_The_Master()
+        Executer(Sub() The_Status_Window_Shows_The_Firmware_And_Signal_Of_The_Master_Corps())
+    End Sub
+
+    Private Sub The_Status_Window_Shows_The_Firmware_And_Signal_Of_The_Master_Corps()
+        Dim Port As Integer = Download_Job_Tests.Demarrer_Prise()
+        Download_Job_Tests.Reseau_Sur_Prise(Port)
+        Dim S As New WindowsApplication1.Form_Statut
+        S.StatutLive_Res_sel = 0
+        S.StatutLive_Group_sel = 0
+        S.StatutLive_GZ_sel = 0
+        S.Show()
+        Dim Fin As Date = Date.Now.AddSeconds(10)
+        Do While S.L_GZ_Version.Text = "-" And Date.Now < Fin
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Assert.Equal("3.05A", S.L_GZ_Version.Text)
+        Assert.Equal("-33 dBm", S.L_RSSI.Text)
+        S.Close()
+    End Sub
+End Class
