@@ -44,6 +44,7 @@ Public Module Ecran
         WindowsApplication1.Variables_Globales.Nb_Users = 0
         WindowsApplication1.Variables_Globales.RGZ_Count = 0
         WindowsApplication1.Variables_Globales.Calendar_Groups_Count = 0
+        WindowsApplication1.Variables_Globales.Firmware_Update_Status = 0
         Dim F As WindowsApplication1.Form1 = WindowsApplication1.My.MyProject.Forms.Form1
         F.Show()
         WindowsApplication1.Fichiers.Folder_Files = CStr(Cle.GetValue("Files_Folder"))

@@ -570,7 +570,7 @@ Partial Public Class Form1
 
     Private Sub PMAJFIRM_Click(sender As Object, e As EventArgs) Handles Panel_MAJFIRM.Click, Panel_Image_MAJ_Firm.Click, L_MAJF.Click
         ' Status 2 sends the user to the network tab with the tree fully expanded before the modal
-        ' dialog opens; status 1 launches the updater instead.
+        ' dialog opens; status 1 launches the updater instead; status 0 opens the firmware list.
         If Firmware_Update_Status = 2 Then
 
             TabControl1.SelectedIndex = 1
@@ -585,6 +585,10 @@ Partial Public Class Form1
             Form_Mask.ShowDialog()
         ElseIf Firmware_Update_Status = 1 Then
             Control_New_Update()
+        Else
+            ' Up to date: the firmware list, where the updater can be asked for new files.
+            Form_Mask.Set_WinMask(Me, Form_ROMS_Path)
+            Form_Mask.ShowDialog()
         End If
         ' Runs after every click, whatever the status.
         CheckIfNewInstall()
