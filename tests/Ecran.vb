@@ -58,7 +58,7 @@ Public Module Ecran
     End Function
 
     Public Sub Evenement(ByVal Controle As Control, ByVal Methode As String, ByVal Args As EventArgs)
-        GetType(Control).GetMethod(Methode, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {Args.GetType()}, Nothing).Invoke(Controle, New Object() {Args})
+        Controle.GetType().GetMethod(Methode, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {Args.GetType()}, Nothing).Invoke(Controle, New Object() {Args})
     End Sub
 
     Public Sub Cliquer(ByVal Controle As Object)

@@ -1,0 +1,32 @@
+''' <summary>
+''' The consumption tab: a plug picked in its tree, its readings collected from the stand-in
+''' master plug, and the hourly buffer the graphs draw from.
+''' </summary>
+Public Class Consumption_Tests
+    <Fact>
+    Public Sub A_Plug_Picked_In_The_Tree_Is_Collected_And_Summed()
+        Executer(Sub() A_Plug_Picked_In_The_Tree_Is_Collected_And_Summed_Corps())
+    End Sub
+
+    Private Sub A_Plug_Picked_In_The_Tree_Is_Collected_And_Summed_Corps()
+        Dim Port As Integer = Download_Job_Tests.Demarrer_Prise()
+        Dim F = Download_Job_Tests.Reseau_Sur_Prise(Port)
+        F.Create_TV_Reseau()
+        WindowsApplication1.Variables_Globales.Req_Rebuild_TV_conso = True
+        F.TabControl1.SelectedIndex = WindowsApplication1.Variables_Globales.Onglets.Conso
+        Application.DoEvents()
+        Evenement(F.TV_GZ_Conso, "OnAfterSelect", New TreeViewEventArgs(F.TV_GZ_Conso.Nodes(0).Nodes(0).Nodes(0)))
+        Assert.Equal("0 0 -1 0", WindowsApplication1.Variables_Globales.ResGZConso_sel & " " & WindowsApplication1.Variables_Globales.GroupGZConso_sel & " " & WindowsApplication1.Variables_Globales.LocGZConso_Sel & " " & WindowsApplication1.Variables_Globales.GZConso_sel)
+        Assert.True(F.But_Conso_live.Enabled)
+
+        Cliquer(F.But_Collecte_Conso)
+        Dim Prise = WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0)
+        Assert.True(Prise.Conso_Count >= 8)
+        Dim Total As Double = 0
+        For h As Integer = 87839 - 23 To 87839
+            Total += WindowsApplication1.Variables_Globales.Consos_Watt(h).NRJ1_00
+        Next
+        Assert.True(Total > 0)
+        Assert.Equal(WindowsApplication1.Langue.LG_GZ_1GZ_Sel(WindowsApplication1.Langue.LG_Sel), F.L_Consos_NbGZ.Text)
+    End Sub
+End Class
