@@ -1,0 +1,45 @@
+''' <summary>
+''' The preferences tab: each preference saved in Preferences.cfg is restored at the next start.
+''' </summary>
+Public Class Preferences_Tests
+    <Fact>
+    Public Sub Each_Preference_Survives_A_Restart()
+        Executer(Sub() Each_Preference_Survives_A_Restart_Corps())
+    End Sub
+
+    Private Sub Each_Preference_Survives_A_Restart_Corps()
+        Dim F = Connecter_Admin()
+        WindowsApplication1.Variables_Globales.RGZ_params = 1
+        F.Num_CalExpirAvert.Value = 21
+        WindowsApplication1.Variables_Globales.RGZ_Params_Tension_Ind = 3
+        F.Num_Tarif_KWh.Value = 0.2D
+        F.Num_CO2_Defaut.Value = 0.05D
+        WindowsApplication1.Variables_Globales.Prefs_AlerteConso_Date_Acq = 123456
+        WindowsApplication1.Variables_Globales.Prefs_AutoDownload = WindowsApplication1.Variables_Globales.AUTODOWNLOAD_N_DAYS
+        WindowsApplication1.Variables_Globales.Prefs_AutoDownloadJour = 5
+        WindowsApplication1.Variables_Globales.Prefs_AutoDownloadHeure = 22
+        Dim U As Integer() = WindowsApplication1.Variables_Globales.U_res
+        U(U.Length - 1) = 215
+        Assert.True(WindowsApplication1.Fichiers.Save_Config_Prefs())
+
+        WindowsApplication1.Variables_Globales.RGZ_params = 0
+        F.Num_CalExpirAvert.Value = 10
+        F.Num_Tarif_KWh.Value = 0.14D
+        F.Num_CO2_Defaut.Value = 0.085D
+        WindowsApplication1.Variables_Globales.Prefs_AlerteConso_Date_Acq = 0
+        WindowsApplication1.Variables_Globales.Prefs_AutoDownload = 0
+        U(U.Length - 1) = 230
+        WindowsApplication1.Fichiers.Load_Config_Prefs()
+
+        Assert.Equal(1, WindowsApplication1.Variables_Globales.RGZ_params)
+        Assert.Equal(21D, F.Num_CalExpirAvert.Value)
+        Assert.Equal(3, F.CB_TensionReseau.SelectedIndex)
+        Assert.Equal(0.2D, F.Num_Tarif_KWh.Value)
+        Assert.Equal(0.05D, F.Num_CO2_Defaut.Value)
+        Assert.Equal(123456UI, WindowsApplication1.Variables_Globales.Prefs_AlerteConso_Date_Acq)
+        Assert.Equal(6, WindowsApplication1.Variables_Globales.Prefs_AutoDownload)
+        Assert.Equal(5, WindowsApplication1.Variables_Globales.Prefs_AutoDownloadJour)
+        Assert.Equal(22, WindowsApplication1.Variables_Globales.Prefs_AutoDownloadHeure)
+        Assert.Equal(215, U(U.Length - 1))
+    End Sub
+End Class
