@@ -61,4 +61,33 @@ Public Class Network_Tests
         Assert.Equal(2, WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz_Count)
         Assert.False(F.Panel_Click_Droit_Res_Level3.Visible)
     End Sub
+
+    <Fact>
+    Public Sub The_Network_Export_Holds_The_Confirmed_Password()
+        Executer(Sub() The_Network_Export_Holds_The_Confirmed_Password_Corps())
+    End Sub
+
+    Private Sub The_Network_Export_Holds_The_Confirmed_Password_Corps()
+        Reseau_Avec_Deux_Prises()
+        Dim P As New WindowsApplication1.Form_CreatePassword
+        P.Show()
+        Cliquer(P.But_Ok)
+        Assert.Equal(DialogResult.None, P.DialogResult)
+        P.T_Password1.Text = "Tilleul"
+        P.T_Password2.Text = "Tilleu"
+        Cliquer(P.But_Ok)
+        Assert.Equal(DialogResult.None, P.DialogResult)
+        Assert.Equal("", P.Password_result)
+        P.T_Password2.Text = "Tilleul"
+        Cliquer(P.But_Ok)
+        Assert.Equal(DialogResult.OK, P.DialogResult)
+        Dim Fichier As String = IO.Path.Combine(Manager_Start_Tests.Dossier_Temporaire(), "Maison.gpzinw")
+        WindowsApplication1.Fichiers.ExportInfoFile(0, Fichier, P.Password_result)
+        P.Close()
+        Using Lecteur As New IO.BinaryReader(IO.File.OpenRead(Fichier))
+            Assert.Equal("GZiV2.1", Lecteur.ReadString())
+            Assert.Equal("Maison", Lecteur.ReadString())
+        End Using
+        Assert.EndsWith("Tilleul", Text.Encoding.UTF8.GetString(IO.File.ReadAllBytes(Fichier)))
+    End Sub
 End Class
