@@ -28,5 +28,20 @@ Public Class Consumption_Tests
         Next
         Assert.True(Total > 0)
         Assert.Equal(WindowsApplication1.Langue.LG_GZ_1GZ_Sel(WindowsApplication1.Langue.LG_Sel), F.L_Consos_NbGZ.Text)
+
+        Dim Csv As String = IO.Path.Combine(Manager_Start_Tests.Dossier_Temporaire(), "Maison.csv")
+        WindowsApplication1.Fichiers.Save_Conso_Csv(Csv)
+        Dim Lignes() As String = IO.File.ReadAllLines(Csv, Text.Encoding.Default)
+        Assert.Equal("MySelviVik", Lignes(0))
+        Assert.Contains(Lignes, Function(L) L.StartsWith(WindowsApplication1.Langue.LG_ExportConso(WindowsApplication1.Langue.LG_Sel) & "#"))
+
+        Prise.Conso_Alerte_En = True
+        Prise.Conso_Alerte_kWh = 0.001
+        WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0) = Prise
+        WindowsApplication1.Variables_Globales.Prefs_AlerteConso_Date_Acq = 0
+        F.Control_Alerte_Conso()
+        Assert.True(WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Conso_Alerte_Present)
+        Cliquer(F.But_Acquit_Alarm)
+        Assert.False(WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Conso_Alerte_Present)
     End Sub
 End Class

@@ -10,7 +10,7 @@ Imports Microsoft.Win32
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub PréparerUneCléEnVueDuneRécupérationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PréparerUneCléEnVueDuneRécupérationToolStripMenuItem.Click
+    Private Sub PréparerUneCléEnVueDuneRécupérationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PréparerUneCléEnVueDuneRécupérationToolStripMenuItem.Click, But_Export_Res_Usb_Collect.Click
         Dim Res As Integer, Grp As Integer, Gz As Integer, No_Gz3 As Boolean, Priz_Data(499) As Byte, TmpStr As String, FilNam As String, Data As Integer
         Dim Path As String
 
@@ -114,7 +114,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub RécupérerLesConsomationÀPartirDuneCléUSBToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RécupérerLesConsomationÀPartirDuneCléUSBToolStripMenuItem.Click
+    Private Sub RécupérerLesConsomationÀPartirDuneCléUSBToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RécupérerLesConsomationÀPartirDuneCléUSBToolStripMenuItem.Click, But_Import_Res_Usb_Collect.Click
         MsgBox(LG_ExplicationImpusb(LG_Sel), MsgBoxStyle.Information, LG_ImpDonnesReseauPrRecupConso(LG_Sel))
         Menu_Actions_Consos.Refresh()
         ' The readings are loaded before the consumption is calculated, and alerts and date checks
