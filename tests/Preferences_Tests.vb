@@ -42,4 +42,26 @@ Public Class Preferences_Tests
         Assert.Equal(22, WindowsApplication1.Variables_Globales.Prefs_AutoDownloadHeure)
         Assert.Equal(215, U(U.Length - 1))
     End Sub
+
+    <Fact>
+    Public Sub The_Window_Settings_Saved_At_Exit_Are_Restored_At_Start()
+        Executer(Sub() The_Window_Settings_Saved_At_Exit_Are_Restored_At_Start_Corps())
+    End Sub
+
+    Private Sub The_Window_Settings_Saved_At_Exit_Are_Restored_At_Start_Corps()
+        Dim F = Connecter_Admin()
+        Dim Dossier As String = WindowsApplication1.Fichiers.Folder_Files
+        WindowsApplication1.Langue.LG_Sel = 3
+        F.Check_Conso_Categories.Checked = True
+        F.Save_Config_Form()
+        WindowsApplication1.Langue.LG_Sel = 0
+        WindowsApplication1.Fichiers.Folder_Files = ""
+        F.Check_Conso_Categories.Checked = False
+        F.Load_Config_Form()
+        Assert.Equal(3, WindowsApplication1.Langue.LG_Sel)
+        Assert.Equal(3, F.CB_Langue.SelectedIndex)
+        Assert.Equal(Dossier, WindowsApplication1.Fichiers.Folder_Files)
+        Assert.True(F.Check_Conso_Categories.Checked)
+        WindowsApplication1.Langue.LG_Sel = 0
+    End Sub
 End Class
