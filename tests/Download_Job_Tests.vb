@@ -4,6 +4,7 @@
 ''' </summary>
 Public Class Download_Job_Tests
     Public Shared Function Demarrer_Prise() As Integer
+        MasterPlug.MasterPlug.Prises.Clear()
         Dim Libre As New Net.Sockets.UdpClient(0)
         Dim Port As Integer = CType(Libre.Client.LocalEndPoint, Net.IPEndPoint).Port
         Libre.Close()

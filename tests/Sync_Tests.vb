@@ -45,4 +45,56 @@ Public Class Sync_Tests
         Assert.Equal("-33 dBm", S.L_RSSI.Text)
         S.Close()
     End Sub
+
+    <Fact>
+    Public Sub The_Master_Is_Forced_Off_Until_A_Date()
+        Executer(Sub() The_Master_Is_Forced_Off_Until_A_Date_Corps())
+    End Sub
+
+    Private Sub The_Master_Is_Forced_Off_Until_A_Date_Corps()
+        Dim Port As Integer = Download_Job_Tests.Demarrer_Prise()
+        Download_Job_Tests.Reseau_Sur_Prise(Port)
+        WindowsApplication1.Variables_Globales.ResGZ_sel = 0
+        WindowsApplication1.Variables_Globales.GroupGZ_sel = 0
+        WindowsApplication1.Variables_Globales.GZ_sel = 0
+        Dim M As New WindowsApplication1.Form_MA_Tempo
+        M.Show()
+        Application.DoEvents()
+        M.RadioButton1.Checked = False
+        M.RadioButton3.Checked = True
+        M.DateTimePicker1.SetDate(Date.Today.AddDays(1))
+        Cliquer(M.But_ok)
+        Assert.Equal(2, WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).GZ_Mode)
+        Assert.Equal(2, MasterPlug.MasterPlug.Prises(&H9E000001UI).Mode)
+        M.Close()
+    End Sub
+
+    <Fact>
+    Public Sub The_Module_Properties_Are_Read_And_The_Firmware_Kept()
+        Executer(Sub() The_Module_Properties_Are_Read_And_The_Firmware_Kept_Corps())
+    End Sub
+
+    Private Sub The_Module_Properties_Are_Read_And_The_Firmware_Kept_Corps()
+        Dim Port As Integer = Download_Job_Tests.Demarrer_Prise()
+        Download_Job_Tests.Reseau_Sur_Prise(Port)
+        WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Hi_Firmware = 0
+        WindowsApplication1.Variables_Globales.ResGZ_sel = 0
+        WindowsApplication1.Variables_Globales.GroupGZ_sel = -1
+        WindowsApplication1.Variables_Globales.LocGZ_Sel = -1
+        WindowsApplication1.Variables_Globales.GZ_sel = -1
+        Dim L As New WindowsApplication1.Form_Log_GZ
+        L.Show()
+        Dim Fin As Date = Date.Now.AddSeconds(10)
+        Do While L.L_Status.Text <> WindowsApplication1.Langue.LG_ProprieteEnd(WindowsApplication1.Langue.LG_Sel) And Date.Now < Fin
+            Application.DoEvents()
+        Loop
+        Assert.Equal(1, L.DataGridView1.Rows.Count)
+        Assert.Equal("DC:AD:9E:00:00:01", L.DataGridView1.Rows(0).Cells(3).Value)
+        Assert.Equal("3.05A", L.DataGridView1.Rows(0).Cells(7).Value)
+        Assert.Equal(3, WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Hi_Firmware)
+        Dim Csv As String = IO.Path.Combine(Manager_Start_Tests.Dossier_Temporaire(), "proprietes.csv")
+        WindowsApplication1.Fichiers.Save_Properties_Csv(Csv, L.DataGridView1)
+        Assert.Contains("DC:AD:9E:00:00:01", IO.File.ReadAllText(Csv))
+        L.Close()
+    End Sub
 End Class
