@@ -115,4 +115,24 @@ Public Class Calendar_Job_Tests
         F.Import_Calendar(Autre)
         Assert.Equal(2, WindowsApplication1.Variables_Globales.Calendar_Groups(0).Count)
     End Sub
+
+    <Fact>
+    Public Sub A_Calendar_Is_Renamed_Then_Deleted_From_The_Tab_Buttons()
+        Executer(Sub() A_Calendar_Is_Renamed_Then_Deleted_From_The_Tab_Buttons_Corps())
+    End Sub
+
+    Private Sub A_Calendar_Is_Renamed_Then_Deleted_From_The_Tab_Buttons_Corps()
+        Dim F = Calendrier_Cree()
+        Dim Groupe As String = WindowsApplication1.Fichiers.Folder_Files & "/MySelviVik/Calendar/Bureaux/"
+        Nommer("Planning")
+        Cliquer(F.But_Actions_Renommer)
+        Assert.True(IO.File.Exists(Groupe & "Planning.cfg"))
+        Assert.False(IO.File.Exists(Groupe & "Semaine type.cfg"))
+        Assert.Equal("Planning", F.TV_Calendriers.Nodes(0).Nodes(0).Text)
+
+        Repondre_Message(DialogResult.Yes)
+        Cliquer(F.But_Actions_Calendar_Del)
+        Assert.False(IO.File.Exists(Groupe & "Planning.cfg"))
+        Assert.Equal(0, WindowsApplication1.Variables_Globales.Calendar_Groups(0).Count)
+    End Sub
 End Class
