@@ -91,25 +91,49 @@ Public Class Login_Tests
     End Sub
 
     <Fact>
-    Public Sub The_Test_Mail_Reaches_The_SMTP_Server()
-        Executer(Sub() The_Test_Mail_Reaches_The_SMTP_Server_Corps())
-    End Sub
-
-    Private Sub The_Test_Mail_Reaches_The_SMTP_Server_Corps()
-        Dim Serveur As New Smtp_Sink
-        WindowsApplication1.Langue.LG_Sel = 1
-        Assert.True(WindowsApplication1.SendMail.Envoyer_Mail("127.0.0.1:" & Serveur.Port, "paul", "pw", "paul@example.org", "paul@example.org", "Test", "Hello Paul", ""))
-        Dim Recu As String = Serveur.Message(10000)
-        Assert.Contains("Subject: Test", Recu)
-        Assert.Contains("Hello Paul", Recu)
-    End Sub
-
-    <Fact>
     Public Sub A_Mail_To_A_Server_That_Does_Not_Answer_Fails()
         Executer(Sub() A_Mail_To_A_Server_That_Does_Not_Answer_Fails_Corps())
     End Sub
 
     Private Sub A_Mail_To_A_Server_That_Does_Not_Answer_Fails_Corps()
         Assert.False(WindowsApplication1.SendMail.Envoyer_Mail("127.0.0.1:1", "", "", "a@example.org", "b@example.org", "x", "y", ""))
+    End Sub
+
+    <Fact>
+    Public Sub The_Test_Mail_And_A_Forgotten_Password_Reach_The_User()
+        Executer(Sub() The_Test_Mail_And_A_Forgotten_Password_Reach_The_User_Corps())
+    End Sub
+
+    Private Sub The_Test_Mail_And_A_Forgotten_Password_Reach_The_User_Corps()
+        Dim Serveur As New Smtp_Sink
+        Dim F = Manager()
+        F.T_Login.Text = "admin"
+        F.T_PassWord.Text = "admin"
+        Entree(F.T_PassWord)
+        Dim U As New WindowsApplication1.Form_Add_User
+        U.Mode = "ADDUSER"
+        U.Show()
+        U.T_Login.Text = "Lea"
+        U.T_User_Password1.Text = "oubli"
+        U.T_User_Password2.Text = "oubli"
+        U.T_Mail_Address.Text = "lea@example.org"
+        U.T_Mail_SMTP.Text = "127.0.0.1:" & Serveur.Port
+        U.T_Mail_User.Text = "lea"
+        U.T_Mail_Password.Text = "pw"
+        U.Combo_privilege.SelectedIndex = 0
+        Dim Serveur_Test As New Smtp_Sink
+        U.T_Mail_SMTP.Text = "127.0.0.1:" & Serveur_Test.Port
+        Cliquer(U.But_Test_Mail)
+        Assert.Contains("Lea", Serveur_Test.Message(10000))
+        Assert.Equal(WindowsApplication1.Langue.LG_SendMailOk(WindowsApplication1.Langue.LG_Sel), U.L_SendMail.Text)
+        U.T_Mail_SMTP.Text = "127.0.0.1:" & Serveur.Port
+        Assert.True(U.Memorize_USer())
+        U.Dispose()
+        F.UnlogUser(True)
+        F.T_Login.Text = "Lea"
+        Repondre_Message(DialogResult.OK)
+        Evenement(F.L_But_Loose_PassWord, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
+        Dim Recu As String = Serveur.Message(10000)
+        Assert.Contains("oubli", Recu)
     End Sub
 End Class
