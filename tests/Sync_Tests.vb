@@ -97,4 +97,51 @@ Public Class Sync_Tests
         Assert.Contains("DC:AD:9E:00:00:01", IO.File.ReadAllText(Csv))
         L.Close()
     End Sub
+
+    <Fact>
+    Public Sub Live_Consumption_Shows_The_Connection_To_The_Master()
+        Executer(Sub() Live_Consumption_Shows_The_Connection_To_The_Master_Corps())
+    End Sub
+
+    Private Sub Live_Consumption_Shows_The_Connection_To_The_Master_Corps()
+        Dim Port As Integer = Download_Job_Tests.Demarrer_Prise()
+        Download_Job_Tests.Reseau_Sur_Prise(Port)
+        Dim L As New WindowsApplication1.Form_Conso_Live
+        L.ConsoLive_Res_sel = 0
+        L.ConsoLive_Group_sel = 0
+        L.ConsoLive_GZ_sel = 0
+        L.Show()
+        Dim Attendu As String = WindowsApplication1.Langue.LG_Connexion_Ok(WindowsApplication1.Langue.LG_Sel)
+        Dim Fin As Date = Date.Now.AddSeconds(10)
+        Do While Not L.L_Connexion_Statut.Text.EndsWith(Attendu) And Date.Now < Fin
+            Application.DoEvents()
+        Loop
+        Assert.EndsWith(Attendu, L.L_Connexion_Statut.Text)
+        L.Close()
+    End Sub
+
+    <Fact>
+    Public Sub A_Master_That_Does_Not_Answer_Is_Reported_By_The_Status_Window()
+        Executer(Sub() A_Master_That_Does_Not_Answer_Is_Reported_By_The_Status_Window_Corps())
+    End Sub
+
+    Private Sub A_Master_That_Does_Not_Answer_Is_Reported_By_The_Status_Window_Corps()
+        Dim Libre As New Net.Sockets.UdpClient(0)
+        Dim Port As Integer = CType(Libre.Client.LocalEndPoint, Net.IPEndPoint).Port
+        Libre.Close()
+        Download_Job_Tests.Reseau_Sur_Prise(Port)
+        Dim S As New WindowsApplication1.Form_Statut
+        S.StatutLive_Res_sel = 0
+        S.StatutLive_Group_sel = 0
+        S.StatutLive_GZ_sel = 0
+        S.Show()
+        Dim Attendu As String = WindowsApplication1.Langue.LG_Connexion_LAN_Err(WindowsApplication1.Langue.LG_Sel)
+        Dim Fin As Date = Date.Now.AddSeconds(30)
+        Do While S.L_USB_Status.Text <> Attendu And Date.Now < Fin
+            Application.DoEvents()
+        Loop
+        Assert.Equal(Attendu, S.L_USB_Status.Text)
+        Assert.Equal("-", S.L_GZ_Version.Text)
+        S.Close()
+    End Sub
 End Class
