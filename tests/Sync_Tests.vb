@@ -144,4 +144,22 @@ Public Class Sync_Tests
         Assert.Equal("-", S.L_GZ_Version.Text)
         S.Close()
     End Sub
+
+    <Fact>
+    Public Sub The_Group_Clock_Is_Set_From_The_PC()
+        Executer(Sub() The_Group_Clock_Is_Set_From_The_PC_Corps())
+    End Sub
+
+    Private Sub The_Group_Clock_Is_Set_From_The_PC_Corps()
+        Dim Port As Integer = Download_Job_Tests.Demarrer_Prise()
+        Download_Job_Tests.Reseau_Sur_Prise(Port)
+        WindowsApplication1.Variables_Globales.ResGZ_sel = 0
+        WindowsApplication1.Variables_Globales.GroupGZ_sel = 0
+        Dim D As New WindowsApplication1.Form_Set_Date
+        D.Show()
+        Cliquer(D.But_Ok)
+        Assert.Equal(WindowsApplication1.Langue.LG_Date_Master_OK(WindowsApplication1.Langue.LG_Sel), D.L_Status.Text)
+        Assert.True(MasterPlug.MasterPlug.Prises(&H9E000001UI).Configurations >= 1)
+        D.Close()
+    End Sub
 End Class
