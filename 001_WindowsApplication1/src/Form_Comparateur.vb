@@ -2,8 +2,9 @@ Imports System.Net
 
 ''' <summary>
 ''' Report of the consumption comparator. Form1 hands in the texts, already formatted; they fill
-''' the %Name% places of the template Config\Comp\Comparateur.html of the data folder, and the
-''' page is shown. Up to ten windows are open at once (Compare_Win_Count).
+''' the %Name% places of the template Config\Comp\Comparateur.html (the copy in Documents, else the
+''' one beside the program), and the page is shown. Up to ten windows are open at once
+''' (Compare_Win_Count).
 ''' </summary>
 Public Class Form_Comparateur
     Public Html_index As Integer
@@ -14,11 +15,15 @@ Public Class Form_Comparateur
 
     Private Sub Form_Comparateur_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim Html As String = ""
-        Dim Dossier As String = Folder_Files & "\MySelviVik\Config\Comp\"
+        Dim Dossier As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\MySelviVik\Config\Comp\"
 
         Me.Text = LG_Comparateur(LG_Sel)
         But_Quit.Text = LG_Cancel(LG_Sel)
-        If Not Load_String(Dossier & "Comparateur.html", Html) Then Exit Sub
+        ' The copy made in Documents at start, else the one shipped beside the program.
+        If Not Load_String(Dossier & "Comparateur.html", Html) Then
+            If Not Load_String(My.Application.Info.DirectoryPath & "\Config\Comp\Comparateur.html", Html) Then Exit Sub
+            Dossier = IO.Path.GetTempPath()
+        End If
         Dim Textes As New Dictionary(Of String, String) From {
             {"LG_Comparateur", LG_Comparateur(LG_Sel)}, {"LG_Comp_Reseau", LG_Comp_Reseau(LG_Sel)}, {"LG_Comp_Groupe", LG_Comp_Groupe(LG_Sel)},
             {"LG_Comp_Localisation", LG_Comp_Localisation(LG_Sel)}, {"LG_Comp_Module", LG_Comp_Module(LG_Sel)}, {"LG_Comp_Categories", LG_Comp_Categories(LG_Sel)},
