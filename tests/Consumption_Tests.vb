@@ -44,4 +44,31 @@ Public Class Consumption_Tests
         Cliquer(F.But_Acquit_Alarm)
         Assert.False(WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Conso_Alerte_Present)
     End Sub
+
+    <Theory>
+    <InlineData(1, 2)>
+    <InlineData(10, 3)>
+    Public Sub The_Older_Single_Phase_And_The_Three_Phase_Readings_Are_Collected(ByVal Genre As Integer, ByVal Firmware As Integer)
+        Executer(Sub() The_Older_Single_Phase_And_The_Three_Phase_Readings_Are_Collected_Corps(Genre, Firmware))
+    End Sub
+
+    Private Sub The_Older_Single_Phase_And_The_Three_Phase_Readings_Are_Collected_Corps(ByVal Genre As Integer, ByVal Firmware As Integer)
+        Dim Port As Integer = Download_Job_Tests.Demarrer_Prise()
+        Dim F = Download_Job_Tests.Reseau_Sur_Prise(Port)
+        WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Type = Genre
+        WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Hi_Firmware = Firmware
+        F.Create_TV_Reseau()
+        WindowsApplication1.Variables_Globales.Req_Rebuild_TV_conso = True
+        F.TabControl1.SelectedIndex = WindowsApplication1.Variables_Globales.Onglets.Conso
+        Application.DoEvents()
+        Evenement(F.TV_GZ_Conso, "OnAfterSelect", New TreeViewEventArgs(F.TV_GZ_Conso.Nodes(0).Nodes(0).Nodes(0)))
+        Cliquer(F.But_Collecte_Conso)
+        Dim Prise = WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0)
+        Assert.True(Prise.Conso_Count >= 1)
+        Dim Total As Double = 0
+        For h As Integer = 87839 - 23 To 87839
+            Total += WindowsApplication1.Variables_Globales.Consos_Watt(h).NRJ1_00
+        Next
+        Assert.True(Total > 0)
+    End Sub
 End Class
