@@ -71,4 +71,37 @@ Public Class Consumption_Tests
         Next
         Assert.True(Total > 0)
     End Sub
+
+    <Fact>
+    Public Sub The_Consumption_CSV_Is_Mailed_To_The_Address_Given()
+        Executer(Sub() The_Consumption_CSV_Is_Mailed_To_The_Address_Given_Corps())
+    End Sub
+
+    Private Sub The_Consumption_CSV_Is_Mailed_To_The_Address_Given_Corps()
+        Dim Serveur As New Smtp_Sink
+        Download_Job_Tests.Reseau_Sur_Prise(1)
+        Dim U As New WindowsApplication1.Form_Add_User
+        U.Mode = "ADDUSER"
+        U.Show()
+        U.T_Login.Text = "Max"
+        U.T_User_Password1.Text = "pw"
+        U.T_User_Password2.Text = "pw"
+        U.T_Mail_Address.Text = "max@example.org"
+        U.T_Mail_SMTP.Text = "127.0.0.1:" & Serveur.Port
+        U.T_Mail_User.Text = "max"
+        U.T_Mail_Password.Text = "pw"
+        U.Combo_privilege.SelectedIndex = 0
+        Assert.True(U.Memorize_USer())
+        U.Dispose()
+        WindowsApplication1.Variables_Globales.User_Selected = WindowsApplication1.Variables_Globales.Nb_Users - 1
+        WindowsApplication1.Variables_Globales.ResGZConso_sel = 0
+        Dim M As New WindowsApplication1.Form_SendMailFile
+        M.Show()
+        M.T_Mail.Text = "bureau@example.org"
+        Repondre_Message(DialogResult.OK)
+        Cliquer(M.But_Send)
+        Dim Recu As String = Serveur.Message(10000)
+        Assert.Contains("bureau@example.org", Recu)
+        Assert.Contains("Maison.csv", Recu)
+    End Sub
 End Class
