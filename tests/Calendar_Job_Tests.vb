@@ -135,4 +135,22 @@ Public Class Calendar_Job_Tests
         Assert.False(IO.File.Exists(Groupe & "Planning.cfg"))
         Assert.Equal(0, WindowsApplication1.Variables_Globales.Calendar_Groups(0).Count)
     End Sub
+
+    <Fact>
+    Public Sub Dragging_On_The_Week_Switches_The_Quarters_On()
+        Executer(Sub() Dragging_On_The_Week_Switches_The_Quarters_On_Corps())
+    End Sub
+
+    Private Sub Dragging_On_The_Week_Switches_The_Quarters_On_Corps()
+        Dim F = Calendrier_Cree()
+        Dim X As Integer = 48 + 73 * 2 + 10
+        Evenement(F.Pic_Calendar, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, X, 6 * 40 + 2, 0))
+        Evenement(F.Pic_Calendar, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, X, 6 * 44 + 2, 0))
+        Evenement(F.Pic_Calendar, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, X, 6 * 44 + 2, 0))
+        For q As Integer = 40 To 44
+            Assert.Equal(1, WindowsApplication1.Variables_Globales.Calendar(0, 2, q) And 1)
+        Next
+        Assert.Equal(0, WindowsApplication1.Variables_Globales.Calendar(0, 2, 45) And 1)
+        Assert.True(WindowsApplication1.Variables_Globales.Calendar_Modified)
+    End Sub
 End Class
