@@ -88,4 +88,34 @@ Public Class Download_Job_Tests
         Assert.Equal(1800, MGZ_DownloadConso.Variables_Globales.Retry_Download_Timer)
         Outil.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub A_Daily_Download_Runs_At_Start_And_Leaves_The_File_For_The_Manager()
+        Executer(Sub() A_Daily_Download_Runs_At_Start_And_Leaves_The_File_For_The_Manager_Corps())
+    End Sub
+
+    Private Sub A_Daily_Download_Runs_At_Start_And_Leaves_The_File_For_The_Manager_Corps()
+        Dim Port As Integer = Demarrer_Prise()
+        Reseau_Sur_Prise(Port)
+        WindowsApplication1.Variables_Globales.Prefs_AutoDownload = WindowsApplication1.Variables_Globales.AUTODOWNLOAD_START_PC
+        Assert.True(WindowsApplication1.Fichiers.Save_Config_Prefs())
+        Dim Cle = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\MySelviVik\FormV2")
+        Cle.SetValue("GZDC_CFG_Date_Download", 0L)
+        Cle.SetValue("GZDC_CFG_Start_Download", -1)
+        Cle.SetValue("GZDC_CFG_Folder", WindowsApplication1.Fichiers.Folder_Files)
+        MGZ_DownloadConso.Variables_Globales.Date_Download = Nothing
+        MGZ_DownloadConso.Variables_Globales.Start_Download = False
+        Dim Outil As New MGZ_DownloadConso.Form1
+        Outil.Show()
+        Dim Fichier As String = WindowsApplication1.Fichiers.Folder_Files & "/MySelviVik/DlConsos/Maison.cfg"
+        Dim Fin As Date = Date.Now.AddSeconds(30)
+        Do While Not IO.File.Exists(Fichier) And Date.Now < Fin
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Outil.Close()
+        Assert.True(IO.File.Exists(Fichier))
+        Assert.NotEqual(0L, MGZ_DownloadConso.Variables_Globales.Date_Download.Ticks)
+        Assert.Equal(-1, MGZ_DownloadConso.Variables_Globales.Retry_Download_Timer)
+    End Sub
 End Class
