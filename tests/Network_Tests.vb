@@ -90,4 +90,33 @@ Public Class Network_Tests
         End Using
         Assert.EndsWith("Tilleul", Text.Encoding.UTF8.GetString(IO.File.ReadAllBytes(Fichier)))
     End Sub
+
+    <Fact>
+    Public Sub A_Location_Given_To_A_Plug_Is_Kept_After_Save_And_Load()
+        Executer(Sub() A_Location_Given_To_A_Plug_Is_Kept_After_Save_And_Load_Corps())
+    End Sub
+
+    Private Sub A_Location_Given_To_A_Plug_Is_Kept_After_Save_And_Load_Corps()
+        Dim F = Reseau_Avec_Deux_Prises()
+        F.Create_TV_Reseau()
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0).Nodes(0).Nodes(1)
+        Repondre("Form_Location", Sub(D)
+                                      Dim L = CType(D, WindowsApplication1.Form_Location)
+                                      Cliquer(L.But_New)
+                                      L.TextBox1.Text = "Salon"
+                                      D.DialogResult = DialogResult.OK
+                                  End Sub)
+        Cliquer(F.But_location_List)
+        F.CB_Location.SelectedIndex = 1
+        Assert.Equal(1, WindowsApplication1.Variables_Globales.GZ_sel)
+        Assert.Equal(1, WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(1).Location_Index)
+        Assert.Equal(0, WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Location_Index)
+        Assert.True(WindowsApplication1.Fichiers.Save_Config_Reseaux())
+        WindowsApplication1.Variables_Globales.RGZ_Count = 0
+        WindowsApplication1.Fichiers.Load_Config_Reseaux()
+        Dim Groupe = WindowsApplication1.Variables_Globales.RGZ(0).Groups(0)
+        Assert.Equal(1, Groupe.Nb_Location)
+        Assert.Equal("Salon", Groupe.Location(0).Name)
+        Assert.Equal(1, Groupe.Priz(1).Location_Index)
+    End Sub
 End Class

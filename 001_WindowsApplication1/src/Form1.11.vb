@@ -259,6 +259,9 @@ Partial Public Class Form1
         ' Held False while the nodes are cleared and re-expanded, so deployment changes made here
         ' are not treated as user actions.
         TV_Reseau_Deployement_Event_EN = False
+        ' Clearing the group's nodes moves the tree's selection; the selection indices must not follow it.
+        Dim Evenements As Boolean = Reseau_Event_EN
+        Reseau_Event_EN = False
 
         TV_Reseau.Nodes(ResGZ_sel).Nodes(GroupGZ_sel).Nodes.Clear()
         ' k is the index of the last direct child of the group node. Location children are added
@@ -314,6 +317,7 @@ Partial Public Class Form1
         TV_Reseau_Set_Pictos()
 
         TV_Reseau_Deployement_Event_EN = True
+        Reseau_Event_EN = Evenements
 
     End Sub
 
