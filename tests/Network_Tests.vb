@@ -119,4 +119,32 @@ Public Class Network_Tests
         Assert.Equal("Salon", Groupe.Location(0).Name)
         Assert.Equal(1, Groupe.Priz(1).Location_Index)
     End Sub
+
+    <Fact>
+    Public Sub A_Category_Given_To_A_Plug_Is_Kept_After_Save_And_Load()
+        Executer(Sub() A_Category_Given_To_A_Plug_Is_Kept_After_Save_And_Load_Corps())
+    End Sub
+
+    Private Sub A_Category_Given_To_A_Plug_Is_Kept_After_Save_And_Load_Corps()
+        Dim F = Reseau_Avec_Deux_Prises()
+        WindowsApplication1.Variables_Globales.Categories_count = 0
+        F.Create_TV_Reseau()
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0).Nodes(0).Nodes(2)
+        Cliquer(F.But_Add_Cat1)
+        Repondre("Form_New_Categorie", Sub(D)
+                                           CType(D, WindowsApplication1.Form_New_Categorie).T_Category.Text = "Chauffage"
+                                           D.DialogResult = DialogResult.OK
+                                       End Sub)
+        Cliquer(F.NouvelleCatégorieToolStripMenuItem)
+        Assert.Equal(1, WindowsApplication1.Variables_Globales.Categories_count)
+        Assert.Equal("Chauffage", WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(2).Category1)
+        Assert.True(WindowsApplication1.Fichiers.Save_Config_Reseaux())
+        Assert.True(WindowsApplication1.Fichiers.Save_Catégories())
+        WindowsApplication1.Variables_Globales.RGZ_Count = 0
+        WindowsApplication1.Variables_Globales.Categories_count = 0
+        WindowsApplication1.Fichiers.Load_Config_Reseaux()
+        WindowsApplication1.Fichiers.Load_Catégories()
+        Assert.Equal("Chauffage", WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(2).Category1)
+        Assert.Equal("Chauffage", WindowsApplication1.Variables_Globales.Categories(0).Cat1_Name)
+    End Sub
 End Class
