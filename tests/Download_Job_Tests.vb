@@ -3,12 +3,12 @@
 ''' DlConsos and merged by the manager at its next start.
 ''' </summary>
 Public Class Download_Job_Tests
-    Public Shared Function Demarrer_Prise() As Integer
+    Public Shared Function Demarrer_Prise(Optional ByVal Adresse As String = "127.0.0.1") As Integer
         MasterPlug.MasterPlug.Prises.Clear()
         Dim Libre As New Net.Sockets.UdpClient(0)
         Dim Port As Integer = CType(Libre.Client.LocalEndPoint, Net.IPEndPoint).Port
         Libre.Close()
-        Dim Fil As New Threading.Thread(Sub() MasterPlug.MasterPlug.Main(New String() {Port.ToString}))
+        Dim Fil As New Threading.Thread(Sub() MasterPlug.MasterPlug.Main(New String() {Port.ToString, Adresse}))
         Fil.IsBackground = True
         Fil.Start()
         Threading.Thread.Sleep(300)
@@ -117,5 +117,22 @@ Public Class Download_Job_Tests
         Assert.True(IO.File.Exists(Fichier))
         Assert.NotEqual(0L, MGZ_DownloadConso.Variables_Globales.Date_Download.Ticks)
         Assert.Equal(-1, MGZ_DownloadConso.Variables_Globales.Retry_Download_Timer)
+    End Sub
+
+    <Fact>
+    Public Sub A_Master_Silent_On_Its_Local_Address_Is_Reached_On_Its_Remote_One()
+        Executer(Sub() A_Master_Silent_On_Its_Local_Address_Is_Reached_On_Its_Remote_One_Corps())
+    End Sub
+
+    Private Sub A_Master_Silent_On_Its_Local_Address_Is_Reached_On_Its_Remote_One_Corps()
+        Dim Port As Integer = Demarrer_Prise("127.0.0.2")
+        Reseau_Sur_Prise(Port)
+        WindowsApplication1.Variables_Globales.RGZ(0).IP_Distante = "127.0.0.2"
+        Assert.True(WindowsApplication1.Fichiers.Save_Config_Reseaux())
+        Dim Outil As MGZ_DownloadConso.Form1 = Outil_Demarre()
+        Outil.Download(True)
+        Assert.Equal(-1, MGZ_DownloadConso.Variables_Globales.Retry_Download_Timer)
+        Assert.Equal(1, MGZ_DownloadConso.Variables_Globales.RGZ(0).Flags And 1)
+        Outil.Dispose()
     End Sub
 End Class
