@@ -5,6 +5,7 @@
 Public Class Download_Job_Tests
     Public Shared Function Demarrer_Prise(Optional ByVal Adresse As String = "127.0.0.1") As Integer
         MasterPlug.MasterPlug.Prises.Clear()
+        MasterPlug.MasterPlug.Trames.Clear()
         Dim Libre As New Net.Sockets.UdpClient(0)
         Dim Port As Integer = CType(Libre.Client.LocalEndPoint, Net.IPEndPoint).Port
         Libre.Close()

@@ -153,6 +153,8 @@ Public Class Form_Send2GZ
         ' marker may run into. Smartphone: one 194-byte page per plug, plus the group and end pages.
         ReDim Cal_Flash(8 * 159, 255)
         ReDim Smartphone_Flash_Buf(MAX_GZ + 1, 193)
+        ' Serial replies are read whole from the port, up to its read buffer.
+        ReDim BufferRead(SerialPort1.ReadBufferSize - 1)
 
         'Récup date de début de synchro
         Date_Synch = Date.Now

@@ -2,8 +2,11 @@
 ' It is not the device's firmware. It listens for UDP frames on one address and port, answers the
 ' frames the manager and the download tool send, keeps a little state per plug (clock, mode and
 ' end time, configuration, calendar and smartphone pages written) and makes consumption from its
-' own clock, so readings change over time.
-' Start: mono MasterPlug.exe PORT [IP=127.0.0.1] [FIRMWARE=3.05] [STATE_FILE]
+' own clock, so readings change over time. A plug given a route answers only through its relays;
+' a pairing request finds a new plug (or, for order 0, an accessory) at its third poll.
+' Start: mono MasterPlug.exe PORT [IP=127.0.0.1] [FIRMWARE=3.05] [STATE_FILE] [ROUTES]
+' ROUTES: plug>relay1[>relay2] IDs in hex (low 32 bits of the MACs), comma separated,
+' e.g. 9E000002>9E000001
 Imports System.Net
 Imports System.Net.Sockets
 
@@ -14,6 +17,9 @@ Public Module MasterPlug
     Private Fw_Lo As Byte = 5
     Private ReadOnly Debut As Date = Date.Now.AddHours(-47)
     Private Fichier_Etat As String = ""
+    Private Appairage As Integer
+    Private Mac_Appairee As ULong
+    Private Nouveaux As Integer
 
     ''' <summary>
     ''' What the plug keeps for each ID it has been sent.
@@ -25,9 +31,14 @@ Public Module MasterPlug
         Public Pages_Calendrier As Integer
         Public Pages_Smartphone As Integer
         Public Configurations As Integer
+        Public Relais As New List(Of UInteger)
     End Class
 
     Public ReadOnly Prises As New Dictionary(Of UInteger, Prise)
+    ''' <summary>
+    ''' The last request received for each function code, as it came.
+    ''' </summary>
+    Public ReadOnly Trames As New Dictionary(Of Byte, Byte())
 
     Public Function Main(ByVal Args() As String) As Integer
         Dim Port As Integer = CInt(Args(0))
@@ -37,6 +48,14 @@ Public Module MasterPlug
             Fw_Lo = CByte(Args(2).Split("."c)(1))
         End If
         If Args.Length > 3 Then Fichier_Etat = Args(3)
+        If Args.Length > 4 Then
+            For Each Route As String In Args(4).Split(","c)
+                Dim Ids() As String = Route.Split(">"c)
+                For k As Integer = 1 To Ids.Length - 1
+                    Etat(Convert.ToUInt32(Ids(0), 16)).Relais.Add(Convert.ToUInt32(Ids(k), 16))
+                Next
+            Next
+        End If
         Using Udp As New UdpClient(New IPEndPoint(Adresse, Port))
             Console.WriteLine("Master plug stand-in on " & Adresse.ToString & ":" & Port)
             Do
@@ -125,9 +144,13 @@ Public Module MasterPlug
     Public Function Repondre(ByVal Req() As Byte) As Byte()
         Dim N As Integer = Req.Length
         If N < 8 OrElse Req(0) <> &H10 OrElse Req(N - 2) <> &H10 OrElse Req(N - 1) <> &HFF Then Return Nothing
+        Trames(Req(1)) = Req
         If ((Somme(Req, 2, N - 5) + Req(N - 4) + (CInt(Req(N - 3)) << 8)) And &HFFFF) <> &HFFFF Then Return Reponse_P(Req, 1)
         Dim Id As UInteger = BitConverter.ToUInt32(Req, 2)
         Dim P As Prise = Etat(Id)
+        ' A plug behind relays hears only the frames routed through them (relay IDs at 6 and 10).
+        If Req(1) <> &HE AndAlso P.Relais.Count > 0 AndAlso (BitConverter.ToUInt32(Req, 6) <> P.Relais(0) OrElse
+            BitConverter.ToUInt32(Req, 10) <> If(P.Relais.Count > 1, P.Relais(1), 0UI)) Then Return Reponse_P(Req, 1)
         Select Case Req(1)
             Case &H3
                 ' Clock in BCD at 17-23: the plug takes the PC's time.
@@ -160,6 +183,41 @@ Public Module MasterPlug
                 R(35) = Fw_Lo
                 R(41) = Asc("A")
                 Return Fermer(R, 46)
+            Case &HE
+                ' Relay search: byte 7 is the number of relays to try; the plug is found when it
+                ' matches its route, and the reply names the relays and the signal of each hop.
+                If P.Relais.Count = 0 OrElse Req(7) <> P.Relais.Count Then Return Reponse_P(Req, 1)
+                Dim R() As Byte = Entete(Req, &H59, 23)
+                Array.Clear(R, 6, 10)
+                For k As Integer = 0 To P.Relais.Count - 1
+                    BitConverter.GetBytes(P.Relais(k)).CopyTo(R, 6 + 4 * k)
+                Next
+                R(16) = 52
+                R(17) = 50
+                R(18) = 48
+                Return Fermer(R, 23)
+            Case &HD
+                ' Pairing: a request with the reset flag opens a session; the new module's button
+                ' counts as pressed at the third request. Order 0 asks for an accessory (4th MAC
+                ' byte 9x), any other order for a plug (Ax).
+                If Req(17) = 1 OrElse Mac_Appairee = 0 Then
+                    Appairage = 0
+                    Nouveaux += 1
+                    Mac_Appairee = If(Req(16) = 0, &HDCAD9E900000UL, &HDCAD9EA00000UL) + CULng(Nouveaux)
+                End If
+                Appairage += 1
+                Dim R() As Byte = Entete(Req, &H57, 30)
+                R(16) = 0
+                If Appairage >= 3 Then
+                    R(16) = 1
+                    For k As Integer = 0 To 5
+                        R(17 + k) = CByte((Mac_Appairee >> (8 * k)) And &HFF)
+                    Next
+                    R(23) = Fw_Hi
+                    R(24) = Fw_Lo
+                    R(25) = Asc("A")
+                End If
+                Return Fermer(R, 30)
             Case &H7
                 Dim R() As Byte = Entete(Req, &H52, 31)
                 R(16) = &H7
