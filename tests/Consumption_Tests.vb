@@ -104,4 +104,45 @@ Public Class Consumption_Tests
         Assert.Contains("bureau@example.org", Recu)
         Assert.Contains("Maison.csv", Recu)
     End Sub
+
+    <Fact>
+    Public Sub Readings_A_Master_Wrote_On_The_Key_Are_Read_Summed_And_Exported_By_The_Hour()
+        Executer(Sub() Readings_A_Master_Wrote_On_The_Key_Are_Read_Summed_And_Exported_By_The_Hour_Corps())
+    End Sub
+
+    Private Sub Readings_A_Master_Wrote_On_The_Key_Are_Read_Summed_And_Exported_By_The_Hour_Corps()
+        Download_Job_Tests.Reseau_Sur_Prise(1)
+        Dim Cle As String = IO.Path.Combine(Manager_Start_Tests.Dossier_Temporaire(), "MGZ") & IO.Path.DirectorySeparatorChar
+        IO.Directory.CreateDirectory(Cle)
+        Dim Maintenant As Integer = WindowsApplication1.Utils.Convert_DateToGZDate(Date.Now)
+        Dim Fichier As New List(Of Byte) From {1, 0, 0, &H9E, CByte(Maintenant And &HFF), CByte((Maintenant >> 8) And &HFF), CByte(Maintenant >> 16), 2, 0}
+        For Each Quart As Integer In {3570, 7139}
+            Fichier.AddRange({&HF, 1, CByte(23000 And &HFF), CByte(23000 >> 8)})
+            For q As Integer = 0 To 3
+                Fichier.AddRange({CByte(Quart And &HFF), CByte(Quart >> 8)})
+            Next
+        Next
+        IO.File.WriteAllBytes(Cle & "9E000001.gz4", Fichier.ToArray())
+
+        WindowsApplication1.My.MyProject.Forms.Form_Download_Conso.Load_Conso_Gz4(Cle)
+        Dim Prise = WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0)
+        Assert.Equal(2, Prise.Conso_Count)
+        Assert.Equal(Maintenant, Prise.Conso_Last_GZDate)
+        Assert.Equal(229992, Prise.Conso(1).Energy1.ValueP1_45)
+
+        WindowsApplication1.Variables_Globales.ResGZConso_sel = 0
+        WindowsApplication1.Variables_Globales.GroupGZConso_sel = 0
+        WindowsApplication1.Variables_Globales.GZConso_sel = 0
+        WindowsApplication1.My.MyProject.Forms.Form1.Calcul_Conso_GZ()
+        Dim Heure As Integer = 87839 - (23 - Date.Now.Hour)
+        Assert.Equal(229.992, WindowsApplication1.Variables_Globales.Consos_Watt(Heure).NRJ1_30, 3)
+        Assert.Equal(115.012, WindowsApplication1.Variables_Globales.Consos_Watt(Heure - 1).NRJ1_00, 3)
+        Assert.Equal(0, WindowsApplication1.Variables_Globales.Consos_Watt(Heure - 2).NRJ1_00)
+
+        Dim Csv As String = IO.Path.Combine(Manager_Start_Tests.Dossier_Temporaire(), "heures.csv")
+        WindowsApplication1.Fichiers.Save_Conso_Csv_Heures(Csv)
+        Dim Lignes() As String = IO.File.ReadAllLines(Csv, Text.Encoding.Default)
+        Assert.Contains(Lignes, Function(L) L.EndsWith(String.Format(";{0:0.000}", 919.968)))
+        Assert.Contains(Lignes, Function(L) L.EndsWith(String.Format(";{0:0.000}", 460.048)))
+    End Sub
 End Class

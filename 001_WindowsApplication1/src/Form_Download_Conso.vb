@@ -559,8 +559,64 @@ Public Class Form_Download_Conso
         Comm_Result = Comm_Lan.Result
         Comm_Lan.TX_Size = 0
     End Sub
+    ''' <summary>
+    ''' Collects from the USB key the consumption that the masters wrote back on it (see Load_Conso_Gz4).
+    ''' </summary>
     Public Sub Load_Conso_USB_Key()
+        Dim Path As String = CleUSB_presente("MGZ")
+        Do While Path = ""
+            If MsgBox(LG_Sync_Insert_USBKey(LG_Sel), MsgBoxStyle.OkCancel + MsgBoxStyle.Information) = MsgBoxResult.Cancel Then Exit Sub
+            Path = CleUSB_presente("MGZ")
+        Loop
+        Load_Conso_Gz4(Path)
+    End Sub
 
+    ''' <summary>
+    ''' Reads the .gz4 files of the key folder Path. A master given a .gz3 (prepared by Form1) writes
+    ''' back a .gz4 of the same name: for each of its plugs, the plug's ID (4 bytes, least significant
+    ''' first, as in the .gz3), the device date of its current hour (3 bytes), the hour count (UInt16),
+    ''' then that many hour records of the 0x60 download, oldest first, the last being the current
+    ''' hour: flags, r, volts x 100 (UInt16), then the four quarters (UInt16 each).
+    ''' </summary>
+    Public Sub Load_Conso_Gz4(ByVal Path As String)
+        DATEVALID = 0
+        For R As Integer = 0 To RGZ_Count - 1
+            For G As Integer = 0 To RGZ(R).Groups_Count - 1
+                If RGZ(R).Groups(G).Priz_Count = 0 Then Continue For
+                Dim Fichier As String = Path & String.Format("{0,12:X}", RGZ(R).Groups(G).Priz(0).MAC).Replace(" ", "0").Substring(4, 8) & ".gz4"
+                If Not IO.File.Exists(Fichier) Then Continue For
+                Dim B() As Byte = IO.File.ReadAllBytes(Fichier)
+                Dim k As Integer = 0
+                Do While k + 9 <= B.Length
+                    Dim Id As UInteger = BitConverter.ToUInt32(B, k)
+                    Conso_Date = B(k + 4) Or (CInt(B(k + 5)) << 8) Or (CInt(B(k + 6)) << 16)
+                    Conso_Count = Math.Min(960, B(k + 7) Or (CInt(B(k + 8)) << 8))
+                    Conso_Offset = Conso_Count - 1
+                    k += 9
+                    For h As Integer = 0 To Conso_Count - 1
+                        Dim a As Integer = k + 12 * h
+                        If a + 12 > B.Length Then Exit Sub
+                        Dim Tension As Double = (B(a + 2) Or (CInt(B(a + 3)) << 8)) * 0.01
+                        If Tension = 0 Or Tension > 1000 Then Tension = U_res(RGZ_Params_Tension_Ind)
+                        Dim Quart = Function(q As Integer) (B(a + 4 + 2 * q) Or (CInt(B(a + 5 + 2 * q)) << 8)) * CDbl(B(a + 1)) / 7139.25 * 1000 * Tension
+                        Conso(h).Flags_Hour = B(a)
+                        Conso(h).Energy1.Type = RGZ(R).EnrgeyType1
+                        Conso(h).Energy2.Type = RGZ(R).EnrgeyType2
+                        Conso(h).Energy1.ValueP1_00 = Quart(0)
+                        Conso(h).Energy1.ValueP1_15 = Quart(1)
+                        Conso(h).Energy1.ValueP1_30 = Quart(2)
+                        Conso(h).Energy1.ValueP1_45 = Quart(3)
+                    Next
+                    k += 12 * Conso_Count
+                    For Z As Integer = 0 To RGZ(R).Groups(G).Priz_Count - 1
+                        If (RGZ(R).Groups(G).Priz(Z).MAC And &HFFFFFFFFUL) = Id Then
+                            Update_GZ_Conso(R, G, Z)
+                            RGZ(R).Groups(G).Priz(Z).Conso_Status = 2
+                        End If
+                    Next
+                Loop
+            Next
+        Next
     End Sub
 
     Private Sub Form_Download_Conso_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
