@@ -71,4 +71,39 @@ Public Class Download_Tool_Tests
         P.But_Ok.PerformClick()
         Assert.Equal(MGZ_DownloadConso.Langue.LG_ErrConfigFile(0), P.L_Err.Text)
     End Sub
+
+    ''' <summary>
+    ''' The hourly schedule check, past minute 5 of the hour, against the period the manager saved:
+    ''' the hour is offset from now, and the last download made that many days ago.
+    ''' </summary>
+    <Theory>
+    <InlineData(0, 0, 9, False)>
+    <InlineData(2, 5, 1, True)>
+    <InlineData(3, 0, 1, True)>
+    <InlineData(3, 1, 1, False)>
+    <InlineData(4, 0, 1, True)>
+    <InlineData(5, 0, 1, True)>
+    <InlineData(6, 0, 3, True)>
+    <InlineData(6, 0, 2, False)>
+    Public Sub The_Download_Is_Started_When_The_Period_Is_Due(ByVal Periode As Integer, ByVal Decalage_Heures As Integer, ByVal Jours_Depuis As Integer, ByVal Attendu As Boolean)
+        Executer(Sub() The_Download_Is_Started_When_The_Period_Is_Due_Corps(Periode, Decalage_Heures, Jours_Depuis, Attendu))
+    End Sub
+
+    Private Sub The_Download_Is_Started_When_The_Period_Is_Due_Corps(ByVal Periode As Integer, ByVal Decalage_Heures As Integer, ByVal Jours_Depuis As Integer, ByVal Attendu As Boolean)
+        Dim Debut As Date = Date.Now
+        WindowsApplication1.Fichiers.Folder_Files = Manager_Start_Tests.Dossier_Temporaire()
+        WindowsApplication1.Variables_Globales.Prefs_AutoDownload = Periode
+        WindowsApplication1.Variables_Globales.Prefs_AutoDownloadHeure = (Debut.Hour + Decalage_Heures) Mod 24
+        WindowsApplication1.Variables_Globales.Prefs_AutoDownloadJour = If(Periode = 4, Debut.DayOfWeek, If(Periode = 5, Debut.Day, 3))
+        Assert.True(WindowsApplication1.Fichiers.Save_Config_Prefs())
+        Dim Outil As MGZ_DownloadConso.Form1 = Download_Job_Tests.Outil_Demarre()
+        MGZ_DownloadConso.Variables_Globales.Start_Download = False
+        MGZ_DownloadConso.Variables_Globales.Retry_Download_Timer = -1
+        MGZ_DownloadConso.Variables_Globales.Date_Download = Debut.AddDays(-Jours_Depuis)
+        Dim Minute As Integer = Date.Now.Minute
+        Outil.GetType().GetMethod("Timer1_Tick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Outil, New Object() {Outil.Timer1, EventArgs.Empty})
+        Assert.Equal(Attendu And Minute > 5, MGZ_DownloadConso.Variables_Globales.Date_Download >= Debut)
+        Outil.Timer1.Stop()
+        Outil.Dispose()
+    End Sub
 End Class
