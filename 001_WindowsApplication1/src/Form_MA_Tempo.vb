@@ -94,7 +94,8 @@ Public Class Form_MA_Tempo
             Min = 0
         End If
 
-        DateTimePicker1.MinDate = New Date(Date_init.Year, Date_init.Month, Date_init.Day, Date_init.Hour, Min, 0)
+        ' The calendar picks the day only; the hour and minute come from Num_Hour and Num_Minute.
+        DateTimePicker1.MinDate = Date_init.Date
         DateTimePicker1.SetDate(DateTimePicker1.MinDate)
 
         ' Each assignment raises ValueChanged, which calls Aff_Time and sets But_ok.Enabled.
