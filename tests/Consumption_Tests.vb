@@ -105,6 +105,30 @@ Public Class Consumption_Tests
         Assert.Contains("Maison.csv", Recu)
     End Sub
 
+    ''' <summary>
+    ''' What a master writes on the key for one plug: its ID, the current hour, then one hour
+    ''' record a value, oldest first, each with four equal quarters at 230 V.
+    ''' </summary>
+    Private Shared Function Fiche(ByVal Id As UInteger, ByVal ParamArray Quarts() As Integer) As Byte()
+        Dim Maintenant As Integer = WindowsApplication1.Utils.Convert_DateToGZDate(Date.Now)
+        Dim Octets As New List(Of Byte)(BitConverter.GetBytes(Id))
+        Octets.AddRange({CByte(Maintenant And &HFF), CByte((Maintenant >> 8) And &HFF), CByte(Maintenant >> 16), CByte(Quarts.Length), 0})
+        For Each Quart As Integer In Quarts
+            Octets.AddRange({&HF, 1, CByte(23000 And &HFF), CByte(23000 >> 8)})
+            For q As Integer = 0 To 3
+                Octets.AddRange({CByte(Quart And &HFF), CByte(Quart >> 8)})
+            Next
+        Next
+        Return Octets.ToArray()
+    End Function
+
+    Private Shared Sub Cle_Lue(ByVal ParamArray Fiches()() As Byte)
+        Dim Cle As String = IO.Path.Combine(Manager_Start_Tests.Dossier_Temporaire(), "MGZ") & IO.Path.DirectorySeparatorChar
+        IO.Directory.CreateDirectory(Cle)
+        IO.File.WriteAllBytes(Cle & "9E000001.gz4", Fiches.SelectMany(Function(F) F).ToArray())
+        WindowsApplication1.My.MyProject.Forms.Form_Download_Conso.Load_Conso_Gz4(Cle)
+    End Sub
+
     <Fact>
     Public Sub Readings_A_Master_Wrote_On_The_Key_Are_Read_Summed_And_Exported_By_The_Hour()
         Executer(Sub() Readings_A_Master_Wrote_On_The_Key_Are_Read_Summed_And_Exported_By_The_Hour_Corps())
@@ -112,22 +136,10 @@ Public Class Consumption_Tests
 
     Private Sub Readings_A_Master_Wrote_On_The_Key_Are_Read_Summed_And_Exported_By_The_Hour_Corps()
         Download_Job_Tests.Reseau_Sur_Prise(1)
-        Dim Cle As String = IO.Path.Combine(Manager_Start_Tests.Dossier_Temporaire(), "MGZ") & IO.Path.DirectorySeparatorChar
-        IO.Directory.CreateDirectory(Cle)
-        Dim Maintenant As Integer = WindowsApplication1.Utils.Convert_DateToGZDate(Date.Now)
-        Dim Fichier As New List(Of Byte) From {1, 0, 0, &H9E, CByte(Maintenant And &HFF), CByte((Maintenant >> 8) And &HFF), CByte(Maintenant >> 16), 2, 0}
-        For Each Quart As Integer In {3570, 7139}
-            Fichier.AddRange({&HF, 1, CByte(23000 And &HFF), CByte(23000 >> 8)})
-            For q As Integer = 0 To 3
-                Fichier.AddRange({CByte(Quart And &HFF), CByte(Quart >> 8)})
-            Next
-        Next
-        IO.File.WriteAllBytes(Cle & "9E000001.gz4", Fichier.ToArray())
-
-        WindowsApplication1.My.MyProject.Forms.Form_Download_Conso.Load_Conso_Gz4(Cle)
+        Cle_Lue(Fiche(&H9E000001UI, 3570, 7139))
         Dim Prise = WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0)
         Assert.Equal(2, Prise.Conso_Count)
-        Assert.Equal(Maintenant, Prise.Conso_Last_GZDate)
+        Assert.Equal(WindowsApplication1.Utils.Convert_DateToGZDate(Date.Now), Prise.Conso_Last_GZDate)
         Assert.Equal(229992, Prise.Conso(1).Energy1.ValueP1_45)
 
         WindowsApplication1.Variables_Globales.ResGZConso_sel = 0
@@ -144,5 +156,46 @@ Public Class Consumption_Tests
         Dim Lignes() As String = IO.File.ReadAllLines(Csv, Text.Encoding.Default)
         Assert.Contains(Lignes, Function(L) L.EndsWith(String.Format(";{0:0.000}", 919.968)))
         Assert.Contains(Lignes, Function(L) L.EndsWith(String.Format(";{0:0.000}", 460.048)))
+    End Sub
+
+    <Fact>
+    Public Sub The_Network_Total_And_The_Comparator_Keep_The_Plugs_The_Category_Filter_Lets_Through()
+        Executer(Sub() The_Network_Total_And_The_Comparator_Keep_The_Plugs_The_Category_Filter_Lets_Through_Corps())
+    End Sub
+
+    Private Sub The_Network_Total_And_The_Comparator_Keep_The_Plugs_The_Category_Filter_Lets_Through_Corps()
+        Dim F = Download_Job_Tests.Reseau_Sur_Prise(1)
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0).Nodes(0)
+        Cliquer(F.But_Add_Priz)
+        WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(1).MAC = &HDCAD9E000002UL
+        WindowsApplication1.Variables_Globales.Categories_count = 0
+        F.Create_TV_Reseau()
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0).Nodes(0).Nodes(1)
+        Cliquer(F.But_Add_Cat1)
+        Repondre("Form_New_Categorie", Sub(D)
+                                           CType(D, WindowsApplication1.Form_New_Categorie).T_Category.Text = "Chauffage"
+                                           D.DialogResult = DialogResult.OK
+                                       End Sub)
+        Cliquer(F.NouvelleCatégorieToolStripMenuItem)
+        Cle_Lue(Fiche(&H9E000001UI, 7139), Fiche(&H9E000002UI, 3570))
+
+        WindowsApplication1.Variables_Globales.Req_Rebuild_TV_conso = True
+        F.TabControl1.SelectedIndex = WindowsApplication1.Variables_Globales.Onglets.Conso
+        Application.DoEvents()
+        Evenement(F.TV_GZ_Conso, "OnAfterSelect", New TreeViewEventArgs(F.TV_GZ_Conso.Nodes(0)))
+        Dim Heure As Integer = 87839 - (23 - Date.Now.Hour)
+        Assert.Equal(345.004, WindowsApplication1.Variables_Globales.Consos_Watt(Heure).NRJ1_15, 3)
+
+        Dim Dossier As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "/MySelviVik/Config/Comp/"
+        IO.Directory.CreateDirectory(Dossier)
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(WindowsApplication1.Form1).Assembly.Location), "Config/Comp/Comparateur.html"), Dossier & "Comparateur.html", True)
+        WindowsApplication1.Variables_Globales.Compare_Win_Count = 0
+        Cliquer(F.But_Comparateur)
+        Assert.Contains(String.Format("{0:0.000} kWh", 1.38), IO.File.ReadAllText(Dossier & "Comparateur_1.html", Text.Encoding.Default))
+
+        F.Check_Conso_Categories.Checked = True
+        F.TV_Categories.Nodes(0).Checked = False
+        F.Calcul_Conso_GZ()
+        Assert.Equal(229.992, WindowsApplication1.Variables_Globales.Consos_Watt(Heure).NRJ1_15, 3)
     End Sub
 End Class
