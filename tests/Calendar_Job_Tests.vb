@@ -3,7 +3,7 @@
 ''' export then import, and the list found again after a restart.
 ''' </summary>
 Public Class Calendar_Job_Tests
-    Private Shared Sub Nommer(ByVal Nom As String)
+    Public Shared Sub Nommer(ByVal Nom As String)
         Repondre("Form_NewGZ", Sub(D)
                                    CType(D, WindowsApplication1.Form_NewGZ).L_inputname_New.Text = Nom
                                    D.DialogResult = DialogResult.OK

@@ -22,6 +22,7 @@ Public Class Consumption_Tests
         Cliquer(F.But_Collecte_Conso)
         Dim Prise = WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0)
         Assert.True(Prise.Conso_Count >= 8)
+        Sync_Tests.Trame(&H60, 24)
         Dim Total As Double = 0
         For h As Integer = 87839 - 23 To 87839
             Total += WindowsApplication1.Variables_Globales.Consos_Watt(h).NRJ1_00
@@ -65,6 +66,7 @@ Public Class Consumption_Tests
         Cliquer(F.But_Collecte_Conso)
         Dim Prise = WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0)
         Assert.True(Prise.Conso_Count >= 1)
+        If Genre = 10 Then Sync_Tests.Trame(&H5E, 27) Else Sync_Tests.Trame(&H6, 22)
         Dim Total As Double = 0
         For h As Integer = 87839 - 23 To 87839
             Total += WindowsApplication1.Variables_Globales.Consos_Watt(h).NRJ1_00

@@ -2,6 +2,21 @@
 ''' Synchronisation over the network with the stand-in master plug.
 ''' </summary>
 Public Class Sync_Tests
+    ''' <summary>
+    ''' The last frame of a function code that the stand-in received, checked for its length, its
+    ''' checksum (0xFFFF less the byte sum from 2) and its 10 FF end.
+    ''' </summary>
+    Public Shared Function Trame(ByVal Code As Byte, ByVal Taille As Integer) As Byte()
+        Dim T() As Byte = MasterPlug.MasterPlug.Trames(Code)
+        Assert.Equal(Taille, T.Length)
+        Dim Somme As Integer = 0
+        For i As Integer = 2 To Taille - 5
+            Somme += T(i)
+        Next
+        Assert.Equal(&HFFFF, Somme + T(Taille - 4) + (CInt(T(Taille - 3)) << 8))
+        Assert.Equal(New Byte() {&H10, Code, &H10, &HFF}, {T(0), T(1), T(Taille - 2), T(Taille - 1)})
+        Return T
+    End Function
     <Fact>
     Public Sub A_Group_Is_Synchronised_Over_The_Network()
         Executer(Sub() A_Group_Is_Synchronised_Over_The_Network_Corps())
@@ -10,17 +25,55 @@ Public Class Sync_Tests
     Private Sub A_Group_Is_Synchronised_Over_The_Network_Corps()
         Dim Port As Integer = Download_Job_Tests.Demarrer_Prise()
         Dim F = Download_Job_Tests.Reseau_Sur_Prise(Port)
+        F.TabControl1.SelectedIndex = WindowsApplication1.Variables_Globales.Onglets.Calendrier
+        Application.DoEvents()
+        Calendar_Job_Tests.Nommer("Bureaux")
+        Calendar_Job_Tests.Nommer("Semaine type")
+        Cliquer(F.But_Actions_Calendar_New_Group)
         Dim Maitre = WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0)
+        Maitre.Calendar_Group = "Bureaux"
+        Maitre.Calendar_Name = "Semaine type"
+        For j As Integer = 0 To 158
+            Maitre.Calendar_Update(j) = True
+        Next
+        Maitre.Require_Upload_Calendar = True
         Maitre.Require_Upload_Cfg = True
+        Maitre.Require_Upload_CfgExt = True
         Maitre.Require_Upload_InfoGZ = True
         WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0) = Maitre
+        F.TabControl1.SelectedIndex = WindowsApplication1.Variables_Globales.Onglets.Reseau
         F.Create_TV_Reseau()
         F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0).Nodes(0)
         Cliquer(F.But_Sync_Res)
         Assert.False(WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Require_Upload_Cfg)
+        Assert.False(WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Require_Upload_Calendar)
         Dim Etat As MasterPlug.MasterPlug.Prise = MasterPlug.MasterPlug.Prises(&H9E000001UI)
         Assert.True(Etat.Configurations >= 1)
+        Assert.True(Etat.Pages_Calendrier >= 1)
         Assert.True(Etat.Pages_Smartphone >= 2)
+        Dim Configuration() As Byte = Trame(&H3, 48)
+        Assert.Equal(WindowsApplication1.Utils.ConvByte2BCD(CByte(Date.Today.Day)), Configuration(19))
+        Trame(&H24, 54)
+        Dim Page() As Byte = MasterPlug.MasterPlug.Trames(&H4)
+        Trame(&H4, 23 + If(Page(18) = 0, 256, Page(18)))
+        Trame(&H8, 218)
+    End Sub
+
+    <Fact>
+    Public Sub A_Master_Silent_On_Its_Local_Address_Is_Synchronised_On_Its_Remote_One()
+        Executer(Sub() A_Master_Silent_On_Its_Local_Address_Is_Synchronised_On_Its_Remote_One_Corps())
+    End Sub
+
+    Private Sub A_Master_Silent_On_Its_Local_Address_Is_Synchronised_On_Its_Remote_One_Corps()
+        Dim Port As Integer = Download_Job_Tests.Demarrer_Prise("127.0.0.2")
+        Dim F = Download_Job_Tests.Reseau_Sur_Prise(Port)
+        WindowsApplication1.Variables_Globales.RGZ(0).IP_Distante = "127.0.0.2"
+        WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Require_Upload_Cfg = True
+        F.Create_TV_Reseau()
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0).Nodes(0)
+        Cliquer(F.But_Sync_Res)
+        Assert.False(WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Require_Upload_Cfg)
+        Assert.Equal(1, WindowsApplication1.Variables_Globales.RGZ(0).Flags And 1)
     End Sub
 
     <Fact>
@@ -43,6 +96,7 @@ Public Class Sync_Tests
         Loop
         Assert.Equal("3.05A", S.L_GZ_Version.Text)
         Assert.Equal("-33 dBm", S.L_RSSI.Text)
+        Assert.Equal(1, Trame(&HC, 22)(16))
         S.Close()
     End Sub
 
@@ -66,6 +120,7 @@ Public Class Sync_Tests
         Cliquer(M.But_ok)
         Assert.Equal(2, WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).GZ_Mode)
         Assert.Equal(2, MasterPlug.MasterPlug.Prises(&H9E000001UI).Mode)
+        Assert.Equal(2, Trame(&HB, 33)(18))
         M.Close()
     End Sub
 
@@ -117,6 +172,7 @@ Public Class Sync_Tests
             Application.DoEvents()
         Loop
         Assert.EndsWith(Attendu, L.L_Connexion_Statut.Text)
+        Trame(&H7, 22)
         L.Close()
     End Sub
 
@@ -160,6 +216,7 @@ Public Class Sync_Tests
         Cliquer(D.But_Ok)
         Assert.Equal(WindowsApplication1.Langue.LG_Date_Master_OK(WindowsApplication1.Langue.LG_Sel), D.L_Status.Text)
         Assert.True(MasterPlug.MasterPlug.Prises(&H9E000001UI).Configurations >= 1)
+        Assert.Equal(WindowsApplication1.Utils.ConvByte2BCD(CByte(Date.Today.Year - 2000)), Trame(&H3, 48)(17))
         D.Close()
     End Sub
 End Class

@@ -492,6 +492,9 @@ Resultat_Config:
                                                             Form1.But_SwitchLanOnOff.Image = My.Resources.s_r_o
                                                         End If
                                                     End If
+                                                    ' Cleared as in the other stages, so the next stage's
+                                                    ' success does not flip the flag back.
+                                                    GZ_Is_RFset = False
 
                                                     If New_Param_Status = 0 Then
                                                         ' Only a clean status clears the pending
