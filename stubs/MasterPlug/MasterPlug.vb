@@ -19,7 +19,7 @@ Public Module MasterPlug
     Private Fichier_Etat As String = ""
     Private Appairage As Integer
     Private Mac_Appairee As ULong
-    Private Nouveaux As Integer
+    Private ReadOnly Hasard As New Random()
 
     ''' <summary>
     ''' What the plug keeps for each ID it has been sent.
@@ -197,13 +197,12 @@ Public Module MasterPlug
                 R(18) = 48
                 Return Fermer(R, 23)
             Case &HD
-                ' Pairing: a request with the reset flag opens a session; the new module's button
-                ' counts as pressed at the third request. Order 0 asks for an accessory (4th MAC
-                ' byte 9x), any other order for a plug (Ax).
+                ' Pairing: a request with the reset flag opens a session with a new module of a
+                ' random serial; its button counts as pressed at the third request. Order 0 asks
+                ' for an accessory (4th MAC byte 9x), any other order for a plug (Ax).
                 If Req(17) = 1 OrElse Mac_Appairee = 0 Then
                     Appairage = 0
-                    Nouveaux += 1
-                    Mac_Appairee = If(Req(16) = 0, &HDCAD9E900000UL, &HDCAD9EA00000UL) + CULng(Nouveaux)
+                    Mac_Appairee = If(Req(16) = 0, &HDCAD9E900000UL, &HDCAD9EA00000UL) + CULng(Hasard.Next(1, &H10000))
                 End If
                 Appairage += 1
                 Dim R() As Byte = Entete(Req, &H57, 30)
