@@ -1,4 +1,4 @@
-Imports System.Reflection
+﻿Imports System.Reflection
 
 ''' <summary>
 ''' The home screen: logging in, users, the language flags and the mails.
@@ -33,11 +33,13 @@ Public Class Login_Tests
         Evenement(F.Pic_Home_But_Ok, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
         Assert.Equal(WindowsApplication1.Langue.LG_Err_Log(WindowsApplication1.Langue.LG_Sel), F.L_Err_log.Text)
         Assert.True(F.Panel_BigAccueil.Visible)
+        Assert.True(F.L_But_Loose_PassWord.Visible)
 
         F.T_PassWord.Text = "admin"
         Entree(F.T_PassWord)
         Assert.False(F.Panel_BigAccueil.Visible)
         Assert.True(F.Pic_Tab_Reseau.Visible)
+        Assert.True(F.Pic_But_Change_User.Visible)
         Assert.Equal("Admin", WindowsApplication1.Variables_Globales.User_Loged)
     End Sub
 
@@ -74,6 +76,85 @@ Public Class Login_Tests
         Assert.False(F.Panel_BigAccueil.Visible)
         Assert.Equal("Paul", WindowsApplication1.Variables_Globales.User_Loged)
         Assert.Equal(2, WindowsApplication1.Variables_Globales.Privilege)
+    End Sub
+
+    <Fact>
+    Public Sub An_Admin_After_A_Restricted_User_Gets_Every_Control_Back()
+        Executer(Sub() An_Admin_After_A_Restricted_User_Gets_Every_Control_Back_Corps())
+    End Sub
+
+    Private Sub An_Admin_After_A_Restricted_User_Gets_Every_Control_Back_Corps()
+        Dim F = Manager()
+        F.T_Login.Text = "admin"
+        F.T_PassWord.Text = "admin"
+        Entree(F.T_PassWord)
+        Repondre("Form_New_Network", Sub(D)
+                                        CType(D, WindowsApplication1.Form_New_Network).L_inputname_New.Text = "Maison"
+                                        D.DialogResult = DialogResult.OK
+                                    End Sub)
+        Cliquer(F.But_Add_Reseau)
+        For Each Nom As String In New String() {"Chef", "Invite"}
+            Dim U As New WindowsApplication1.Form_Add_User
+            U.Mode = "ADDUSER"
+            U.Show()
+            U.T_Login.Text = Nom
+            U.T_User_Password1.Text = "pw"
+            U.T_User_Password2.Text = "pw"
+            U.Combo_privilege.SelectedIndex = If(Nom = "Chef", 0, 2)
+            If Nom = "Invite" Then Repondre_Message(DialogResult.OK)
+            Assert.True(U.Memorize_USer())
+            U.Dispose()
+        Next
+
+        F.UnlogUser(True)
+        F.T_Login.Text = "Invite"
+        F.T_PassWord.Text = "pw"
+        Entree(F.T_PassWord)
+        Assert.Equal(3, WindowsApplication1.Variables_Globales.Privilege)
+        Assert.False(F.But_SaveBtnBtm.Enabled)
+        Evenement(F.Pic_But_Change_User, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Assert.True(F.Panel_BigAccueil.Visible)
+
+        F.T_Login.Text = "Chef"
+        F.T_PassWord.Text = "pw"
+        Entree(F.T_PassWord)
+        Assert.Equal(1, WindowsApplication1.Variables_Globales.Privilege)
+        Assert.True(F.But_SaveBtnBtm.Enabled)
+        Assert.True(F.Check_Alerte_kWh.Enabled)
+        F.TabControl1.SelectedIndex = WindowsApplication1.Variables_Globales.Onglets.Reseau
+        Ecran.Evenement(F.TV_Reseau, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(F.TV_Reseau.Nodes(0), MouseButtons.Right, 1, 5, 5))
+        Assert.True(F.But_Renommer.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub The_User_Dialog_Stays_Open_On_A_Refused_Entry()
+        Executer(Sub() The_User_Dialog_Stays_Open_On_A_Refused_Entry_Corps())
+    End Sub
+
+    Private Sub The_User_Dialog_Stays_Open_On_A_Refused_Entry_Corps()
+        Dim F = Manager()
+        F.T_Login.Text = "admin"
+        F.T_PassWord.Text = "admin"
+        Entree(F.T_PassWord)
+        Dim Ouvert As Boolean = False
+        Repondre("Form_Add_User", Sub(D)
+                                      Dim U = CType(D, WindowsApplication1.Form_Add_User)
+                                      U.T_Login.Text = "Chef"
+                                      U.T_User_Password1.Text = "un"
+                                      U.T_User_Password2.Text = "deux"
+                                      Cliquer(U.But_Valider)
+                                      Dim Plus_Tard As New Timer With {.Interval = 300}
+                                      AddHandler Plus_Tard.Tick, Sub()
+                                                                     If Plus_Tard.Tag IsNot Nothing Then Exit Sub
+                                                                     Plus_Tard.Tag = True
+                                                                     Ouvert = U.Visible And U.L_UserPassword2.ForeColor = Color.Red
+                                                                     U.DialogResult = DialogResult.Cancel
+                                                                 End Sub
+                                      Plus_Tard.Start()
+                                  End Sub)
+        Evenement(F.Pic_But_Add_User, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Assert.True(Ouvert)
+        Assert.Equal(0, WindowsApplication1.Variables_Globales.Nb_Users)
     End Sub
 
     <Fact>

@@ -174,6 +174,52 @@ Partial Public Class Form1
                 AjouterUnRéseauToolStripMenuItem1.Enabled = True
                 Actions_Calendar_Add_Group.Enabled = True
 
+                ' What Cases 2 and 3 turn off after an earlier user. The buttons of the two
+                ' right-click panels are left to their tag pass, which runs just before this, and
+                ' the user page's buttons to LogUser; the others follow what their own code shows.
+                But_SaveBtnBtm.Enabled = True
+                But_Res_Prefs_group.Enabled = True
+                But_SwitchLanOnOff.Enabled = True
+                Check_GZ_HS.Enabled = True
+                L_Acces_Distant.Enabled = True
+                But_Acces_Liste_Cal.Enabled = True
+                L_GZ_Info_Mode.Enabled = True
+                Check_Alerte_kWh.Enabled = True
+                But_GZ_ReadMac.BackColor = bleu
+                But_GZ_Mode.Enabled = Not Check_GZ_HS.Checked
+                But_ModeGrfk.Enabled = Not Check_GZ_HS.Checked
+                But_AppairIfModuleUnk.Enabled = Not Check_GZ_HS.Checked
+                But_Forcer_MA_Temp.Enabled = True
+                CB_GZRelais1RF.Enabled = True
+                CB_GZRelais2RF.Enabled = CB_GZRelais1RF.SelectedIndex <> 0
+                But_SearchRelais.Enabled = True
+                But_SearchRelais.BackColor = bleu
+                But_Ajout_Calendrier.Enabled = MonthCalendar1.Enabled
+                But_Ajout_Groupe_Calendrier.Enabled = True
+                But_Duplicate_Week_Cal.Enabled = True
+                But_Duplicate_Week_Cal.BackColor = bleu
+                But_RF_Button1_add.Enabled = True
+                But_RF_Button1_add.BackColor = bleu
+                But_RF_Temperature_add.Enabled = True
+                But_RF_Temperature_add.BackColor = bleu
+                CB_RF_Button1.Enabled = True
+                CB_RF_Temperature.Enabled = True
+                But_Manage_Accessories.Enabled = True
+                CB_GZ_Triphase_Config_Phase.Enabled = True
+                CB_GZ_Triphase_Config_Coil_Type.Enabled = True
+                CB_GZ_Triphase_Config_Cmd_Relay.Enabled = True
+                But_Export_Res_Usb_Collect.Enabled = TV_GZ_Conso.Nodes.Count > 0
+                But_Export_Res_Usb_Collect.BackColor = Color.FromArgb(169, 212, 45)
+                But_Import_Res_Usb_Collect.Enabled = TV_GZ_Conso.Nodes.Count > 0
+                But_Import_Res_Usb_Collect.BackColor = Color.FromArgb(169, 212, 45)
+                But_Export_J.Enabled = TV_GZ_Conso.Nodes.Count > 0
+                But_Export_J.BackColor = bleu
+                But_Export_H.Enabled = TV_GZ_Conso.Nodes.Count > 0
+                But_Export_H.BackColor = bleu
+                But_Acquit_Alarm.Enabled = TV_GZ_Conso.Nodes.Count > 0
+                But_Acquit_Alarm.BackColor = bleu
+                Pic_Status_GZ_Update.Visible = True
+
             Case 2
 
                 Pic_Tab_Prefs.Visible = False

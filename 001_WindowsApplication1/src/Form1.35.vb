@@ -1,4 +1,4 @@
-''' <summary>
+﻿''' <summary>
 ''' Home screen: logging in, the language flags, the hover of the user buttons and the About box.
 ''' </summary>
 Partial Public Class Form1
@@ -10,8 +10,15 @@ Partial Public Class Form1
         If Control_User(T_Login.Text, T_PassWord.Text) Then
             L_Err_log.Text = ""
             LogUser(True)
+            ' The counterpart of UnlogUser: the title bar and the user page offer the log-out again.
+            Pic_Up_Bar_Left.Visible = True
+            Pic_Up_Bar_Right.Visible = True
+            Pic_But_Change_User.Visible = True
+            Pic_But_Chg_User.Visible = True
+            L_But_Chg_User.Visible = True
         Else
             L_Err_log.Text = LG_Err_Log(LG_Sel)
+            L_But_Loose_PassWord.Visible = True
             T_PassWord.Focus()
             T_PassWord.SelectAll()
         End If

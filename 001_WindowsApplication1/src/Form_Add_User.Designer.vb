@@ -263,7 +263,6 @@ Partial Class Form_Add_User
         '
         Me.But_Valider.BackColor = System.Drawing.Color.FromArgb(CType(CType(112, Byte), Integer), CType(CType(112, Byte), Integer), CType(CType(112, Byte), Integer))
         Me.But_Valider.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.But_Valider.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.But_Valider.FlatAppearance.BorderSize = 0
         Me.But_Valider.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(CType(CType(61, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(102, Byte), Integer))
         Me.But_Valider.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(61, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(102, Byte), Integer))
