@@ -1,4 +1,4 @@
-''' <summary>
+﻿''' <summary>
 ''' The network tab: networks, groups and plugs built from the buttons, the tree's right-click
 ''' panel, save and load.
 ''' </summary>
@@ -118,6 +118,96 @@ Public Class Network_Tests
         Assert.Equal(1, Groupe.Nb_Location)
         Assert.Equal("Salon", Groupe.Location(0).Name)
         Assert.Equal(1, Groupe.Priz(1).Location_Index)
+    End Sub
+
+    Private Shared Function Noeud_De(ByVal F As WindowsApplication1.Form1, ByVal Prise As Integer) As TreeNode
+        Dim Nom As String = WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(Prise).Name
+        For Each N As TreeNode In F.TV_Reseau.Nodes(0).Nodes(0).Nodes
+            If N.Text = Nom Then Return N
+            For Each Enfant As TreeNode In N.Nodes
+                If Enfant.Text = Nom Then Return Enfant
+            Next
+        Next
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub Locations_Reordered_And_A_Plug_Moved_Up_Keep_Each_Plug_In_Its_Place()
+        Executer(Sub() Locations_Reordered_And_A_Plug_Moved_Up_Keep_Each_Plug_In_Its_Place_Corps())
+    End Sub
+
+    Private Sub Locations_Reordered_And_A_Plug_Moved_Up_Keep_Each_Plug_In_Its_Place_Corps()
+        Dim F = Reseau_Avec_Deux_Prises()
+        F.Create_TV_Reseau()
+        Dim Groupe = Function() WindowsApplication1.Variables_Globales.RGZ(0).Groups(0)
+        Dim Maitre As String = Groupe().Priz(0).Name
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0).Nodes(0).Nodes(1)
+        Repondre("Form_Location", Sub(D)
+                                      Dim L = CType(D, WindowsApplication1.Form_Location)
+                                      Cliquer(L.But_New)
+                                      L.TextBox1.Text = "Salon"
+                                      Cliquer(L.But_New)
+                                      L.TextBox1.Text = "Bureau"
+                                      D.DialogResult = DialogResult.OK
+                                  End Sub)
+        Cliquer(F.But_location_List)
+        F.CB_Location.SelectedIndex = 1
+
+        F.TV_Reseau.SelectedNode = Noeud_De(F, 2)
+        Assert.Equal(2, WindowsApplication1.Variables_Globales.GZ_sel)
+        Cliquer(F.But_TVRes_Up)
+        Assert.Equal(Maitre, Groupe().Priz(0).Name)
+        Assert.Equal(0, Groupe().Priz(2).RepeaterRF1_ind)
+
+        F.TV_Reseau.SelectedNode = Noeud_De(F, 2)
+        F.CB_Location.SelectedIndex = 2
+        Repondre("Form_Location", Sub(D)
+                                      Dim L = CType(D, WindowsApplication1.Form_Location)
+                                      L.ListBox1.SelectedIndex = 1
+                                      Cliquer(L.But_Location_Up)
+                                      D.DialogResult = DialogResult.OK
+                                  End Sub)
+        Cliquer(F.But_location_List)
+        Assert.True(WindowsApplication1.Fichiers.Save_Config_Reseaux())
+        WindowsApplication1.Variables_Globales.RGZ_Count = 0
+        WindowsApplication1.Fichiers.Load_Config_Reseaux()
+        Assert.Equal("Salon", Groupe().Location(Groupe().Priz(1).Location_Index - 1).Name)
+        Assert.Equal("Bureau", Groupe().Location(Groupe().Priz(2).Location_Index - 1).Name)
+    End Sub
+
+    <Fact>
+    Public Sub After_The_Last_Network_Is_Deleted_A_Group_Is_Added_To_The_Other()
+        Executer(Sub() After_The_Last_Network_Is_Deleted_A_Group_Is_Added_To_The_Other_Corps())
+    End Sub
+
+    Private Sub After_The_Last_Network_Is_Deleted_A_Group_Is_Added_To_The_Other_Corps()
+        Dim F = Reseau_Avec_Deux_Prises()
+        Repondre("Form_New_Network", Sub(D)
+                                        CType(D, WindowsApplication1.Form_New_Network).L_inputname_New.Text = "Chalet"
+                                        D.DialogResult = DialogResult.OK
+                                    End Sub)
+        Cliquer(F.But_Add_Reseau)
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(1)
+        Repondre_Message(DialogResult.Yes)
+        Cliquer(F.But_Sup_Reseau)
+        Assert.Equal(1, WindowsApplication1.Variables_Globales.RGZ_Count)
+        Assert.True(WindowsApplication1.Variables_Globales.ResGZ_sel < 1)
+        Assert.False(F.But_Add_GZ_Group.Enabled)
+
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0)
+        Cliquer(F.But_Add_GZ_Group)
+        Assert.Equal(2, WindowsApplication1.Variables_Globales.RGZ(0).Groups_Count)
+        Assert.Equal(2, F.TV_Reseau.Nodes(0).Nodes.Count)
+
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0).Nodes(1)
+        Dim Reports As Decimal() = Nothing
+        Repondre("Form_Prefs_GZ_Group", Sub(D)
+                                            Dim P = CType(D, WindowsApplication1.Form_Prefs_GZ_Group)
+                                            Reports = New Decimal() {P.Num_Def_Rep_Off1.Value, P.Num_Def_Rep_Off2.Value}
+                                            D.DialogResult = DialogResult.OK
+                                        End Sub)
+        Cliquer(F.But_Res_Prefs_group)
+        Assert.Equal(New Decimal() {1, 4}, Reports)
     End Sub
 
     <Fact>

@@ -193,6 +193,7 @@ Partial Public Class Form1
             ' The tree node is removed at the same index as the array entry, which relies on the
             ' network's child nodes being in the same order as Groups.
             TV_Reseau.Nodes(ResGZ_sel).Nodes(GroupGZ_sel).Remove()
+            If GroupGZ_sel >= RGZ(ResGZ_sel).Groups_Count Then GroupGZ_sel = -1
             Req_Rebuild_TV_conso = True
             Set_Buttons_GZ_TreeView()
             Control_Date_Consommations()

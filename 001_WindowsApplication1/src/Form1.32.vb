@@ -21,9 +21,9 @@ Partial Public Class Form1
 
         If LocGZ_Sel = 0 Then
             ' Searches upward for the nearest entry that also has no location and swaps with it.
-            ' If none is found nothing changes. This loop reaches index 0, while the located
-            ' branch stops at 1.
-            For idx = GZ_sel - 1 To 0 Step -1
+            ' If none is found nothing changes. Like the located branch, it stops at 1: the master
+            ' at index 0 never moves.
+            For idx = GZ_sel - 1 To 1 Step -1
                 If RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(idx).Location_Index = 0 Then
                     '************* Switch entries ***********
                     PrizTemp = RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(idx)

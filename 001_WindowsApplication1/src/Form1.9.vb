@@ -592,7 +592,8 @@ Partial Public Class Form1
         RGZ_Count = RGZ_Count - 1
         ' The node at the same position is removed so tree positions keep matching RGZ indices.
         TV_Reseau.Nodes(ResGZ_sel).Remove()
-        If RGZ_Count = 0 Then
+        ' Removing the last node may select nothing, so no index is left past the end.
+        If ResGZ_sel >= RGZ_Count Then
             ResGZ_sel = -1
             GroupGZ_sel = -1
             GZ_sel = -1

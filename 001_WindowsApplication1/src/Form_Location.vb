@@ -220,6 +220,9 @@ Public Class Form_Location
         Sauv = ListBox1.Items.Item(Index)
         ListBox1.Items.Item(Index) = ListBox1.Items.Item(Index - 1)
         ListBox1.Items.Item(Index - 1) = Sauv
+        Dim Loc As Str_location = RGZ(ResGZ_sel).Groups(GroupGZ_sel).Location(Index)
+        RGZ(ResGZ_sel).Groups(GroupGZ_sel).Location(Index) = RGZ(ResGZ_sel).Groups(GroupGZ_sel).Location(Index - 1)
+        RGZ(ResGZ_sel).Groups(GroupGZ_sel).Location(Index - 1) = Loc
         For i = 0 To RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz_Count - 1
             ' Swaps the two 1-based references. Moving list entry 2 up turns sockets on 3 into 2
             ' and sockets on 2 into 3.
@@ -245,6 +248,9 @@ Public Class Form_Location
         Sauv = ListBox1.Items.Item(Index)
         ListBox1.Items.Item(Index) = ListBox1.Items.Item(Index + 1)
         ListBox1.Items.Item(Index + 1) = Sauv
+        Dim Loc As Str_location = RGZ(ResGZ_sel).Groups(GroupGZ_sel).Location(Index)
+        RGZ(ResGZ_sel).Groups(GroupGZ_sel).Location(Index) = RGZ(ResGZ_sel).Groups(GroupGZ_sel).Location(Index + 1)
+        RGZ(ResGZ_sel).Groups(GroupGZ_sel).Location(Index + 1) = Loc
         For i = 0 To RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz_Count - 1
             ' Same swap one slot lower. Moving list entry 2 down swaps references 3 and 4.
             If RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(i).Location_Index = Index + 2 Then

@@ -39,6 +39,8 @@ Public Class Form_Prefs_GZ_Group
         L_Def_Rep_Off1.Text = String.Format("{0}h{1,2}", Tmp.Hours, Tmp.Minutes).Replace(" ", "0")
         Tmp = New TimeSpan(RGZ(ResGZ_sel).Groups(GroupGZ_sel).Report2_Index15mn * TimeSpan.TicksPerMinute * 15)
         L_Def_Rep_Off2.Text = String.Format("{0}h{1,2}", Tmp.Hours, Tmp.Minutes).Replace(" ", "0")
+        Num_Def_Rep_Off1.Value = RGZ(ResGZ_sel).Groups(GroupGZ_sel).Report1_Index15mn
+        Num_Def_Rep_Off2.Value = RGZ(ResGZ_sel).Groups(GroupGZ_sel).Report2_Index15mn
 
         'Charge le booleen de la mise hors tension de la connexion reseau pour le groupe
         If (RGZ(ResGZ_sel).Groups(GroupGZ_sel).Param_Flags And &H1) <> 0 Then       'Si ON
