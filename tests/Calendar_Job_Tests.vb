@@ -1,4 +1,4 @@
-''' <summary>
+﻿''' <summary>
 ''' The calendar tab driven from its buttons: create, step between weeks, duplicate a week,
 ''' export then import, and the list found again after a restart.
 ''' </summary>
@@ -33,8 +33,12 @@ Public Class Calendar_Job_Tests
         Assert.True(WindowsApplication1.Fichiers.Save_Calendrier(WindowsApplication1.Variables_Globales.Calendar_Groups(0).Calendar_Infos(0).Path))
         F.Create_Calendar_List()
         Assert.Equal("Semaine type", F.TV_Calendriers.Nodes(0).Nodes(0).Text)
+        F.TV_Calendriers.SelectedNode = F.TV_Calendriers.Nodes(0)
+        Assert.False(F.Panel_Week_Edit.Visible)
         F.TV_Calendriers.SelectedNode = F.TV_Calendriers.Nodes(0).Nodes(0)
         Assert.Equal(0, WindowsApplication1.Variables_Globales.Cal_sel)
+        Assert.True(F.Panel_Week_Edit.Visible)
+        Assert.True(F.Panel_Calendar_infos.Visible)
         Assert.Equal(1, WindowsApplication1.Variables_Globales.Calendar(0, 2, 40))
     End Sub
 

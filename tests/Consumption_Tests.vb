@@ -1,4 +1,4 @@
-''' <summary>
+﻿''' <summary>
 ''' The consumption tab: a plug picked in its tree, its readings collected from the stand-in
 ''' master plug, and the hourly buffer the graphs draw from.
 ''' </summary>
@@ -12,6 +12,8 @@ Public Class Consumption_Tests
         Dim Port As Integer = Download_Job_Tests.Demarrer_Prise()
         Dim F = Download_Job_Tests.Reseau_Sur_Prise(Port)
         F.Create_TV_Reseau()
+        ' Away from the day strip that the tab shows under the screen's centre.
+        Cursor.Position = Point.Empty
         WindowsApplication1.Variables_Globales.Req_Rebuild_TV_conso = True
         F.TabControl1.SelectedIndex = WindowsApplication1.Variables_Globales.Onglets.Conso
         Application.DoEvents()
@@ -29,6 +31,9 @@ Public Class Consumption_Tests
         Next
         Assert.True(Total > 0)
         Assert.Equal(WindowsApplication1.Langue.LG_GZ_1GZ_Sel(WindowsApplication1.Langue.LG_Sel), F.L_Consos_NbGZ.Text)
+        Dim Jour As Date = Date.Today.AddDays(-3)
+        F.MonthCalendar2.SetDate(Jour)
+        Assert.Equal(CInt((Jour - F.MonthCalendar2.MinDate.Date).TotalDays), F.HScrollBar_Consos.Value)
 
         Dim Csv As String = IO.Path.Combine(Manager_Start_Tests.Dossier_Temporaire(), "Maison.csv")
         WindowsApplication1.Fichiers.Save_Conso_Csv(Csv)
@@ -111,12 +116,13 @@ Public Class Consumption_Tests
     ''' What a master writes on the key for one plug: its ID, the current hour, then one hour
     ''' record a value, oldest first, each with four equal quarters at 230 V.
     ''' </summary>
-    Private Shared Function Fiche(ByVal Id As UInteger, ByVal ParamArray Quarts() As Integer) As Byte()
+    Private Shared Function Fiche(ByVal Id As UInteger, ByVal Quarts_Finis As Byte, ByVal ParamArray Quarts() As Integer) As Byte()
         Dim Maintenant As Integer = WindowsApplication1.Utils.Convert_DateToGZDate(Date.Now)
         Dim Octets As New List(Of Byte)(BitConverter.GetBytes(Id))
         Octets.AddRange({CByte(Maintenant And &HFF), CByte((Maintenant >> 8) And &HFF), CByte(Maintenant >> 16), CByte(Quarts.Length), 0})
-        For Each Quart As Integer In Quarts
-            Octets.AddRange({&HF, 1, CByte(23000 And &HFF), CByte(23000 >> 8)})
+        For n As Integer = 0 To Quarts.Length - 1
+            Dim Quart As Integer = Quarts(n)
+            Octets.AddRange({If(n = Quarts.Length - 1, Quarts_Finis, CByte(&HF)), 1, CByte(23000 And &HFF), CByte(23000 >> 8)})
             For q As Integer = 0 To 3
                 Octets.AddRange({CByte(Quart And &HFF), CByte(Quart >> 8)})
             Next
@@ -138,7 +144,7 @@ Public Class Consumption_Tests
 
     Private Sub Readings_A_Master_Wrote_On_The_Key_Are_Read_Summed_And_Exported_By_The_Hour_Corps()
         Download_Job_Tests.Reseau_Sur_Prise(1)
-        Cle_Lue(Fiche(&H9E000001UI, 3570, 7139))
+        Cle_Lue(Fiche(&H9E000001UI, 1, 3570, 7139))
         Dim Prise = WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0)
         Assert.Equal(2, Prise.Conso_Count)
         Assert.Equal(WindowsApplication1.Utils.Convert_DateToGZDate(Date.Now), Prise.Conso_Last_GZDate)
@@ -149,15 +155,19 @@ Public Class Consumption_Tests
         WindowsApplication1.Variables_Globales.GZConso_sel = 0
         WindowsApplication1.My.MyProject.Forms.Form1.Calcul_Conso_GZ()
         Dim Heure As Integer = 87839 - (23 - Date.Now.Hour)
-        Assert.Equal(229.992, WindowsApplication1.Variables_Globales.Consos_Watt(Heure).NRJ1_30, 3)
+        Assert.Equal(229.992, WindowsApplication1.Variables_Globales.Consos_Watt(Heure).NRJ1_00, 3)
+        Assert.Equal(0, WindowsApplication1.Variables_Globales.Consos_Watt(Heure).NRJ1_30)
         Assert.Equal(115.012, WindowsApplication1.Variables_Globales.Consos_Watt(Heure - 1).NRJ1_00, 3)
         Assert.Equal(0, WindowsApplication1.Variables_Globales.Consos_Watt(Heure - 2).NRJ1_00)
 
         Dim Csv As String = IO.Path.Combine(Manager_Start_Tests.Dossier_Temporaire(), "heures.csv")
         WindowsApplication1.Fichiers.Save_Conso_Csv_Heures(Csv)
         Dim Lignes() As String = IO.File.ReadAllLines(Csv, Text.Encoding.Default)
-        Assert.Contains(Lignes, Function(L) L.EndsWith(String.Format(";{0:0.000}", 919.968)))
+        Assert.Contains(Lignes, Function(L) L.EndsWith(String.Format(";{0:0.000}", 229.992)))
         Assert.Contains(Lignes, Function(L) L.EndsWith(String.Format(";{0:0.000}", 460.048)))
+        WindowsApplication1.Fichiers.Save_Conso_Csv(Csv)
+        Lignes = IO.File.ReadAllLines(Csv, Text.Encoding.Default)
+        Assert.Contains(Lignes, Function(L) L.EndsWith(String.Format(";{0:0.000}", If(Date.Now.Hour = 0, 0.23, 0.69))))
     End Sub
 
     <Fact>
@@ -179,7 +189,7 @@ Public Class Consumption_Tests
                                            D.DialogResult = DialogResult.OK
                                        End Sub)
         Cliquer(F.NouvelleCatégorieToolStripMenuItem)
-        Cle_Lue(Fiche(&H9E000001UI, 7139), Fiche(&H9E000002UI, 3570))
+        Cle_Lue(Fiche(&H9E000001UI, &HF, 7139), Fiche(&H9E000002UI, &HF, 3570))
 
         WindowsApplication1.Variables_Globales.Req_Rebuild_TV_conso = True
         F.TabControl1.SelectedIndex = WindowsApplication1.Variables_Globales.Onglets.Conso

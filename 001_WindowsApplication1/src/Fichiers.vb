@@ -1332,26 +1332,26 @@ Fin_Recherche:
                                             Dim energy_j As Double = 0
                                             If (hr And &HF) > 0 Then
                                                 If RGZ(ResGZConso_sel).Groups(G).Priz(P).Type <> 10 Then
-                                                    If hr And 1 = 1 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_00 / 1000
-                                                    If hr And 2 = 2 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_15 / 1000
-                                                    If hr And 4 = 4 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_30 / 1000
-                                                    If hr And 8 = 8 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_45 / 1000
+                                                    If (hr And 1) = 1 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_00 / 1000
+                                                    If (hr And 2) = 2 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_15 / 1000
+                                                    If (hr And 4) = 4 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_30 / 1000
+                                                    If (hr And 8) = 8 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_45 / 1000
                                                 Else
-                                                    If hr And 1 = 1 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_00 / 1000
-                                                    If hr And 2 = 2 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_15 / 1000
-                                                    If hr And 4 = 4 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_30 / 1000
-                                                    If hr And 8 = 8 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_45 / 1000
+                                                    If (hr And 1) = 1 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_00 / 1000
+                                                    If (hr And 2) = 2 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_15 / 1000
+                                                    If (hr And 4) = 4 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_30 / 1000
+                                                    If (hr And 8) = 8 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_45 / 1000
                                                     If RGZ(ResGZConso_sel).Groups(G).Priz(P).Triphase_Phase_Mode >= 1 Then
-                                                        If hr And 1 = 1 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_00 / 1000
-                                                        If hr And 2 = 2 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_15 / 1000
-                                                        If hr And 4 = 4 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_30 / 1000
-                                                        If hr And 8 = 8 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_45 / 1000
+                                                        If (hr And 1) = 1 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_00 / 1000
+                                                        If (hr And 2) = 2 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_15 / 1000
+                                                        If (hr And 4) = 4 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_30 / 1000
+                                                        If (hr And 8) = 8 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_45 / 1000
                                                     End If
                                                     If RGZ(ResGZConso_sel).Groups(G).Priz(P).Triphase_Phase_Mode >= 2 Then
-                                                        If hr And 1 = 1 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_00 / 1000
-                                                        If hr And 2 = 2 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_15 / 1000
-                                                        If hr And 4 = 4 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_30 / 1000
-                                                        If hr And 8 = 8 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_45 / 1000
+                                                        If (hr And 1) = 1 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_00 / 1000
+                                                        If (hr And 2) = 2 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_15 / 1000
+                                                        If (hr And 4) = 4 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_30 / 1000
+                                                        If (hr And 8) = 8 Then energy_j = energy_j + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_45 / 1000
                                                     End If
                                                 End If
                                             End If
@@ -1507,26 +1507,26 @@ Fin_Recherche:
                                             Dim hr As Byte = RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Flags_Hour
                                             If (hr And &HF) > 0 Then
                                                 If RGZ(ResGZConso_sel).Groups(G).Priz(P).Type <> 10 Then
-                                                    If hr And 1 = 1 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_00 / 1000
-                                                    If hr And 2 = 2 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_15 / 1000
-                                                    If hr And 4 = 4 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_30 / 1000
-                                                    If hr And 8 = 8 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_45 / 1000
+                                                    If (hr And 1) = 1 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_00 / 1000
+                                                    If (hr And 2) = 2 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_15 / 1000
+                                                    If (hr And 4) = 4 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_30 / 1000
+                                                    If (hr And 8) = 8 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_45 / 1000
                                                 Else
-                                                    If hr And 1 = 1 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_00 / 1000
-                                                    If hr And 2 = 2 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_15 / 1000
-                                                    If hr And 4 = 4 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_30 / 1000
-                                                    If hr And 8 = 8 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_45 / 1000
+                                                    If (hr And 1) = 1 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_00 / 1000
+                                                    If (hr And 2) = 2 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_15 / 1000
+                                                    If (hr And 4) = 4 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_30 / 1000
+                                                    If (hr And 8) = 8 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP1_45 / 1000
                                                     If RGZ(ResGZConso_sel).Groups(G).Priz(P).Triphase_Phase_Mode >= 1 Then
-                                                        If hr And 1 = 1 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_00 / 1000
-                                                        If hr And 2 = 2 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_15 / 1000
-                                                        If hr And 4 = 4 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_30 / 1000
-                                                        If hr And 8 = 8 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_45 / 1000
+                                                        If (hr And 1) = 1 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_00 / 1000
+                                                        If (hr And 2) = 2 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_15 / 1000
+                                                        If (hr And 4) = 4 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_30 / 1000
+                                                        If (hr And 8) = 8 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP2_45 / 1000
                                                     End If
                                                     If RGZ(ResGZConso_sel).Groups(G).Priz(P).Triphase_Phase_Mode >= 2 Then
-                                                        If hr And 1 = 1 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_00 / 1000
-                                                        If hr And 2 = 2 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_15 / 1000
-                                                        If hr And 4 = 4 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_30 / 1000
-                                                        If hr And 8 = 8 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_45 / 1000
+                                                        If (hr And 1) = 1 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_00 / 1000
+                                                        If (hr And 2) = 2 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_15 / 1000
+                                                        If (hr And 4) = 4 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_30 / 1000
+                                                        If (hr And 8) = 8 Then Energy = Energy + RGZ(ResGZConso_sel).Groups(G).Priz(P).Conso(i).Energy1.ValueP3_45 / 1000
                                                     End If
                                                 End If
                                             End If

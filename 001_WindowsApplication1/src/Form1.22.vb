@@ -486,7 +486,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub DTP_Conso_Day_ValueChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub DTP_Conso_Day_ValueChanged(sender As System.Object, e As System.EventArgs) Handles MonthCalendar2.DateChanged
         Dim Jour As DateTime
         Dim ts As System.TimeSpan
         Dim d As Integer

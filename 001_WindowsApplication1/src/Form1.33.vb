@@ -92,5 +92,8 @@ Partial Public Class Form1
         L_WeekofYear.Text = CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(Debut, CalendarWeekRule.FirstFourDayWeek, DayOfWeek.Monday).ToString
         Trace_Calendar(False)
         Panel_Calendar.Invalidate()
+        ' The week and its dates are shown while a calendar is displayed.
+        Panel_Week_Edit.Visible = Cal_sel >= 0
+        Panel_Calendar_infos.Visible = Cal_sel >= 0
     End Sub
 End Class
