@@ -1,4 +1,4 @@
-''' <summary>
+﻿''' <summary>
 ''' The preferences tab: each preference saved in Preferences.cfg is restored at the next start.
 ''' </summary>
 Public Class Preferences_Tests
@@ -41,6 +41,22 @@ Public Class Preferences_Tests
         Assert.Equal(5, WindowsApplication1.Variables_Globales.Prefs_AutoDownloadJour)
         Assert.Equal(22, WindowsApplication1.Variables_Globales.Prefs_AutoDownloadHeure)
         Assert.Equal(215, U(U.Length - 1))
+    End Sub
+
+    <Fact>
+    Public Sub A_Created_Theme_Folder_Gets_Its_Read_Me_And_Its_Themes_Are_Listed()
+        Executer(Sub() A_Created_Theme_Folder_Gets_Its_Read_Me_And_Its_Themes_Are_Listed_Corps())
+    End Sub
+
+    Private Sub A_Created_Theme_Folder_Gets_Its_Read_Me_And_Its_Themes_Are_Listed_Corps()
+        Dim F = Connecter_Admin()
+        Cliquer(F.But_Create_Theme)
+        Dim Dossier As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), WindowsApplication1.My.MyProject.Application.Info.AssemblyName, "Themes")
+        Assert.True(IO.File.Exists(IO.Path.Combine(Dossier, WindowsApplication1.Langue.ThemeInfoFile(WindowsApplication1.Langue.LG_Sel))))
+        IO.Directory.CreateDirectory(IO.Path.Combine(Dossier, "Hiver"))
+        IO.File.WriteAllBytes(IO.Path.Combine(Dossier, "Hiver", "fond.jpg"), New Byte() {})
+        F.Create_List_themes()
+        Assert.Contains("Hiver", F.CB_Themes.Items.Cast(Of String)())
     End Sub
 
     <Fact>

@@ -1,4 +1,4 @@
-''' <summary>
+﻿''' <summary>
 ''' Synchronisation over the network with the stand-in master plug.
 ''' </summary>
 Public Class Sync_Tests
@@ -150,6 +150,9 @@ Public Class Sync_Tests
         Dim Csv As String = IO.Path.Combine(Manager_Start_Tests.Dossier_Temporaire(), "proprietes.csv")
         WindowsApplication1.Fichiers.Save_Properties_Csv(Csv, L.DataGridView1)
         Assert.Contains("DC:AD:9E:00:00:01", IO.File.ReadAllText(Csv))
+        WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Port = Port_Libre()
+        Cliquer(L.But_Refresh)
+        Assert.Equal(WindowsApplication1.Langue.LG_Connexion_LAN_Err(WindowsApplication1.Langue.LG_Sel), L.DataGridView1.Rows(0).Cells(5).Value)
         L.Close()
     End Sub
 
@@ -181,23 +184,33 @@ Public Class Sync_Tests
         Executer(Sub() A_Master_That_Does_Not_Answer_Is_Reported_By_The_Status_Window_Corps())
     End Sub
 
-    Private Sub A_Master_That_Does_Not_Answer_Is_Reported_By_The_Status_Window_Corps()
+    Private Shared Function Port_Libre() As Integer
         Dim Libre As New Net.Sockets.UdpClient(0)
-        Dim Port As Integer = CType(Libre.Client.LocalEndPoint, Net.IPEndPoint).Port
+        Port_Libre = CType(Libre.Client.LocalEndPoint, Net.IPEndPoint).Port
         Libre.Close()
-        Download_Job_Tests.Reseau_Sur_Prise(Port)
+    End Function
+
+    Private Sub A_Master_That_Does_Not_Answer_Is_Reported_By_The_Status_Window_Corps()
+        Download_Job_Tests.Reseau_Sur_Prise(Download_Job_Tests.Demarrer_Prise())
         Dim S As New WindowsApplication1.Form_Statut
         S.StatutLive_Res_sel = 0
         S.StatutLive_Group_sel = 0
         S.StatutLive_GZ_sel = 0
         S.Show()
+        Dim Fin As Date = Date.Now.AddSeconds(10)
+        Do While S.L_GZ_Version.Text = "-" And Date.Now < Fin
+            Application.DoEvents()
+        Loop
+        Assert.Equal("3.05A", S.L_GZ_Version.Text)
+        WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Port = Port_Libre()
         Dim Attendu As String = WindowsApplication1.Langue.LG_Connexion_LAN_Err(WindowsApplication1.Langue.LG_Sel)
-        Dim Fin As Date = Date.Now.AddSeconds(30)
+        Fin = Date.Now.AddSeconds(30)
         Do While S.L_USB_Status.Text <> Attendu And Date.Now < Fin
             Application.DoEvents()
         Loop
         Assert.Equal(Attendu, S.L_USB_Status.Text)
         Assert.Equal("-", S.L_GZ_Version.Text)
+        Assert.Equal("N/A", S.L_RSSI.Text)
         S.Close()
     End Sub
 

@@ -1629,7 +1629,7 @@ Fin_Recherche:
     Public Function Save_Info_Themes() As Boolean
         Save_Info_Themes = False
         Try
-            Dim SW As New StreamWriter(System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\MySelviVik\Themes\" & ThemeInfoFile(LG_Sel), False, System.Text.Encoding.Default)
+            Dim SW As New StreamWriter(System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\" & My.Application.Info.AssemblyName & "\Themes\" & ThemeInfoFile(LG_Sel), False, System.Text.Encoding.Default)
             Try
                 SW.WriteLine(LG_Info_Theme(LG_Sel))
                 Save_Info_Themes = True

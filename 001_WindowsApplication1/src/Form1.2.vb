@@ -56,7 +56,7 @@ Partial Public Class Form1
     ''' The path is built once, when the form is constructed, from the current user's Documents
     ''' folder.
     ''' </summary>
-    Dim logo_accueil As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\MySelviVik\Themes\logo.png"
+    Dim logo_accueil As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & My.Application.Info.AssemblyName & "\Themes\logo.png"
     Dim Conso_Fly_Moy As Double = 0
     Dim Conso_Fly_max As Double = 0
     Dim Conso_Fly_total As Double = 0

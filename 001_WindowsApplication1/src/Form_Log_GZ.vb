@@ -62,7 +62,7 @@ Public Class Form_Log_GZ
                     ElseIf .MAC = 0 Then
                         DataGridView1.Rows(Ligne).Cells(5).Value = LG_StatutGZPairing(LG_Sel)
                     Else
-                        DataGridView1.Rows(Ligne).Cells(5).Value = LG_ConnexionRF_Err(LG_Sel)
+                        DataGridView1.Rows(Ligne).Cells(5).Value = Statut.Erreur_Statut(R)
                     End If
                 End With
             Next

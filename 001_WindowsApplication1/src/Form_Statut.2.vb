@@ -28,14 +28,11 @@ Partial Public Class Form_Statut
             If Z > 0 And RF_EN Then RF_Success += 1
         ElseIf Not AnnulerStatus Then
             Nb_Err += 1
-            If Comm_Result = 0 Then
-                L_USB_Status.Text = LG_ConnexionRF_Err(LG_Sel)
-            ElseIf (RGZ(R).Flags And 1) = 0 Then
-                L_USB_Status.Text = LG_Connexion_LAN_Err(LG_Sel)
-            Else
-                L_USB_Status.Text = LG_Connexion_WAN_Err(LG_Sel)
-            End If
+            L_USB_Status.Text = Erreur_Statut(R)
             L_USB_Status.ForeColor = Color.Red
+            ' No value of an earlier answer stays under the error, as before any answer.
+            L_GZ_Version.Text = "-"
+            L_RSSI.Text = "N/A"
         End If
         If Transaction_Count > 0 Then L_Res_Transaction.Text = String.Format("{0}/{1} ({2}%)", Transaction_Success, Transaction_Count, Transaction_Success * 100 \ Transaction_Count)
         If RF_Count > 0 Then L_Res_RF.Text = String.Format("{0}/{1} ({2}%)", RF_Success, RF_Count, RF_Success * 100 \ RF_Count)
@@ -77,6 +74,16 @@ Partial Public Class Form_Statut
             End If
         Next
         Return False
+    End Function
+
+    ''' <summary>
+    ''' Why the last Lire_Statut failed: the master answered without the module's status (radio),
+    ''' or the master itself was silent on the network's local or remote address.
+    ''' </summary>
+    Friend Function Erreur_Statut(ByVal R As Integer) As String
+        If Comm_Result = 0 Then Return LG_ConnexionRF_Err(LG_Sel)
+        If (RGZ(R).Flags And 1) = 0 Then Return LG_Connexion_LAN_Err(LG_Sel)
+        Return LG_Connexion_WAN_Err(LG_Sel)
     End Function
 
     Friend ReadOnly Property Reponse_Statut() As Byte()
