@@ -84,10 +84,7 @@ Public Class Login_Tests
     End Sub
 
     Private Sub An_Admin_After_A_Restricted_User_Gets_Every_Control_Back_Corps()
-        Dim F = Manager()
-        F.T_Login.Text = "admin"
-        F.T_PassWord.Text = "admin"
-        Entree(F.T_PassWord)
+        Dim F = Connecter_Admin()
         Repondre("Form_New_Network", Sub(D)
                                         CType(D, WindowsApplication1.Form_New_Network).L_inputname_New.Text = "Maison"
                                         D.DialogResult = DialogResult.OK
@@ -132,10 +129,7 @@ Public Class Login_Tests
     End Sub
 
     Private Sub The_User_Dialog_Stays_Open_On_A_Refused_Entry_Corps()
-        Dim F = Manager()
-        F.T_Login.Text = "admin"
-        F.T_PassWord.Text = "admin"
-        Entree(F.T_PassWord)
+        Dim F = Connecter_Admin()
         Dim Ouvert As Boolean = False
         Repondre("Form_Add_User", Sub(D)
                                       Dim U = CType(D, WindowsApplication1.Form_Add_User)
