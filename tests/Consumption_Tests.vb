@@ -12,8 +12,6 @@ Public Class Consumption_Tests
         Dim Port As Integer = Download_Job_Tests.Demarrer_Prise()
         Dim F = Download_Job_Tests.Reseau_Sur_Prise(Port)
         F.Create_TV_Reseau()
-        ' Away from the day strip that the tab shows under the screen's centre.
-        Cursor.Position = Point.Empty
         WindowsApplication1.Variables_Globales.Req_Rebuild_TV_conso = True
         F.TabControl1.SelectedIndex = WindowsApplication1.Variables_Globales.Onglets.Conso
         Application.DoEvents()
@@ -204,6 +202,8 @@ Public Class Consumption_Tests
         WindowsApplication1.Variables_Globales.Compare_Win_Count = 0
         Cliquer(F.But_Comparateur)
         Assert.Contains(String.Format("{0:0.000} kWh", 1.38), IO.File.ReadAllText(Dossier & "Comparateur_1.html", Text.Encoding.Default))
+        F.MonthCalendar2.SetDate(Date.Today.AddDays(-2))
+        Assert.Equal(3657, F.HScrollBar_Consos.Value)
 
         F.Check_Conso_Categories.Checked = True
         F.TV_Categories.Nodes(0).Checked = False

@@ -31,9 +31,10 @@ Partial Public Class Form1
         ' MinDate is recomputed on every click because all day indexes below are counted from it.
         ' It moves forward by one day each calendar day.
         MonthCalendar2.MinDate = New Date(DateTimeNow.Year, DateTimeNow.Month, DateTimeNow.Day, 0, 0, 0, 0).Subtract(New TimeSpan(3659, 0, 0, 0))   ' we go back to 10 years
+        ' The range is set: the user's next pick of a day is handled again.
+        DTP_Conso_Day_Event = True
 
-        ' The two flags above are set before the guards, so they change even when the method exits
-        ' early.
+        ' This flag is set before the guards, so it changes even when the method exits early.
         Conso_Event_EN = True
 
         ' No network is selected for consumption, so there is nothing to compare.
