@@ -1,4 +1,4 @@
-﻿''' <summary>
+''' <summary>
 ''' The calendar tab driven from its buttons: create, step between weeks, duplicate a week,
 ''' export then import, and the list found again after a restart.
 ''' </summary>

@@ -1,4 +1,4 @@
-﻿''' <summary>
+''' <summary>
 ''' The consumption tab: a plug picked in its tree, its readings collected from the stand-in
 ''' master plug, and the hourly buffer the graphs draw from.
 ''' </summary>
@@ -112,7 +112,8 @@ Public Class Consumption_Tests
 
     ''' <summary>
     ''' What a master writes on the key for one plug: its ID, the current hour, then one hour
-    ''' record a value, oldest first, each with four equal quarters at 230 V.
+    ''' record a value, oldest first, each with four equal quarters at 230 V; of the current hour
+    ''' only the quarters flagged in Quarts_Finis are finished.
     ''' </summary>
     Private Shared Function Fiche(ByVal Id As UInteger, ByVal Quarts_Finis As Byte, ByVal ParamArray Quarts() As Integer) As Byte()
         Dim Maintenant As Integer = WindowsApplication1.Utils.Convert_DateToGZDate(Date.Now)

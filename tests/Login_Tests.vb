@@ -1,4 +1,4 @@
-﻿Imports System.Reflection
+Imports System.Reflection
 
 ''' <summary>
 ''' The home screen: logging in, users, the language flags and the mails.
@@ -84,12 +84,7 @@ Public Class Login_Tests
     End Sub
 
     Private Sub An_Admin_After_A_Restricted_User_Gets_Every_Control_Back_Corps()
-        Dim F = Connecter_Admin()
-        Repondre("Form_New_Network", Sub(D)
-                                        CType(D, WindowsApplication1.Form_New_Network).L_inputname_New.Text = "Maison"
-                                        D.DialogResult = DialogResult.OK
-                                    End Sub)
-        Cliquer(F.But_Add_Reseau)
+        Dim F = Download_Job_Tests.Reseau_Sur_Prise(1)
         For Each Nom As String In New String() {"Chef", "Invite"}
             Dim U As New WindowsApplication1.Form_Add_User
             U.Mode = "ADDUSER"

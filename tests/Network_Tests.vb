@@ -1,4 +1,4 @@
-﻿''' <summary>
+''' <summary>
 ''' The network tab: networks, groups and plugs built from the buttons, the tree's right-click
 ''' panel, save and load.
 ''' </summary>
@@ -120,17 +120,6 @@ Public Class Network_Tests
         Assert.Equal(1, Groupe.Priz(1).Location_Index)
     End Sub
 
-    Private Shared Function Noeud_De(ByVal F As WindowsApplication1.Form1, ByVal Prise As Integer) As TreeNode
-        Dim Nom As String = WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(Prise).Name
-        For Each N As TreeNode In F.TV_Reseau.Nodes(0).Nodes(0).Nodes
-            If N.Text = Nom Then Return N
-            For Each Enfant As TreeNode In N.Nodes
-                If Enfant.Text = Nom Then Return Enfant
-            Next
-        Next
-        Return Nothing
-    End Function
-
     <Fact>
     Public Sub Locations_Reordered_And_A_Plug_Moved_Up_Keep_Each_Plug_In_Its_Place()
         Executer(Sub() Locations_Reordered_And_A_Plug_Moved_Up_Keep_Each_Plug_In_Its_Place_Corps())
@@ -153,13 +142,13 @@ Public Class Network_Tests
         Cliquer(F.But_location_List)
         F.CB_Location.SelectedIndex = 1
 
-        F.TV_Reseau.SelectedNode = Noeud_De(F, 2)
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0).Nodes(0).Nodes(1)
         Assert.Equal(2, WindowsApplication1.Variables_Globales.GZ_sel)
         Cliquer(F.But_TVRes_Up)
         Assert.Equal(Maitre, Groupe().Priz(0).Name)
         Assert.Equal(0, Groupe().Priz(2).RepeaterRF1_ind)
 
-        F.TV_Reseau.SelectedNode = Noeud_De(F, 2)
+        F.TV_Reseau.SelectedNode = F.TV_Reseau.Nodes(0).Nodes(0).Nodes(1)
         F.CB_Location.SelectedIndex = 2
         Repondre("Form_Location", Sub(D)
                                       Dim L = CType(D, WindowsApplication1.Form_Location)

@@ -1,4 +1,4 @@
-﻿''' <summary>
+''' <summary>
 ''' The preferences tab: each preference saved in Preferences.cfg is restored at the next start.
 ''' </summary>
 Public Class Preferences_Tests

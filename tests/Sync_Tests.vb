@@ -1,4 +1,4 @@
-﻿''' <summary>
+''' <summary>
 ''' Synchronisation over the network with the stand-in master plug.
 ''' </summary>
 Public Class Sync_Tests

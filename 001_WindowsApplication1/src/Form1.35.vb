@@ -1,4 +1,4 @@
-﻿''' <summary>
+''' <summary>
 ''' Home screen: logging in, the language flags, the hover of the user buttons and the About box.
 ''' </summary>
 Partial Public Class Form1
