@@ -49,6 +49,33 @@ Public Class Consumption_Tests
         Assert.False(WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Conso_Alerte_Present)
     End Sub
 
+    <Fact>
+    Public Sub The_Fly_Overs_Wait_For_A_Network_And_Part_Their_Labels_From_The_Values()
+        Executer(Sub() The_Fly_Overs_Wait_For_A_Network_And_Part_Their_Labels_From_The_Values_Corps())
+    End Sub
+
+    Private Sub The_Fly_Overs_Wait_For_A_Network_And_Part_Their_Labels_From_The_Values_Corps()
+        Dim F = Connecter_Admin()
+        WindowsApplication1.Variables_Globales.ResGZConso_sel = -1
+        WindowsApplication1.Variables_Globales.GroupGZConso_sel = -1
+        WindowsApplication1.Variables_Globales.GZConso_sel = -1
+        F.TabControl1.SelectedIndex = WindowsApplication1.Variables_Globales.Onglets.Conso
+        Application.DoEvents()
+        Evenement(F.Pic_Consos_40_Days, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 40, 50, 0))
+        Assert.False(F.P_Fly_Conso.Visible)
+
+        Download_Job_Tests.Reseau_Sur_Prise(1)
+        WindowsApplication1.Variables_Globales.ResGZConso_sel = 0
+        WindowsApplication1.Variables_Globales.GroupGZConso_sel = 0
+        WindowsApplication1.Variables_Globales.GZConso_sel = 0
+        WindowsApplication1.Langue.LG_Sel = 0
+        Evenement(F.Pic_Consos_40_Days, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 40, 50, 0))
+        Assert.StartsWith("Total : 0", F.L_Fly2.Text)
+        Evenement(F.Pic_Conso_Courbe, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 6 * 22 + 2, 50, 0))
+        Dim Plage = GetType(WindowsApplication1.Form1).GetField("Conso_Plage_15mn", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Assert.Equal("Période 6:00 - 6:15", Plage.GetValue(F))
+    End Sub
+
     <Theory>
     <InlineData(1, 2)>
     <InlineData(10, 3)>

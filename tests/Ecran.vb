@@ -47,8 +47,6 @@ Public Module Ecran
         WindowsApplication1.Variables_Globales.Firmware_Update_Status = 0
         Dim F As WindowsApplication1.Form1 = WindowsApplication1.My.MyProject.Forms.Form1
         F.Show()
-        ' Away from the consumption tab's day strip, which lies under the screen's centre.
-        Cursor.Position = Point.Empty
         WindowsApplication1.Fichiers.Folder_Files = CStr(Cle.GetValue("Files_Folder"))
         F.Create_TV_Reseau()
         F.Create_Calendar_List()

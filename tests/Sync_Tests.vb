@@ -157,6 +157,59 @@ Public Class Sync_Tests
     End Sub
 
     <Fact>
+    Public Sub The_Module_Properties_End_On_A_Silent_Master_And_On_Cancel()
+        Executer(Sub() The_Module_Properties_End_On_A_Silent_Master_And_On_Cancel_Corps())
+    End Sub
+
+    ''' <summary>
+    ''' A master out of reach behind a router: its port takes the frames and answers none before a
+    ''' minute has gone, so that a poll without a timeout fails the test rather than hangs it.
+    ''' </summary>
+    Private Shared Function Maitre_Muet(ByVal Debut As Date) As Integer
+        Dim Muet As New Net.Sockets.UdpClient(0)
+        Dim Fil As New Threading.Thread(Sub()
+                                            Dim Source As Net.IPEndPoint = Nothing
+                                            Do
+                                                Muet.Receive(Source)
+                                                Threading.Thread.Sleep(Math.Max(0, CInt((Debut.AddMinutes(1) - Date.Now).TotalMilliseconds)))
+                                                Muet.Send(New Byte() {0}, 1, Source)
+                                            Loop
+                                        End Sub)
+        Fil.IsBackground = True
+        Fil.Start()
+        Return CType(Muet.Client.LocalEndPoint, Net.IPEndPoint).Port
+    End Function
+
+    Private Sub The_Module_Properties_End_On_A_Silent_Master_And_On_Cancel_Corps()
+        Dim Debut As Date = Date.Now
+        Download_Job_Tests.Reseau_Sur_Prise(Maitre_Muet(Debut))
+        WindowsApplication1.Variables_Globales.ResGZ_sel = 0
+        WindowsApplication1.Variables_Globales.GroupGZ_sel = -1
+        WindowsApplication1.Variables_Globales.LocGZ_Sel = -1
+        WindowsApplication1.Variables_Globales.GZ_sel = -1
+        Dim L As New WindowsApplication1.Form_Log_GZ
+        L.Show()
+        Dim Fin As String = WindowsApplication1.Langue.LG_ProprieteEnd(WindowsApplication1.Langue.LG_Sel)
+        Do While L.L_Status.Text <> Fin
+            Application.DoEvents()
+        Loop
+        Assert.InRange((Date.Now - Debut).TotalSeconds, 0, 20)
+        Dim Muet As String = WindowsApplication1.Langue.LG_Connexion_LAN_Err(WindowsApplication1.Langue.LG_Sel)
+        Assert.Equal(Muet, L.DataGridView1.Rows(0).Cells(5).Value)
+
+        Dim Annule As New Timer With {.Interval = 500}
+        AddHandler Annule.Tick, Sub() If Not L.But_Refresh.Enabled Then Cliquer(L.But_Quit)
+        Annule.Start()
+        Debut = Date.Now
+        Cliquer(L.But_Refresh)
+        Annule.Dispose()
+        Assert.InRange((Date.Now - Debut).TotalSeconds, 0, 5)
+        Assert.Equal(Fin, L.L_Status.Text)
+        Assert.Equal(Muet, L.DataGridView1.Rows(0).Cells(5).Value)
+        L.Close()
+    End Sub
+
+    <Fact>
     Public Sub Live_Consumption_Shows_The_Connection_To_The_Master()
         Executer(Sub() Live_Consumption_Shows_The_Connection_To_The_Master_Corps())
     End Sub

@@ -9,10 +9,10 @@ Partial Public Class Form1
     Private Sub Pic_Consos_40_Days_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pic_Consos_40_Days.MouseMove
         Dim i, Offset, ind, Hindex, Px, Left_Fly As Integer
         Dim A1 As Double
-        If e.Y < 5 Then
+        If e.Y < 5 Or ResGZConso_sel < 0 Then
             P_Fly_Conso.Visible = False
             Pic_Fly_Conso.Visible = False
-            Exit Sub   ' On quitte immédiatement si l'on est en dehors du graphique
+            Exit Sub   ' On quitte immédiatement si l'on est en dehors du graphique ou sans réseau choisi
         End If
 
         ' This 15-day offset and the 0..3629 clamp are repeated in Conso_GetMaxMonth and

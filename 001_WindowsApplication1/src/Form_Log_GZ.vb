@@ -5,6 +5,7 @@
 Public Class Form_Log_GZ
     Private Annuler As Boolean
     Private Lecture As Boolean
+    Private Statut As Form_Statut
 
     Private Sub Form_Log_GZ_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = LG_ProprieteTitre(LG_Sel) & " - " & RGZ(ResGZ_sel).Name
@@ -29,10 +30,10 @@ Public Class Form_Log_GZ
     ''' </summary>
     Private Sub Lire_Modules()
         Dim R As Integer = ResGZ_sel
-        Dim Statut As New Form_Statut
         Dim TypeGZ As String = ""
         Dim Loc As String
 
+        Statut = New Form_Statut
         Lecture = True
         Annuler = False
         But_Refresh.Enabled = False
@@ -99,6 +100,7 @@ Public Class Form_Log_GZ
     Private Sub But_Quit_Click(sender As Object, e As System.EventArgs) Handles But_Quit.Click
         If Lecture Then
             Annuler = True
+            Statut.AnnulerStatus = True
         Else
             Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         End If

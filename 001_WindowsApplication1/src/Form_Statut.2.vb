@@ -52,6 +52,7 @@ Partial Public Class Form_Statut
         If Comm_Lan.TX_Buf Is Nothing Then
             ReDim Comm_Lan.RX_Buf(220)
             ReDim Comm_Lan.TX_Buf(300)
+            TimeOutSocket = 2000
         End If
         If (RGZ(R).Flags And 1) = 0 Then
             DestIP = RGZ(R).Groups(G).IP

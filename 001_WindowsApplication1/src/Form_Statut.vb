@@ -81,7 +81,7 @@ Public Class Form_Statut
     End Structure
 
     Private Send_Pending As Boolean
-    Private AnnulerStatus As Boolean
+    Friend AnnulerStatus As Boolean
     Private TimeOutSocket As Integer
     Private Nb_Err As Integer
 

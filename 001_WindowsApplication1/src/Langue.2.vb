@@ -749,10 +749,10 @@ Partial Module Langue
         LG_Sel_EnergyType_Network = New String() {"Réseau :", "Network:", "Netzwerk:", "Red:", "Rete:"}
         LG_Sel_EnergyType_Repeat_Settings = New String() {"Appliquer ce choix aux autres réseaux", "Apply this choice to the other networks", "Diese Auswahl auf die anderen Netzwerke anwenden", "Aplicar esta elección a las otras redes", "Applica questa scelta alle altre reti"}
         LG_Sel_EnergyType_Title = New String() {"Types d'énergie", "Energy types", "Energiearten", "Tipos de energía", "Tipi di energia"}
-        LG_Conso_Fly_Moy = New String() {"Moyenne :", "Average:", "Durchschnitt:", "Media:", "Media:"}
-        LG_Conso_Fly_Total = New String() {"Total :", "Total:", "Gesamt:", "Total:", "Totale:"}
-        LG_Conso_Horaire = New String() {"Heure", "Hour", "Stunde", "Hora", "Ora"}
-        LG_Conso_Periode = New String() {"Période", "Period", "Zeitraum", "Periodo", "Periodo"}
+        LG_Conso_Fly_Moy = New String() {"Moyenne : ", "Average: ", "Durchschnitt: ", "Media: ", "Media: "}
+        LG_Conso_Fly_Total = New String() {"Total : ", "Total: ", "Gesamt: ", "Total: ", "Totale: "}
+        LG_Conso_Horaire = New String() {"Heure ", "Hour ", "Stunde ", "Hora ", "Ora "}
+        LG_Conso_Periode = New String() {"Période ", "Period ", "Zeitraum ", "Periodo ", "Periodo "}
         LG_Date_Master_KO = New String() {"Echec de la mise à l'heure", "Setting the clock failed", "Uhrzeit stellen fehlgeschlagen", "La puesta en hora ha fallado", "Impostazione dell'ora non riuscita"}
         LG_Date_Master_OK = New String() {"Le maître est à l'heure", "The master's clock is set", "Die Uhr des Masters ist gestellt", "El maestro está en hora", "Il master è all'ora giusta"}
         LG_Inconnu = New String() {"Inconnu", "Unknown", "Unbekannt", "Desconocido", "Sconosciuto"}
