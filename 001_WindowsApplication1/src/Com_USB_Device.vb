@@ -56,12 +56,12 @@ Module Com_USB_Device
         TX_Trame(4) = addr_ip(2)
         TX_Trame(5) = addr_ip(3)
 
-        TX_Trame(6) = RGZ(R).Groups(G).Port
+        TX_Trame(6) = RGZ(R).Groups(G).Port And &HFF
         ' Port low byte first, then high byte.
         TX_Trame(7) = RGZ(R).Groups(G).Port >> 8
 
         TX_Trame(8) = RGZ(R).Groups(G).Priz(Z).Order_Num
-        TX_Trame(9) = RGZ(R).Groups(G).RF_ID
+        TX_Trame(9) = RGZ(R).Groups(G).RF_ID And &HFF
         TX_Trame(10) = RGZ(R).Groups(G).RF_ID >> 8
         TX_Trame(11) = RGZ(R).Groups(G).Priz(Z).Param1
         TX_Trame(12) = RGZ(R).Groups(G).Priz(Z).GZ_Mode
