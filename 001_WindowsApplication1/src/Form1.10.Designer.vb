@@ -91,7 +91,7 @@ Partial Class Form1
         'Pic_But_Add_User
         '
         Me.Pic_But_Add_User.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Pic_But_Add_User.Image = My.Resources.Resources.p_pwdch_idle
+        Me.Pic_But_Add_User.Image = My.Resources.Resources.p_aduser_idle
         Me.Pic_But_Add_User.Location = New System.Drawing.Point(358, 158)
         Me.Pic_But_Add_User.Name = "Pic_But_Add_User"
         Me.Pic_But_Add_User.Size = New System.Drawing.Size(100, 100)
@@ -101,7 +101,7 @@ Partial Class Form1
         'Pic_But_Chg_Password
         '
         Me.Pic_But_Chg_Password.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Pic_But_Chg_Password.Image = My.Resources.Resources.p_aduser_idle
+        Me.Pic_But_Chg_Password.Image = My.Resources.Resources.p_pwdch_idle
         Me.Pic_But_Chg_Password.Location = New System.Drawing.Point(544, 158)
         Me.Pic_But_Chg_Password.Name = "Pic_But_Chg_Password"
         Me.Pic_But_Chg_Password.Size = New System.Drawing.Size(100, 100)
