@@ -16,6 +16,7 @@ Partial Public Class Form1
 
         Dim ID As String = ""
         Get_GZ_Type(Rgz(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).MAC, ID, Type)
+        L_TypeGZ.Text = ""
         If Rgz(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Hi_Firmware > 1 Then
             Dim v As String = ""
             If Rgz(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).ID_Firmware <> "#" Then
