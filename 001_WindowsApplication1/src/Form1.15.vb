@@ -182,6 +182,7 @@ Try_Again:
                             If Form_NewGZ.L_inputname_New.Text.ToUpper = RGZ(R).Name.ToUpper Then
                                 ' doublon de nom
                                 If R <> ResGZ_sel Then
+                                    Reseau_Event_EN = True
                                     If MsgBox(LG_Reseau_Doublon(LG_Sel), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.Critical) = MsgBoxResult.Cancel Then
                                         Exit Sub
                                     Else
@@ -199,8 +200,8 @@ Try_Again:
                     Try
                         ' The file is moved first, so the network name and display change only if
                         ' the move succeeds. File.Move throws if the target exists or the source
-                        ' is missing, and the Catch then leaves everything as it was without a
-                        ' message.
+                        ' is missing, and the Catch then leaves everything as it was and shows
+                        ' the error.
                         File.Move(fichier1, fichier2)
                         RGZ(ResGZ_sel).Name = Form_NewGZ.L_inputname_New.Text ' renomme le réseau
                         ' Root nodes of TV_Reseau are indexed like RGZ, one node per network in
@@ -221,6 +222,7 @@ Try_Again:
                         TV_Reseau_Set_Pictos()
 
                     Catch ex As Exception
+                        MsgBox(ex.Message, MsgBoxStyle.Critical, LG_Attention(LG_Sel))
                     End Try
                     Reseau_Event_EN = True
                 End If
