@@ -400,6 +400,7 @@ Partial Public Class Form1
                 End If
             End If
             CB_GZ_Cat2.Items.RemoveAt(CB_GZ_Cat2.SelectedIndex)
+            CB_GZ_Cat2.SelectedIndex = 0
 
             Aff_GZ_Categorie()
 
@@ -428,6 +429,7 @@ Partial Public Class Form1
                 End If
             End If
             CB_GZ_Cat3.Items.RemoveAt(CB_GZ_Cat3.SelectedIndex)
+            CB_GZ_Cat3.SelectedIndex = 0
 
             Aff_GZ_Categorie()
 
