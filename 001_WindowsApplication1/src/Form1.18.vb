@@ -16,6 +16,7 @@ Partial Public Class Form1
         Dim t As Integer
         Dim Str As String
         Dim Temp_TreeView1 As TreeNode
+        Dim Group_Created As Boolean = False
 
         Form_NewGZ.L_Commentaire_New.Text = ""
         Panel_OptionsActionsCalTreeView.Visible = False
@@ -80,9 +81,10 @@ LOOP_CREAT_CALENDAR_GROUP:
 
                 GroupCal_sel = Calendar_Groups_Count - 1
                 TV_Calendriers.SelectedNode = TV_Calendriers.Nodes(GroupCal_sel)
+                Group_Created = True
 
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Critical, LG_Attention(LG_Sel))
             End Try
         Else
             Beep()
@@ -93,9 +95,9 @@ LOOP_CREAT_CALENDAR_GROUP:
         AdaptAffichageCalendriers()
         Panel_Info_Cal.Enabled = False
         CheckIfNewInstall()
-        ' This is always reached, whether the group was created or refused, and it asks for a
+        ' This is reached only when the group was created, and it asks for a
         ' calendar in the group at GroupCal_sel.
-        create_calendar()
+        If Group_Created Then create_calendar()
     End Sub
 
     ''' <summary>
@@ -356,8 +358,9 @@ LOOP_CREAT_CALENDAR:
             If Form_Mask.ShowDialog = Windows.Forms.DialogResult.OK Then
                 If Form_NewGZ.L_inputname_New.Text <> "" Then
                     New_Name = Form_NewGZ.L_inputname_New.Text
+                    New_Name = New_Name.Replace("/", "_").Replace("\", "_").Replace(":", "_").Replace("*", "_").Replace("?", "_").Replace(Chr(34), "'").Replace("|", "_").Replace("<", "{").Replace(">", "}")
                     Old_name = Calendar_Groups(GroupCal_sel).Calendar_Infos(Cal_sel).Name
-                    Old_PathName = Calendar_Name
+                    Old_PathName = Calendar_Groups(GroupCal_sel).Calendar_Infos(Cal_sel).Path
                     If New_Name <> Calendar_Groups(GroupCal_sel).Calendar_Infos(Cal_sel).Name AndAlso New_Name <> "" Then
                         Try
                             New_pathname = Folder_Files & "\MySelviVik\Calendar\" & Calendar_Groups(GroupCal_sel).Name & "\" & New_Name & ".cfg"
@@ -375,9 +378,9 @@ LOOP_CREAT_CALENDAR:
                                         For j = 0 To RGZ(i).Groups_Count - 1
                                             If RGZ(i).Groups(j).Priz_Count > 0 Then
                                                 For k = 0 To RGZ(i).Groups(j).Priz_Count - 1
-                                                    ' The match is on the calendar name alone; the
-                                                    ' socket's Calendar_Group is not compared.
-                                                    If RGZ(i).Groups(j).Priz(k).Calendar_Name = Old_name Then
+                                                    ' The match is on the calendar name and the
+                                                    ' socket's Calendar_Group.
+                                                    If RGZ(i).Groups(j).Priz(k).Calendar_Name = Old_name AndAlso RGZ(i).Groups(j).Priz(k).Calendar_Group = Calendar_Groups(GroupCal_sel).Name Then
                                                         RGZ(i).Groups(j).Priz(k).Calendar_Name = Calendar_Groups(GroupCal_sel).Calendar_Infos(Cal_sel).Name
                                                     End If
                                                 Next
@@ -391,7 +394,7 @@ LOOP_CREAT_CALENDAR:
                             Form_Sel_Calendar.Creat_TreeView()
                             Aff_Priz_Infos()
                         Catch ex As Exception
-
+                            MsgBox(ex.Message, MsgBoxStyle.Critical, LG_Attention(LG_Sel))
                         End Try
                     End If
                 End If
@@ -408,6 +411,7 @@ LOOP_CREAT_CALENDAR:
             If Form_Mask.ShowDialog = Windows.Forms.DialogResult.OK Then
                 If Form_NewGZ.L_inputname_New.Text <> "" Then
                     New_GZ_Name = Form_NewGZ.L_inputname_New.Text
+                    New_GZ_Name = New_GZ_Name.Replace("/", "_").Replace("\", "_").Replace(":", "_").Replace("*", "_").Replace("?", "_").Replace(Chr(34), "'").Replace("|", "_").Replace("<", "{").Replace(">", "}")
                     ' This assumes the selected node is the group node, which holds when Cal_sel
                     ' is below 0.
                     If New_GZ_Name <> TV_Calendriers.SelectedNode.Text AndAlso New_GZ_Name <> "" Then
