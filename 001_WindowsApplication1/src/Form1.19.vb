@@ -67,7 +67,7 @@ Partial Public Class Form1
 
 
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             End Try
             ' These run after the Try, so buttons, tree icons and layout refresh even when a step
             ' above threw.
@@ -148,6 +148,7 @@ Partial Public Class Form1
 
 
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             End Try
             Set_But_Action_Cal()
         End If
@@ -197,14 +198,15 @@ Partial Public Class Form1
 
     Sub Control_Expiration_Date()
 
-        Dim C, cal, Time_Span_From_Now As Integer, A_Day_Expire, J_Day_Expire, Cal_Have_Dated As Boolean
+        Dim C, cal, Time_Span_From_Now As Integer, A_Day_Expire, J_Day_Expire, Cal_Have_Dated, Cal_Have_Expired As Boolean
         A_Day_Expire = False
         J_Day_Expire = False
         If Calendar_Groups_Count > 0 Then
             For C = 0 To Calendar_Groups_Count - 1
-                ' Cal_Have_Dated is reset for each group, while A_Day_Expire and J_Day_Expire
-                ' collect across all groups for the overall status below.
+                ' Cal_Have_Dated and Cal_Have_Expired are reset for each group, while A_Day_Expire
+                ' and J_Day_Expire collect across all groups for the overall status below.
                 Cal_Have_Dated = False
+                Cal_Have_Expired = False
                 If Calendar_Groups(C).Count > 0 Then
                     For cal = 0 To Calendar_Groups(C).Count - 1
                         With Calendar_Groups(C).Calendar_Infos(cal)
@@ -222,6 +224,7 @@ Partial Public Class Form1
                                 Cal_Have_Dated = True
                                 If Time_Span_From_Now <= 0 Then
                                     J_Day_Expire = True
+                                    Cal_Have_Expired = True
                                     TV_Calendriers.Nodes(C).Nodes(cal).ImageIndex = 18
                                     TV_Calendriers.Nodes(C).Nodes(cal).SelectedImageIndex = 18
                                 Else
@@ -238,7 +241,7 @@ Partial Public Class Form1
 
 
                 End If
-                If J_Day_Expire Then
+                If Cal_Have_Expired Then
                     TV_Calendriers.Nodes(C).ImageIndex = 73
                     TV_Calendriers.Nodes(C).SelectedImageIndex = 73
                 ElseIf Cal_Have_Dated = False Then
