@@ -258,6 +258,24 @@ Partial Public Class Form1
             End If
         End If
 
+        grh.Dispose()
+        font.Dispose()
+        fleche.Dispose()
+        dashPen.Dispose()
+        pen_white.Dispose()
+        pen.Dispose()
+        copy_pen.Dispose()
+        gray_brush.Dispose()
+        calendar_brush.Dispose()
+        calendar_brush2.Dispose()
+        Cal_back2.Dispose()
+        Cal_Back_Actif.Dispose()
+        Cal_BackPart_Actif.Dispose()
+        black_brush.Dispose()
+        Cal_BackTravail.Dispose()
+        Cal_BackFerie.Dispose()
+        Cal_BackTravailS.Dispose()
+
         Pic_Calendar.Image = Calendar_Bitmap
         Pic_Calendar.Invalidate()
     End Sub
