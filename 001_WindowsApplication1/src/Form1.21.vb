@@ -375,6 +375,12 @@ Partial Public Class Form1
         End If
         '  redessine 
 
+        g.Dispose()
+        MyBrush.Dispose()
+        MyBrush_1.Dispose()
+        MyPen.Dispose()
+        Fo.Dispose()
+        Fo2.Dispose()
         Pic_Watt_Echelle.Image = Conso_Watt_Bitmap
     End Sub
 
@@ -559,6 +565,20 @@ Partial Public Class Form1
 
         g.DrawLine(P_MOIS_Pen, 1, 51, 529, 51)
 
+        g.Dispose()
+        MyBrush_1.Dispose()
+        MyBrush_2.Dispose()
+        MyBrush_3.Dispose()
+        MyBrush_4.Dispose()
+        MyBrush_5.Dispose()
+        PenAxe_line.Dispose()
+        Pen_limit_axe.Dispose()
+        P_MOIS_Pen.Dispose()
+        Pen_FWheel.Dispose()
+        Pen_FBar.Dispose()
+        F1.Dispose()
+        FM.Dispose()
+        FM2.Dispose()
         Pic_Consos_40_Days.Image = Conso_40_Day_Bitmap
         ' Requests a repaint even though Image may already hold this same bitmap.
         Pic_Consos_40_Days.Invalidate()
