@@ -370,6 +370,14 @@ Partial Public Class Form1
             g1.DrawLine(penAlerteSeuil, 1, 308 - d, 527, 308 - d)
         End If
 
+        g1.Dispose()
+        Font_Scala8_8.Dispose() : Font_Scala8_10.Dispose() : Font_Arial10_8.Dispose() : Font_Arial10_10b.Dispose()
+        penGrille.Dispose() : penGrille_clair.Dispose() : penVert.Dispose() : penAlerteSeuil.Dispose() : brushTitre.Dispose()
+        brushConso_Easy_00.Dispose() : brushConso_Easy_15.Dispose() : brushConso_Easy_30.Dispose() : brushConso_Easy_45.Dispose()
+        brushConso_Alerte_00.Dispose() : brushConso_Alerte_15.Dispose() : brushConso_Alerte_30.Dispose() : brushConso_Alerte_45.Dispose()
+        brushJourClair.Dispose() : brushJourFonce.Dispose() : brushNuitClair.Dispose() : brushNuitFonce.Dispose()
+        brushFond_Jour.Dispose() : brushFond_Moy.Dispose()
+
         Pic_Conso_Courbe.Refresh()
 
     End Sub
@@ -378,8 +386,6 @@ Partial Public Class Form1
     ''' nothing.
     ''' </summary>
     Sub Conso_Draw_Bar(ByVal g1 As Graphics, ByVal x As Integer, ByVal y As Integer, ByVal Col As SolidBrush)
-        Dim penWhite As New Pen(Color.FromArgb(255, 255, 255))
-
         If y > 0 Then
             g1.FillRectangle(Col, x + 1, 308 - y, 5, y)
         End If
