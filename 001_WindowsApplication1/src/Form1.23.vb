@@ -67,6 +67,8 @@ Partial Public Class Form1
                 End If
             End If
 
+            Fond_Brush_2.Dispose()
+
             If MaxKWh_pixels > 0 Then
 
                 ' Both sides are scaled by VCoef_Graph_Conso, so this pixel test compares the
@@ -251,6 +253,14 @@ Partial Public Class Form1
                     e.Graphics.DrawString(STR_Conso2_NRJ2, Max_Font, Text_Brush, X1 + 101 + (W_NRJ1 - TextSize.Width) / 2 + 1, Y3 + H1 + 19)
                 End If
             End If
+
+            Graph_DrawPen.Dispose()
+            Text_Brush.Dispose()
+            Fond_Brush_1.Dispose()
+            Fond_Brush_2.Dispose()
+            Max_Font.Dispose()
+            Min_Font.Dispose()
+            Grap_Font.Dispose()
         End If
     End Sub
 
@@ -540,9 +550,9 @@ Partial Public Class Form1
         DTP_Au_2.MaxDate = MonthCalendar2.MaxDate
         DTP_Au_2.MinDate = MonthCalendar2.MinDate
 
+        DTP_Du_1.Value = DT
         DTP_Du_2.Value = DT
-        DTP_Du_2.Value = DT
-        DTP_Au_2.Value = DT
+        DTP_Au_1.Value = DT
         DTP_Au_2.Value = DT
 
         DTP_Conso_Day_Event = True
