@@ -190,19 +190,19 @@ Partial Public Class Form1
             For i As Integer = 0 To Categories_count - 1
                 Dim ch As Boolean = TV_Categories.Nodes(i).Checked
                 Categories(i).Cat1_Checked = ch
-                If Not ch Then TV_Categories.Nodes(i).ForeColor = Color.FromArgb(255, 140, 140, 140)
+                If Not ch Then TV_Categories.Nodes(i).ForeColor = Color.FromArgb(255, 140, 140, 140) Else TV_Categories.Nodes(i).ForeColor = Color.Empty
 
                 If Categories(i).Cat2_Count > 0 Then
                     For j As Integer = 0 To Categories(i).Cat2_Count - 1
                         Dim ch2 As Boolean = TV_Categories.Nodes(i).Nodes(j).Checked
                         Categories(i).Cat2(j).Cat2_Checked = ch2
-                        If Not ch2 Then TV_Categories.Nodes(i).Nodes(j).ForeColor = Color.FromArgb(255, 140, 140, 140)
+                        If Not ch2 Then TV_Categories.Nodes(i).Nodes(j).ForeColor = Color.FromArgb(255, 140, 140, 140) Else TV_Categories.Nodes(i).Nodes(j).ForeColor = Color.Empty
 
                         If Categories(i).Cat2(j).Cat3_Count > 0 Then
                             For k As Integer = 0 To Categories(i).Cat2(j).Cat3_Count - 1
                                 Dim ch3 As Boolean = TV_Categories.Nodes(i).Nodes(j).Nodes(k).Checked
                                 Categories(i).Cat2(j).Cat3(k).Cat3_Checked = ch3
-                                If Not ch3 Then TV_Categories.Nodes(i).Nodes(j).Nodes(k).ForeColor = Color.FromArgb(255, 140, 140, 140)
+                                If Not ch3 Then TV_Categories.Nodes(i).Nodes(j).Nodes(k).ForeColor = Color.FromArgb(255, 140, 140, 140) Else TV_Categories.Nodes(i).Nodes(j).Nodes(k).ForeColor = Color.Empty
 
                             Next
                         End If
@@ -347,13 +347,13 @@ Partial Public Class Form1
                                             End If
                                         Next
                                     Else
-                                        Return True
+                                        Exit For
                                     End If
                                 End If
 
                             Next
                         Else
-                            Return True
+                            Exit For
                         End If
                     End If
 
