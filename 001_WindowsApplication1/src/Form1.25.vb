@@ -92,16 +92,18 @@ Partial Public Class Form1
                                     ' The file is opened in append mode. Two groups whose names
                                     ' share the same last 8 digits therefore add to the same file
                                     ' in this run.
-                                    Dim fs As FileStream = New FileStream(Path + FilNam, FileMode.Append)
-                                    Dim bw As BinaryWriter = New BinaryWriter(fs)
-                                    bw.Write(Priz_Data, 0, Data)
-                                    bw.Close()
-                                    fs.Close()
+                                    Using fs As FileStream = New FileStream(Path + FilNam, FileMode.Append)
+                                        Dim bw As BinaryWriter = New BinaryWriter(fs)
+                                        bw.Write(Priz_Data, 0, Data)
+                                        bw.Close()
+                                        fs.Close()
+                                    End Using
                                     ' This flag is set once any file is written. The success
                                     ' message therefore appears if at least one group was saved.
                                     ' If nothing was written, no message appears at all.
                                     No_Gz3 = True
                                 Catch ex As Exception
+                                    MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                                 End Try
                             End If
                         End If
