@@ -121,8 +121,8 @@ Partial Public Class Form1
 
         Pic_But_Chg_User.Image = My.Resources.p_chuser_idle
         If Change_PassWord Then
-            Pic_But_Chg_Password.Image = My.Resources.p_aduser_idle
-            Pic_But_Add_User.Image = My.Resources.p_pwdch_idle
+            Pic_But_Chg_Password.Image = My.Resources.p_pwdch_idle
+            Pic_But_Add_User.Image = My.Resources.p_aduser_idle
         End If
 
         If res Then
