@@ -393,7 +393,7 @@ Partial Public Class Form1
                 Export_Info_File.Title = LG_Title_ExportInfoFile(LG_Sel)
                 Export_Info_File.Filter = LG_Filter_ExportInfoFile(LG_Sel)
                 Export_Info_File.FileName = RGZ(ResGZ_sel).Name
-                Export_Info_File.DefaultExt = "*.gpzinw"
+                Export_Info_File.DefaultExt = "gpzinw"
 
                 If Export_Info_File.ShowDialog = Windows.Forms.DialogResult.OK Then ' User clicked Save
                     If Export_Info_File.FileName <> "" Then
