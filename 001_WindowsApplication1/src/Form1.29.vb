@@ -449,7 +449,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Timer_Update_Tick(sender As Object, e As EventArgs) Handles Timer_Update.Tick
-        Dim Objregkey As RegistryKey
+        Dim Objregkey As RegistryKey = Nothing
         Dim Firmware_Message As String = ""
 
         Try
@@ -488,6 +488,8 @@ Partial Public Class Form1
             End If
         Catch ex As Exception
 
+        Finally
+            If Objregkey IsNot Nothing Then Objregkey.Close()
         End Try
     End Sub
 
@@ -507,9 +509,9 @@ Partial Public Class Form1
         For i = 0 To RGZ_Count - 1
             If RGZ(i).Groups_Count > 0 Then
                 For j = 0 To RGZ(i).Groups_Count - 1
-                    ' Only groups with more than one outlet are examined; outlets in single-outlet
-                    ' groups keep whatever Require_New_Firmware flag they already had.
-                    If RGZ(i).Groups(j).Priz_Count > 1 Then
+                    ' Only groups with at least one outlet are examined; empty groups are
+                    ' skipped.
+                    If RGZ(i).Groups(j).Priz_Count > 0 Then
                         For k = 0 To RGZ(i).Groups(j).Priz_Count - 1
                             Dim Type_Priz As String
                             Dim Current_Version As String
@@ -535,14 +537,13 @@ Partial Public Class Form1
 
                                         ' Builds the version as Hi, a dot, then Lo padded to two
                                         ' digits with zeros, so Hi=1 and Lo=5 gives "1.05", which
-                                        ' then sorts below "1.10" in the string comparison that
+                                        ' then ranks below "1.10" in the comparison that
                                         ' follows.
                                         Current_Version = String.Format("{0}.{1,2}", RGZ(i).Groups(j).Priz(k).Hi_Firmware, RGZ(i).Groups(j).Priz(k).Lo_Firmware).Replace(" ", "0")
 
-                                        ' This compares strings character by character, not
-                                        ' numbers; the zero padding keeps the minor part in order
-                                        ' only while both Hi parts have the same number of digits.
-                                        If Current_Version < Firmware(DB).Version Then
+                                        ' This compares the versions as numbers, so the Hi parts
+                                        ' are ordered whatever their number of digits.
+                                        If Val(Current_Version) < Val(Firmware(DB).Version) Then
                                             ' Only raises the status from 0 to 2; a status of 1 is
                                             ' kept, and nothing here ever lowers it back to 0.
                                             If Firmware_Update_Status = 0 Then
@@ -611,6 +612,7 @@ Partial Public Class Form1
                 ' The old answer is cleared before launching, so the polling timer cannot act on a
                 ' stale message from an earlier run.
                 Objregkey.SetValue("Firmware_Message", "")
+                Objregkey.Close()
 
                 Process.Start(My.Application.Info.DirectoryPath & "\DnlRom.exe")
                 ' The timer starts only after a successful launch; if the executable is missing or
