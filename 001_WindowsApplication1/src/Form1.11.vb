@@ -184,7 +184,7 @@ Partial Public Class Form1
         ' At least one entry always stays in the group.
         If RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz_Count < 2 Then Exit Sub
 
-        If MsgBox(LG_Req_Del_Priz(LG_Sel), MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.YesNo + MsgBoxStyle.Question, LG_Req_Del_Priz_Title(LG_Sel)) = MsgBoxResult.Yes Then
+        If MsgBox(LG_Req_Del_Priz(LG_Sel), MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.YesNo, LG_Req_Del_Priz_Title(LG_Sel)) = MsgBoxResult.Yes Then
 
             'Vérification si c'est un relais pour un autre GZ, et si on l'efface...
             If GZ_sel > 0 Then

@@ -252,7 +252,7 @@ Try_Again:
                 ' No means removing the calendar from every socket in scope, so the user must
                 ' confirm first.
                 If resultat = System.Windows.Forms.DialogResult.No Then
-                    If MsgBox(LG_Req_No_Calendar(LG_Sel), MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, LG_Attention(LG_Sel)) = MsgBoxResult.No Then
+                    If MsgBox(LG_Req_No_Calendar(LG_Sel), MsgBoxStyle.YesNo + MsgBoxStyle.Critical, LG_Attention(LG_Sel)) = MsgBoxResult.No Then
                         Exit Sub
                     End If
                 End If
@@ -270,7 +270,7 @@ Try_Again:
                 resultat = Form_Mask.ShowDialog()
                 If resultat = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
                 If resultat = System.Windows.Forms.DialogResult.No Then
-                    If MsgBox(LG_Req_No_Calendar(LG_Sel), MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, LG_Attention(LG_Sel)) = MsgBoxResult.No Then
+                    If MsgBox(LG_Req_No_Calendar(LG_Sel), MsgBoxStyle.YesNo + MsgBoxStyle.Critical, LG_Attention(LG_Sel)) = MsgBoxResult.No Then
                         Exit Sub
                     End If
                 End If
@@ -295,7 +295,7 @@ Try_Again:
                     resultat = Form_Mask.ShowDialog()
                     If resultat = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
                     If resultat = System.Windows.Forms.DialogResult.No Then
-                        If MsgBox(LG_Req_No_Calendar(LG_Sel), MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, LG_Attention(LG_Sel)) = MsgBoxResult.No Then
+                        If MsgBox(LG_Req_No_Calendar(LG_Sel), MsgBoxStyle.YesNo + MsgBoxStyle.Critical, LG_Attention(LG_Sel)) = MsgBoxResult.No Then
                             Exit Sub
                         End If
                     End If

@@ -143,7 +143,7 @@ Partial Public Class Form1
             If RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Accessory_Temperature_MAC <> 0 Then
                 MSG = LG_Req_Disassociate_Accessory(LG_Sel)
                 ' DefaultButton2 makes No the default answer, so pressing Enter keeps the link.
-                rep = MsgBox(MSG, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, LG_Attention(LG_Sel))
+                rep = MsgBox(MSG, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.DefaultButton2, LG_Attention(LG_Sel))
                 If rep = MsgBoxResult.Yes Then
                     RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Accessory_Temperature_MAC = 0
                     RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Accessory_Temperature_Hysteresis = 1

@@ -309,7 +309,7 @@ Partial Public Class Form1
                 Dim AA As Integer
                 ' DefaultButton2 makes No the default answer, so pressing Enter keeps the
                 ' accessory.
-                AA = MsgBox(LG_Req_Disassociate_Accessory(LG_Sel), MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Question, LG_Attention(LG_Sel))
+                AA = MsgBox(LG_Req_Disassociate_Accessory(LG_Sel), MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, LG_Attention(LG_Sel))
                 If AA = MsgBoxResult.Yes Then
                     RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Accessory_Button1_MAC = 0
                     RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Require_Upload_CfgExt = True
@@ -343,7 +343,7 @@ Partial Public Class Form1
             'perte de l'accessoire
             If RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Accessory_Button2_MAC <> 0 Then
                 Dim AA As Integer
-                AA = MsgBox(LG_Req_Disassociate_Accessory(LG_Sel), MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Question, LG_Attention(LG_Sel))
+                AA = MsgBox(LG_Req_Disassociate_Accessory(LG_Sel), MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, LG_Attention(LG_Sel))
                 If AA = MsgBoxResult.Yes Then
                     RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Accessory_Button2_MAC = 0
                     RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Require_Upload_CfgExt = True
@@ -372,7 +372,7 @@ Partial Public Class Form1
             'perte de l'accessoire
             If RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Accessory_Button3_MAC <> 0 Then
                 Dim AA As Integer
-                AA = MsgBox(LG_Req_Disassociate_Accessory(LG_Sel), MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Question, LG_Attention(LG_Sel))
+                AA = MsgBox(LG_Req_Disassociate_Accessory(LG_Sel), MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, LG_Attention(LG_Sel))
                 If AA = MsgBoxResult.Yes Then
                     RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Accessory_Button3_MAC = 0
                     RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Require_Upload_CfgExt = True
@@ -401,7 +401,7 @@ Partial Public Class Form1
             'perte de l'accessoire
             If RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Accessory_Button4_MAC <> 0 Then
                 Dim AA As Integer
-                AA = MsgBox(LG_Req_Disassociate_Accessory(LG_Sel), MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Question, LG_Attention(LG_Sel))
+                AA = MsgBox(LG_Req_Disassociate_Accessory(LG_Sel), MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, LG_Attention(LG_Sel))
                 If AA = MsgBoxResult.Yes Then
                     RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Accessory_Button4_MAC = 0
                     RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Require_Upload_CfgExt = True
@@ -430,7 +430,7 @@ Partial Public Class Form1
             'perte de l'accessoire
             If RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Accessory_Button5_MAC <> 0 Then
                 Dim AA As Integer
-                AA = MsgBox(LG_Req_Disassociate_Accessory(LG_Sel), MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Question, LG_Attention(LG_Sel))
+                AA = MsgBox(LG_Req_Disassociate_Accessory(LG_Sel), MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, LG_Attention(LG_Sel))
                 If AA = MsgBoxResult.Yes Then
                     RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Accessory_Button5_MAC = 0
                     RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Require_Upload_CfgExt = True

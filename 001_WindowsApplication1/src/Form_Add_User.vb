@@ -455,7 +455,7 @@ Public Class Form_Add_User
                 If User_sel = User_Selected Then
                     If Users(User_sel).Privilege = 1 Then
                         If Not Combo_privilege.SelectedIndex = 0 Then
-                            If MsgBox(LG_Del_Privilege(LG_Sel), vbCritical Or vbYesNo Or vbQuestion) = vbNo Then
+                            If MsgBox(LG_Del_Privilege(LG_Sel), vbCritical Or vbYesNo) = vbNo Then
                                 Combo_privilege.SelectedIndex = Privilege_Prec
                             End If
                         End If
