@@ -326,27 +326,27 @@ Partial Public Class Form1
             If B = 1 Then STT = "_hover_"
             If B = 2 Then STT = "_activ_"
             Try
-                PicTab1_Bitmap(B) = Image.FromFile("Pics\acc" & STT & "uni.png")
+                Load_Tab_Bitmap(PicTab1_Bitmap(B), "Pics\acc" & STT & "uni.png")
             Catch ex As Exception
             End Try
             Try
-                PicTab2_Bitmap(B) = Image.FromFile("Pics\res" & STT & LG_LG(LG_Sel) & ".png")
+                Load_Tab_Bitmap(PicTab2_Bitmap(B), "Pics\res" & STT & LG_LG(LG_Sel) & ".png")
             Catch ex As Exception
             End Try
             Try
-                PicTab3_Bitmap(B) = Image.FromFile("Pics\cal" & STT & LG_LG(LG_Sel) & ".png")
+                Load_Tab_Bitmap(PicTab3_Bitmap(B), "Pics\cal" & STT & LG_LG(LG_Sel) & ".png")
             Catch ex As Exception
             End Try
             Try
-                PicTab4_Bitmap(B) = Image.FromFile("Pics\cons" & STT & LG_LG(LG_Sel) & ".png")
+                Load_Tab_Bitmap(PicTab4_Bitmap(B), "Pics\cons" & STT & LG_LG(LG_Sel) & ".png")
             Catch ex As Exception
             End Try
             Try
-                PicTab7_Bitmap(B) = Image.FromFile("Pics\pref" & STT & "uni.png")
+                Load_Tab_Bitmap(PicTab7_Bitmap(B), "Pics\pref" & STT & "uni.png")
             Catch ex As Exception
             End Try
             Try
-                PicTab8_Bitmap(B) = Image.FromFile("Pics\notice" & STT & "uni.png")
+                Load_Tab_Bitmap(PicTab8_Bitmap(B), "Pics\notice" & STT & "uni.png")
             Catch ex As Exception
             End Try
         Next
@@ -623,6 +623,12 @@ Partial Public Class Form1
         ' skipped. It is refreshed because the date format and the time may have changed along
         ' with the language.
         If User_Loged <> "" Then Aff_Nom_et_Date() 'remettre à jour puisque parfois l'heure/date a été changé et la langue aussi
+    End Sub
+
+    Private Sub Load_Tab_Bitmap(ByRef Slot As Image, ByVal Path As String)
+        Dim Old As Image = Slot
+        Slot = Image.FromFile(Path)
+        If Old IsNot Nothing AndAlso Old IsNot Slot Then Old.Dispose()
     End Sub
 
 End Class
