@@ -17,7 +17,7 @@ Partial Class Form1
         Me.CB_TensionReseau.Font = New System.Drawing.Font("Roboto", 9.0!)
         Me.CB_TensionReseau.ForeColor = System.Drawing.Color.FromArgb(CType(CType(112, Byte), Integer), CType(CType(112, Byte), Integer), CType(CType(112, Byte), Integer))
         Me.CB_TensionReseau.FormattingEnabled = True
-        Me.CB_TensionReseau.Items.AddRange(New Object() {"100 Volts", "110 Volts", "115 Volts", "120 Volts", "127 Volts", "130 Volts", "è Volts", "230 Volts", "240 Volts", "Personnalisé"})
+        Me.CB_TensionReseau.Items.AddRange(New Object() {"100 Volts", "110 Volts", "115 Volts", "120 Volts", "127 Volts", "130 Volts", "220 Volts", "230 Volts", "240 Volts", "Personnalisé"})
         Me.CB_TensionReseau.Location = New System.Drawing.Point(4, 4)
         Me.CB_TensionReseau.Name = "CB_TensionReseau"
         Me.CB_TensionReseau.Size = New System.Drawing.Size(136, 22)
