@@ -205,7 +205,7 @@ Public Class Form_Add_User
         '   s'il s'agit d'une modif :
         '   on donne le messgage de confirmation donne par la table 
         '------------------------------------------------------------------
-        If But_DelUser.Visible Then
+        If Mode <> "ADDUSER" Then
             MsgBox(LG_ModifUserSaveOk(LG_Sel), vbInformation)
         End If
 
@@ -384,6 +384,8 @@ Public Class Form_Add_User
 
             If User_sel = User_Selected Then
                 User_Selected = -1
+            ElseIf User_sel < User_Selected Then
+                User_Selected -= 1
             End If
             If User_sel < Nb_Users - 1 Then
                 For i = User_sel To Nb_Users - 2
