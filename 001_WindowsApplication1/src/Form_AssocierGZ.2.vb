@@ -175,7 +175,7 @@ Partial Public Class Form_AssocierGZ
 
     Private Sub Rechercher_Module()
 
-        Dim registre As RegistryKey
+        Dim registre As RegistryKey = Nothing
         Dim devname As String = ""
         Dim nom_port As String = ""
         Dim mac_S As String = ""
@@ -205,6 +205,8 @@ Partial Public Class Form_AssocierGZ
             Next
         Catch ex As Exception
 
+        Finally
+            If registre IsNot Nothing Then registre.Close()
         End Try
 
         If indice > 0 Then
@@ -283,7 +285,7 @@ Partial Public Class Form_AssocierGZ
                     SerialPort1.Close()
 
                 Catch ex As Exception
-
+                    If SerialPort1.IsOpen Then SerialPort1.Close()
                 End Try
                 Thread.Sleep(10)
             Next
