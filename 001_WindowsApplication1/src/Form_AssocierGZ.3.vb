@@ -115,7 +115,7 @@ Partial Public Class Form_AssocierGZ
                     RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Type = TypePriz.Smart_Mono_3300
                 Case &H700000UL '07 Droite 4/5
                     RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Type = TypePriz.Radiateur_Plus
-                Case &H9000000UL 'Sfactory 7
+                Case &H900000UL 'Sfactory 7
                     RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(GZ_sel).Type = TypePriz.Radiateur_SFactory_7
             End Select
         Else
@@ -181,7 +181,13 @@ Partial Public Class Form_AssocierGZ
                 ' An empty mask gives "0", so UInt64.Parse gets a valid hex string and writes
                 ' address zero instead of throwing.
                 If MAC = "" Then MAC = "0"
-                Dim long_mac As UInt64 = UInt64.Parse(MAC, Globalization.NumberStyles.HexNumber)
+                Dim long_mac As UInt64
+                Try
+                    long_mac = UInt64.Parse(MAC, Globalization.NumberStyles.HexNumber)
+                Catch
+                    SerialPort1.Close()
+                    Throw
+                End Try
                 'Envoie MAC au boitier d'appairage
                 Com_USB_Device.ComUSB_Send_MAC_Address(SerialPort1, long_mac, Asc(ComboBox_IndiceHard.SelectedItem))
                 ' The 150 ms wait gives the module time to answer. Only bytes already received are
