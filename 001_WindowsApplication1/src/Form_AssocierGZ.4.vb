@@ -464,7 +464,7 @@ E_Suite:
         If (ComboBox_Pairing_Module.Items.Count > 1) AndAlso RadioButton_Ass_RF.Checked Then
             Panel_Pairing_Mod_Sel.Visible = True
         Else
-            Panel_Pairing_Mod_Sel.Visible = True
+            Panel_Pairing_Mod_Sel.Visible = False
         End If
     End Sub
 
