@@ -92,7 +92,12 @@ Partial Public Class Form_AssocierGZ
         ' A TX_Size of 0 sends nothing and still reports success.
         If (Comm_info.TX_Size > 0) Then
             ' send frame
-            Dim ipAddress As System.Net.IPAddress = System.Net.IPAddress.Parse(Comm_info.IP)
+            Dim ipAddress As System.Net.IPAddress = Nothing
+            If Not System.Net.IPAddress.TryParse(Comm_info.IP, ipAddress) Then
+                Comm_info.Result = 2
+                e.Result = Comm_info
+                Exit Sub
+            End If
             Dim ipEndPoint As New System.Net.IPEndPoint(ipAddress, Comm_info.Port)
             Dim udpSocket As New Socket(ipEndPoint.AddressFamily, SocketType.Dgram, ProtocolType.Udp)
             Dim SendSize As Integer

@@ -217,7 +217,7 @@ Public Class Form_Conso_Live
         End If
 
         If IP = "0.0.0.0" Then
-            Return "ERR_COM_MASTER" & vbCrLf
+            Return "ERR_COM_MASTER"
         End If
         ' case Pas de reponse priz
         '******************************************************
@@ -698,7 +698,12 @@ Public Class Form_Conso_Live
         Cpar1 = CType(e.Argument, STR_Comm)
 
         If Cpar1.TX_Size > 0 Then
-            Dim ipAddress As Net.IPAddress = Net.IPAddress.Parse(Cpar1.IP)
+            Dim ipAddress As Net.IPAddress = Nothing
+            If Not Net.IPAddress.TryParse(Cpar1.IP, ipAddress) Then
+                Cpar1.Result = 2
+                e.Result = Cpar1
+                Exit Sub
+            End If
 
             Dim Sck_RemoteEndPoint As Net.IPEndPoint
             Sck_RemoteEndPoint = New Net.IPEndPoint(ipAddress, Cpar1.Port)

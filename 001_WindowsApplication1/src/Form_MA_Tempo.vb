@@ -491,7 +491,11 @@ Rx_OK:
             Dim serverAddr As System.Net.IPAddress
             Dim endPoint As IPEndPoint
             Dim send_len As Integer
-            serverAddr = IPAddress.Parse(Comm_Lan.IP)
+            If Not IPAddress.TryParse(Comm_Lan.IP, serverAddr) Then
+                Comm_Lan.Result = 2
+                e.Result = Comm_Lan
+                Exit Sub
+            End If
             endPoint = New IPEndPoint(serverAddr, Comm_Lan.Port)
             Dim sock As New Socket(endPoint.AddressFamily, SocketType.Dgram, ProtocolType.Udp)
             sock.ReceiveTimeout = TimeOutSocket

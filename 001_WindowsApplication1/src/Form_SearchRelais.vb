@@ -764,7 +764,11 @@ SortieFor:
             Dim ipaddr As IPAddress
             Dim r As Integer
 
-            ipaddr = IPAddress.Parse(Comm_Lan_Th.IP)
+            If Not IPAddress.TryParse(Comm_Lan_Th.IP, ipaddr) Then
+                Comm_Lan_Th.Result = 2
+                e.Result = Comm_Lan_Th
+                Exit Sub
+            End If
             ipep = New IPEndPoint(ipaddr, Comm_Lan_Th.Port)
 
             s = New Socket(ipep.AddressFamily, SocketType.Dgram, ProtocolType.Udp)

@@ -1692,7 +1692,12 @@ Suivant_GZ:
         With Arg_Comm
 
             If .TX_Size > 0 Then
-                Dim IP As System.Net.IPAddress = System.Net.IPAddress.Parse(.IP)
+                Dim IP As System.Net.IPAddress = Nothing
+                If Not System.Net.IPAddress.TryParse(.IP, IP) Then
+                    .Result = 2
+                    e.Result = Arg_Comm
+                    Exit Sub
+                End If
                 Dim localEndPoint As New System.Net.IPEndPoint(IP, .Port)
                 Dim sender1 As New System.Net.Sockets.Socket(localEndPoint.AddressFamily, System.Net.Sockets.SocketType.Dgram, System.Net.Sockets.ProtocolType.Udp)
                 Dim cpt_Byte As Integer

@@ -106,7 +106,12 @@ Public Class Form_Statut
         If Comm.TX_Size > 0 Then
             Dim Nb_Envoyes As Integer
             Dim Point_Distant As IPEndPoint
-            Dim Adresse As IPAddress = IPAddress.Parse(Comm.IP)
+            Dim Adresse As IPAddress = Nothing
+            If Not IPAddress.TryParse(Comm.IP, Adresse) Then
+                Comm.Result = 2
+                e.Result = Comm
+                Exit Sub
+            End If
             Point_Distant = New IPEndPoint(Adresse, Comm.Port)
             Dim Sock As New Socket(Point_Distant.AddressFamily, SocketType.Dgram, ProtocolType.Udp)
             Sock.ReceiveTimeout = TimeOutSocket
