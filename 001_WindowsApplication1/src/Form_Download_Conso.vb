@@ -352,8 +352,8 @@ Public Class Form_Download_Conso
             If i > 87840 Then
                 i = 87840
                 ReDim Preserve RGZ(R).Groups(G).Priz(Z).Conso(i - 1)
-                For j = New_GZCount - 1 To i - New_GZCount - 1
-                    RGZ(R).Groups(G).Priz(Z).Conso(j) = RGZ(R).Groups(G).Priz(Z).Conso(j + New_GZCount)
+                For j = 0 To i - New_GZCount - 1
+                    RGZ(R).Groups(G).Priz(Z).Conso(j) = RGZ(R).Groups(G).Priz(Z).Conso(j + RGZ(R).Groups(G).Priz(Z).Conso_Count + New_GZCount - i)
                 Next j
             Else
                 ReDim Preserve RGZ(R).Groups(G).Priz(Z).Conso(i - 1)
@@ -484,7 +484,7 @@ Public Class Form_Download_Conso
                 If Conso_Date <> (cur_GZDate - 4) Then
                     DATEVALID += 1
                     saved_Conso_Date = Conso_Date
-                    Conso_Date = cur_GZDate
+                    Conso_Date = cur_GZDate - 4
                 Else
                     saved_Conso_Date = Conso_Date
                 End If
