@@ -29,6 +29,15 @@ Public Class Form_Info_Update
         Me.Close()
     End Sub
 
+    Private Sub Form_Info_Update_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        For Each pic As PictureBox In New PictureBox() {Pic_Capt_MJF1, Pic_Capt_MJF2, Pic_Capt_MJF3}
+            If pic.Image IsNot Nothing Then
+                pic.Image.Dispose()
+                pic.Image = Nothing
+            End If
+        Next
+    End Sub
+
     Private Sub Label1_Click(sender As Object, e As EventArgs) Handles Label1.Click
         Select Case LG_Sel
             Case 0
