@@ -165,9 +165,9 @@ Public Class Form_Location
                 ListBox1.Items.Item(ListBox1.SelectedIndex) = TextBox1.Text
                 RGZ(ResGZ_sel).Groups(GroupGZ_sel).Location(ListBox1.SelectedIndex).Name = TextBox1.Text
             Else
-                'si label vide -> label = Nouvelle localisation
-                ListBox1.Items.Item(ListBox1.SelectedIndex) = "Nouvelle localisation"
-                RGZ(ResGZ_sel).Groups(GroupGZ_sel).Location(ListBox1.SelectedIndex).Name = "Nouvelle localisation"
+                'si label vide -> label = LG_newloc
+                ListBox1.Items.Item(ListBox1.SelectedIndex) = LG_newloc(LG_Sel)
+                RGZ(ResGZ_sel).Groups(GroupGZ_sel).Location(ListBox1.SelectedIndex).Name = LG_newloc(LG_Sel)
                 TextBox1.SelectAll()
             End If
 
