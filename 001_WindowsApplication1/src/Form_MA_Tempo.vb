@@ -268,7 +268,7 @@ Public Class Form_MA_Tempo
     End Sub
 
     Private Sub Form_MA_Tempo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        If e.KeyCode = Keys.Escape Then
+        If e.KeyCode = Keys.Escape AndAlso Not Send_Pending Then
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
         End If
     End Sub
