@@ -58,8 +58,10 @@ Public Class Form_Prefs_GZ_Group
         End If
         If (RGZ(ResGZ_sel).Groups(GroupGZ_sel).Param_Flags And &H2) <> 0 Then       'Si ON   
             Check_NRJ_Switch_OFF.Checked = True
+            Check_NRJ_LAN_OFF.Enabled = False
         Else                                                                        'Si Off
             Check_NRJ_Switch_OFF.Checked = False
+            Check_NRJ_LAN_OFF.Enabled = True
         End If
 
         'Charge la validation de l'application smartphone pour ce groupe
