@@ -47,6 +47,7 @@ Public Class Form_ROMS_Path
             Try
                 rkey = Registry.CurrentUser.CreateSubKey("Software\MySelviVik\FormV2")
                 Firmware_Build = rkey.GetValue("Firmware_Version", "")
+                rkey.Close()
             Catch ex As Exception : e = ex
             End Try
 
@@ -92,6 +93,7 @@ Public Class Form_ROMS_Path
             ' Clear the previous answer first, so an old message is not read as the result of this
             ' run.
             rkey.SetValue("Firmware_Message", "")
+            rkey.Close()
         Catch ex As Exception
         End Try
 
@@ -110,6 +112,7 @@ Public Class Form_ROMS_Path
                 If Not S = "" Or Dnl_Annuler Then Exit Do
                 Application.DoEvents()
             Loop
+            rkey.Close()
         Catch ex As Exception
 
         End Try
@@ -142,6 +145,7 @@ Public Class Form_ROMS_Path
             rkey = Registry.CurrentUser.CreateSubKey("Software\MySelviVik\FormV2")
             rkey.SetValue("Firmware_Update_Status", Firmware_Update_Status)
             rkey.SetValue("MGZ_Update_Status", MGZ_Update_Status)
+            rkey.Close()
         Catch ex As Exception
         End Try
 
