@@ -383,8 +383,8 @@ Public Class Form_SearchRelais
 
     Private Sub But_Annuler_Click(sender As Object, e As EventArgs) Handles But_Annuler.Click
 
-        ' While a frame is awaited the dialog does not close; the flag only breaks the wait loop
-        ' in Search_GZ.
+        ' While a frame is awaited the flag breaks the wait loop in Search_GZ, which then closes
+        ' the dialog.
         If Send_Pending Then
             AnnulerSearchRelais = True
         Else
@@ -444,14 +444,16 @@ Public Class Form_SearchRelais
 
                     ' The reply arrives through RunWorkerCompleted, which runs on the UI thread.
                     ' DoEvents must keep pumping messages here, or Comm_Result would stay -1 for
-                    ' good. Cancel sets AnnulerSearchRelais, which leaves this loop with
-                    ' Comm_Result 0.
+                    ' good. Cancel sets AnnulerSearchRelais, which ends the search without
+                    ' parsing and closes the dialog.
                     Do
                         Application.DoEvents()
                         If Comm_Result <> -1 Then Exit Do
                         If AnnulerSearchRelais = True Then
-                            Comm_Result = 0
-                            GoTo SortieFor
+                            AnnulerSearchRelais = False
+                            Send_Pending = False
+                            DialogResult = Windows.Forms.DialogResult.Cancel
+                            Return 2
                         End If
                     Loop
 
