@@ -983,7 +983,7 @@ Suivant_Cal_Page:
                                                                                 GoTo Suivant_Module
                                                                             Else
                                                                                 'Code erreur
-                                                                                T_Log.Text = T_Log.Text & LG_Err_Code(LG_Sel) & Comm_Result.ToString & " : " & RGZ(R).Name & "/" & RGZ(R).Groups(G).Name & "/" & RGZ(R).Groups(G).Priz(Z).Name & vbCrLf
+                                                                                T_Log.Text = T_Log.Text & LG_Err_Code(LG_Sel) & New_Param_Status.ToString & " : " & RGZ(R).Name & "/" & RGZ(R).Groups(G).Name & "/" & RGZ(R).Groups(G).Priz(Z).Name & vbCrLf
                                                                                 T_Log.Refresh()
                                                                                 GoTo Suivant_Module
                                                                             End If
@@ -1789,13 +1789,13 @@ Suivant_GZ:
                         Line_Read = SerialPort1.ReadExisting
                         ' Expected 23 characters: '#', two status characters that must be "00",
                         ' '-', 12 hex MAC characters, LF, 5 more characters, LF. The MAC at 4-15
-                        ' is compared with the module MAC formatted as upper-case hex without
-                        ' padding.
+                        ' is compared with the module MAC formatted as upper-case hex padded to
+                        ' 12 digits.
                         If Line_Read.Length = 23 Then
                             If Line_Read.Substring(0, 1) = "#" AndAlso _
                                 Line_Read.Substring(3, 1) = "-" AndAlso Line_Read.Substring(16, 1) = vbLf AndAlso Line_Read.Substring(22, 1) = vbLf Then
                                 Dim MAC_Read As String = Line_Read.Substring(4, 12)
-                                If Line_Read.Substring(1, 2) = "00" AndAlso MAC_Read = String.Format("{0:X}", RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(0).MAC) Then
+                                If Line_Read.Substring(1, 2) = "00" AndAlso MAC_Read = String.Format("{0,12:X}", RGZ(ResGZ_sel).Groups(GroupGZ_sel).Priz(0).MAC).Replace(" ", "0") Then
                                     ' Returns with the port still open; every other path closes
                                     ' it.
                                     Return True
@@ -1968,7 +1968,7 @@ invalid_end:
     ''' the name with no separator added.
     ''' </summary>
     Public Sub Wr_USB_Key(R As Integer, G As Integer, Z As Integer)
-        Dim Info_Stream As IO.FileStream
+        Dim Info_Stream As IO.FileStream = Nothing
         Dim USB_Writer As IO.BinaryWriter
         Dim Cpt_byte As Integer
 
@@ -2003,6 +2003,10 @@ invalid_end:
 
             Catch ex As Exception
                 Comm_Lan.Result = Resultat_USBDEV.COMM_USBKEY_ERR_WRITEFILE
+                Try
+                    If Info_Stream IsNot Nothing Then Info_Stream.Close()
+                Catch
+                End Try
             End Try
         End If
 
