@@ -727,13 +727,13 @@ Public Class Form_Conso_Live
                 Catch ex As Exception
                     Cpar1.Result = 3
                     Taille = Cpar1.RX_Buf.Count
-                    ReDim Cpar1.RX_Buf(Taille)
+                    ReDim Cpar1.RX_Buf(Taille - 1)
                 End Try
 
             Catch ex As Exception
                 Cpar1.Result = 2
                 Taille = Cpar1.RX_Buf.Count
-                ReDim Cpar1.RX_Buf(Taille)
+                ReDim Cpar1.RX_Buf(Taille - 1)
             End Try
 
             socket.Close()

@@ -132,12 +132,12 @@ Public Class Form_Statut
                     Taille = Comm.RX_Buf.Count()
                     ' ReDim without Preserve gives a new zeroed buffer, so no partial data from a
                     ' failed exchange is kept.
-                    ReDim Comm.RX_Buf(Taille)
+                    ReDim Comm.RX_Buf(Taille - 1)
                 End Try
             Catch ex As Exception
                 Comm.Result = 2
                 Taille = Comm.RX_Buf.Count()
-                ReDim Comm.RX_Buf(Taille)
+                ReDim Comm.RX_Buf(Taille - 1)
             End Try
             Sock.Close()
             Sock.Dispose()
