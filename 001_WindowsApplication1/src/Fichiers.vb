@@ -384,9 +384,11 @@ Module Fichiers
                                                 Dim Delta_quarter As Integer = (ConsosGZ(ZZ).Conso_Last_GZDate - RGZ(ResNumGZ).Groups(GG).Priz(PP).Conso_Last_GZDate) / (60 / 15)
                                                 Dim New_Conso_Count As Integer = RGZ(ResNumGZ).Groups(GG).Priz(PP).Conso_Count + Delta_quarter
                                                 If New_Conso_Count > 87840 Then
+                                                    Dim Drop_Count As Integer = New_Conso_Count - 87840
                                                     New_Conso_Count = 87840
-                                                    For X As Integer = Delta_quarter - 1 To New_Conso_Count - Delta_quarter - 1
-                                                        RGZ(ResNumGZ).Groups(GG).Priz(PP).Conso(X) = RGZ(ResNumGZ).Groups(GG).Priz(PP).Conso(X + Delta_quarter)
+                                                    ReDim Preserve RGZ(ResNumGZ).Groups(GG).Priz(PP).Conso(New_Conso_Count - 1)
+                                                    For X As Integer = 0 To New_Conso_Count - Delta_quarter - 1
+                                                        RGZ(ResNumGZ).Groups(GG).Priz(PP).Conso(X) = RGZ(ResNumGZ).Groups(GG).Priz(PP).Conso(X + Drop_Count)
                                                     Next
                                                 Else
                                                     ReDim Preserve RGZ(ResNumGZ).Groups(GG).Priz(PP).Conso(New_Conso_Count - 1)

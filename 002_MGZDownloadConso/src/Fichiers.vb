@@ -78,6 +78,7 @@ Module Fichiers
                 Ferme.Close()
                 Fichier.Close()
             Catch ex As Exception
+                If Fichier IsNot Nothing Then Fichier.Close()
             End Try
         End If
     End Function
@@ -123,8 +124,9 @@ Module Fichiers
 
         If System.IO.File.Exists(CFGfile) = False Then Exit Sub
 
+        Dim Fichier As System.IO.FileStream = Nothing
         Try
-            Dim Fichier As New System.IO.FileStream(CFGfile, System.IO.FileMode.Open)
+            Fichier = New System.IO.FileStream(CFGfile, System.IO.FileMode.Open)
             Dim Ferme As New System.IO.BinaryReader(Fichier)
             Dim indexGZ, i, j, v, MemG, val, val2 As Integer
             Dim strFichier As String
@@ -398,13 +400,15 @@ Module Fichiers
                                                     NBadd = (ConsosGZ(val).Conso_Last_GZDate - RGZ(indexGZ).Groups(MemG).Priz(v).Conso_Last_GZDate) / 4
                                                     NbNext = RGZ(indexGZ).Groups(MemG).Priz(v).Conso_Count + NBadd
                                                     ' The history is capped at 87840 hourly entries. At
-                                                    ' the cap the array keeps its size and every entry
-                                                    ' moves NBadd places toward index 0, which drops the
-                                                    ' oldest NBadd hours to make room at the end.
+                                                    ' the cap the array is sized to the cap and every entry
+                                                    ' moves toward index 0, which drops the oldest hours
+                                                    ' beyond the cap to make room at the end.
                                                     If NbNext > 87840 Then
+                                                        Dim NbDrop As Integer = NbNext - 87840
                                                         NbNext = 87840
+                                                        ReDim Preserve RGZ(indexGZ).Groups(MemG).Priz(v).Conso(NbNext - 1)
                                                         For j = 0 To (NbNext - NBadd) - 1
-                                                            RGZ(indexGZ).Groups(MemG).Priz(v).Conso(j) = RGZ(indexGZ).Groups(MemG).Priz(v).Conso(j + NBadd)
+                                                            RGZ(indexGZ).Groups(MemG).Priz(v).Conso(j) = RGZ(indexGZ).Groups(MemG).Priz(v).Conso(j + NbDrop)
                                                         Next
                                                     Else
                                                         ReDim Preserve RGZ(indexGZ).Groups(MemG).Priz(v).Conso(NbNext - 1)
@@ -494,6 +498,7 @@ Module Fichiers
 
 
         Catch ex As Exception
+            If Fichier IsNot Nothing Then Fichier.Close()
             ' After this message, the loop in Load_All_Config_Reseau goes on with the next file.
             MsgBox("Module DLCONSO Load_new_config" & ex.Message, MsgBoxStyle.Exclamation)
         End Try
@@ -600,6 +605,10 @@ Module Fichiers
 
                 Catch ex As Exception
                     Save_Consos = False
+                    Try
+                        If Fichier IsNot Nothing Then Fichier.Close()
+                    Catch
+                    End Try
 
                 End Try
             Next
