@@ -115,6 +115,7 @@ Public Class Form1
             ' The retry countdown is saved so that a pending retry survives a restart. Form1_Load
             ' reads it back.
             cle.SetValue("GZDC_CFG_Start_Download", Variables_Globales.Retry_Download_Timer)
+            cle.Close()
 
             If Variables_Globales.CFG_Start_App_EN = True Then
                 Variables_Globales.o_ClefRegistre.SetValue("MGZ_Download_Conso", Variables_Globales.str_ExAuto)
@@ -525,8 +526,8 @@ setting:
                 Newconso = 87840
                 ReDim Preserve Variables_Globales.RGZ(R).Groups(G).Priz(Z).Conso(Newconso - 1)
 
-                For i = incr - 1 To Newconso - incr - 1
-                    Variables_Globales.RGZ(R).Groups(G).Priz(Z).Conso(i) = Variables_Globales.RGZ(R).Groups(G).Priz(Z).Conso(i + incr)
+                For i = 0 To Newconso - incr - 1
+                    Variables_Globales.RGZ(R).Groups(G).Priz(Z).Conso(i) = Variables_Globales.RGZ(R).Groups(G).Priz(Z).Conso(i + Variables_Globales.RGZ(R).Groups(G).Priz(Z).Conso_Count + incr - Newconso)
                 Next
 
 
@@ -705,7 +706,7 @@ setting:
                         'DEFAUT PILE 
                         Variables_Globales.DATEVALID = Variables_Globales.DATEVALID + 1
                         Variables_Globales.saved_Conso_Date = Conso_Date
-                        Me.Conso_Date = actual_comm_Date
+                        Me.Conso_Date = actual_comm_Date - 4
                     Else
                         Variables_Globales.saved_Conso_Date = Me.Conso_Date
                     End If
