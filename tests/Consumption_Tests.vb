@@ -47,6 +47,21 @@ Public Class Consumption_Tests
         Assert.True(WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Conso_Alerte_Present)
         Cliquer(F.But_Acquit_Alarm)
         Assert.False(WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Conso_Alerte_Present)
+
+        ' One hour short of the 87840-hour cap and three hours old, the history drops its oldest
+        ' hours and keeps each other hour on its date.
+        Dim Repere As Integer = Prise.Conso_Last_GZDate - 12 - 4 * (87838 - 1000)
+        With WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0)
+            ReDim .Conso(87838)
+            .Conso_Count = 87839
+            .Conso_Last_GZDate -= 12
+            .Conso(1000).Energy1.ValueP1_00 = 4321
+        End With
+        Cliquer(F.But_Collecte_Conso)
+        With WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0)
+            Assert.Equal(87840, .Conso_Count)
+            Assert.Equal(4321, .Conso(87839 - (.Conso_Last_GZDate - Repere) \ 4).Energy1.ValueP1_00)
+        End With
     End Sub
 
     <Fact>

@@ -72,6 +72,42 @@ Public Class Download_Job_Tests
         Assert.Equal(MGZ_DownloadConso.Variables_Globales.RGZ(0).Groups(0).Priz(0).Conso_Count, Prise.Conso_Count)
         Assert.Equal(WindowsApplication1.Utils.Convert_DateToGZDate(Date.Now), Prise.Conso_Last_GZDate)
         Assert.True(Prise.Conso(Prise.Conso_Count - 2).Energy1.ValueP1_00 > 0)
+
+        ' A history one hour short of the 87840-hour cap, its newest hour three hours old: the
+        ' merges of the tool's and of the manager's loads, and a download, drop the oldest hours
+        ' and keep each other hour on its date.
+        Outil = Outil_Demarre()
+        Outil.Download(True)
+        Assert.True(MGZ_DownloadConso.Fichiers.Save_Consos())
+        Dim Derniere As Integer = Prise.Conso_Last_GZDate - 12
+        Dim Repere As Integer = Derniere - 4 * (87838 - 1000)
+        With WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0)
+            ReDim .Conso(87838)
+            .Conso_Count = 87839
+            .Conso_Last_GZDate = Derniere
+            .Conso(1000).Energy1.ValueP1_00 = 4321
+        End With
+        Assert.True(WindowsApplication1.Fichiers.Save_Config_Reseaux())
+        Outil.Download(True)
+        With MGZ_DownloadConso.Variables_Globales.RGZ(0).Groups(0).Priz(0)
+            Assert.Equal(4321, .Conso(87839 - (.Conso_Last_GZDate - Repere) \ 4).Energy1.ValueP1_00)
+            ReDim .Conso(87838)
+            .Conso_Count = 87839
+            .Conso_Last_GZDate = Derniere
+            .Conso_Status = 0
+            .Conso(1000).Energy1.ValueP1_00 = 4321
+        End With
+        Outil.Download(False)
+        With MGZ_DownloadConso.Variables_Globales.RGZ(0).Groups(0).Priz(0)
+            Assert.Equal(4321, .Conso(87839 - (.Conso_Last_GZDate - Repere) \ 4).Energy1.ValueP1_00)
+        End With
+        Outil.Dispose()
+        WindowsApplication1.Variables_Globales.RGZ_Count = 0
+        WindowsApplication1.Fichiers.Load_Config_Reseaux()
+        With WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0)
+            Assert.Equal(87840, .Conso_Count)
+            Assert.Equal(4321, .Conso(87839 - (.Conso_Last_GZDate - Repere) \ 4).Energy1.ValueP1_00)
+        End With
     End Sub
 
     <Fact>

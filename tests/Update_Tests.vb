@@ -35,5 +35,13 @@ Public Class Update_Tests
         Assert.True(WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Require_New_Firmware)
         F.Control_Update()
         Assert.Equal(WindowsApplication1.Langue.LG_Update_MAJ3(WindowsApplication1.Langue.LG_Sel), F.L_MAJF.Text)
+
+        ' A master alone in its group is checked too.
+        With WindowsApplication1.Variables_Globales.RGZ(0).Groups(0)
+            .Priz_Count = 1
+            .Priz(0).Require_New_Firmware = False
+        End With
+        Assert.True(F.Control_GZ_Firmware())
+        Assert.True(WindowsApplication1.Variables_Globales.RGZ(0).Groups(0).Priz(0).Require_New_Firmware)
     End Sub
 End Class
