@@ -140,6 +140,41 @@ Public Class Calendar_Job_Tests
         Assert.Equal(0, WindowsApplication1.Variables_Globales.Calendar_Groups(0).Count)
     End Sub
 
+    ''' <summary>
+    ''' Types the name in the copy dialog and clicks Add, then Cancel if the dialog stays open.
+    ''' Mono keeps the result of the dialog's last showing, which Windows clears.
+    ''' </summary>
+    Private Shared Sub Copier(ByVal Nom As String)
+        Repondre("Form_Copy_Calendar", Sub(D)
+                                           Dim Copie = CType(D, WindowsApplication1.Form_Copy_Calendar)
+                                           Copie.TextBox1.Text = Nom
+                                           Copie.DialogResult = DialogResult.None
+                                           Cliquer(Copie.Button1)
+                                           If Copie.DialogResult = DialogResult.None Then Cliquer(Copie.Button2)
+                                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_Calendar_Is_Duplicated_Under_A_Name_Not_Taken()
+        Executer(Sub() A_Calendar_Is_Duplicated_Under_A_Name_Not_Taken_Corps())
+    End Sub
+
+    Private Sub A_Calendar_Is_Duplicated_Under_A_Name_Not_Taken_Corps()
+        Dim F = Calendrier_Cree()
+        Dim Groupe As String = WindowsApplication1.Fichiers.Folder_Files & "/MySelviVik/Calendar/Bureaux/"
+        WindowsApplication1.Variables_Globales.Calendar(0, 2, 40) = 1
+        Copier("Copie")
+        Cliquer(F.But_Actions_Calendar_Dupliquer)
+        Assert.True(IO.File.Exists(Groupe & "Copie.cfg"))
+        Assert.Equal("Copie", F.TV_Calendriers.Nodes(0).Nodes(1).Text)
+
+        Dim Premier As Byte() = IO.File.ReadAllBytes(Groupe & "Semaine type.cfg")
+        Copier("Semaine type")
+        Cliquer(F.But_Actions_Calendar_Dupliquer)
+        Assert.Equal(2, WindowsApplication1.Variables_Globales.Calendar_Groups(0).Count)
+        Assert.Equal(Premier, IO.File.ReadAllBytes(Groupe & "Semaine type.cfg"))
+    End Sub
+
     <Fact>
     Public Sub Dragging_On_The_Week_Switches_The_Quarters_On()
         Executer(Sub() Dragging_On_The_Week_Switches_The_Quarters_On_Corps())
