@@ -130,7 +130,7 @@ Partial Public Class Form1
         Aff_Priz_Infos()
     End Sub
 
-    Private Sub ToolStripMenuItem4_Click_1(sender As System.Object, e As System.EventArgs) Handles Actions_GZ_Renommer.Click, But_Renommer.Click
+    Private Sub Actions_GZ_Renommer_Click(sender As System.Object, e As System.EventArgs) Handles Actions_GZ_Renommer.Click, But_Renommer.Click
         Dim R As Integer
         Dim Group As Integer
         TabControl_GZ_infos_modules.SelectedIndex = 0 ' on affiche la page 2 qui permet de modifier les noms de GZ

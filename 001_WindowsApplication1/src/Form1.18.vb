@@ -330,7 +330,7 @@ LOOP_CREAT_CALENDAR:
     ''' Renames the selected calendar or, when none is selected, the selected group, and updates the
     ''' sockets that refer to it.
     ''' </summary>
-    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Actions_Calendar_Rename.Click, But_Actions_Renommer.Click
+    Private Sub Actions_Calendar_Rename_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Actions_Calendar_Rename.Click, But_Actions_Renommer.Click
         Dim New_Name As String
         Dim Old_name As String
         Dim Old_PathName As String

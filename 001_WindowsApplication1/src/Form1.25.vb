@@ -550,11 +550,7 @@ Partial Public Class Form1
         CheckIfNewInstall()
     End Sub
 
-    ''' <summary>
-    ''' Despite its name, this handler is wired to Pic_But_Chg_Password and edits the user. The
-    ''' handler below is wired to Pic_But_Add_User and adds one.
-    ''' </summary>
-    Private Sub Pic_But_Add_User_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Pic_But_Chg_Password.MouseClick
+    Private Sub Pic_But_Chg_Password_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Pic_But_Chg_Password.MouseClick
         Edit_User()
     End Sub
 
@@ -580,7 +576,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Pic_But_Chg_Password_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Pic_But_Add_User.MouseClick
+    Private Sub Pic_But_Add_User_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Pic_But_Add_User.MouseClick
         add_user()
     End Sub
 

@@ -358,7 +358,7 @@ Partial Public Class Form1
     ''' After the log dialog closes, the tree icons are refreshed only when the firmware check
     ''' returns True. Plug info is refreshed only with a plug selected.
     ''' </summary>
-    Private Sub ToolStripMenuItem4_Click_2(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem4.Click, But_Aff_Prop_Mod.Click
+    Private Sub But_Aff_Prop_Mod_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem4.Click, But_Aff_Prop_Mod.Click
         Form_Log_GZ.ShowDialog()
         If Control_GZ_Firmware() = True Then TV_Reseau_Set_Pictos()
         If GZ_sel >= 0 Then Aff_Priz_Infos()
@@ -378,7 +378,7 @@ Partial Public Class Form1
         Aff_Priz_Infos()
     End Sub
 
-    Private Sub ToolStripMenuItem5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem_ExportInfoNetwork.Click, But_Exp_Inf_res.Click
+    Private Sub ToolStripMenuItem_ExportInfoNetwork_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem_ExportInfoNetwork.Click, But_Exp_Inf_res.Click
 
         Form_Mask.Set_WinMask(Me, Form_CreatePassword)
         ' An empty password ends the export with nothing written. The file name is prefilled with
