@@ -157,8 +157,9 @@ Partial Public Class Form1
             If W < 0 Then Exit While
 
         End While
-        ' This is the lowest slot this call wrote, or 0 when the slots ran out. Example: one
-        ' record whose date equals Conso_Date is written at 87839, so the index becomes 87839.
+        ' This is one above the lowest slot this call wrote, or 0 when the slots ran out; the
+        ' callers add the 1 back. Example: one record whose date equals Conso_Date is written at
+        ' 87839, so the index becomes 87840.
         Conso_GZ_Delta_Index = W + 1
     End Sub
 

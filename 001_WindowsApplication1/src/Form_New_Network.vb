@@ -28,8 +28,7 @@ Public Class Form_New_Network
         CB_Res_Energy2.Items.Add(LG_Energy_Type(LG_Sel, 3))
         CB_Res_Energy2.Items.Add(LG_Energy_Type(LG_Sel, 4))
         CB_Res_Energy2.Items.Add(Lg_Aucune(LG_Sel))
-        ' Index 4 is energy type 4, the same default as the first list; the "none" entry sits at
-        ' index 5.
+        ' Index 4 is energy type 4; the "none" entry sits at index 5.
         CB_Res_Energy2.SelectedIndex = 4
 
         L_Energy1_Title.Text = LG_Sel_Energy1_Title(LG_Sel)
