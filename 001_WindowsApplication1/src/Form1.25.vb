@@ -96,7 +96,6 @@ Partial Public Class Form1
                                         Dim bw As BinaryWriter = New BinaryWriter(fs)
                                         bw.Write(Priz_Data, 0, Data)
                                         bw.Close()
-                                        fs.Close()
                                     End Using
                                     ' This flag is set once any file is written. The success
                                     ' message therefore appears if at least one group was saved.

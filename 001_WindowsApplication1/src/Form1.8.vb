@@ -628,7 +628,7 @@ Partial Public Class Form1
     Private Sub Load_Tab_Bitmap(ByRef Slot As Image, ByVal Path As String)
         Dim Old As Image = Slot
         Slot = Image.FromFile(Path)
-        If Old IsNot Nothing AndAlso Old IsNot Slot Then Old.Dispose()
+        If Old IsNot Nothing Then Old.Dispose()
     End Sub
 
 End Class

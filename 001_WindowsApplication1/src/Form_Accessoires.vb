@@ -116,10 +116,9 @@ Public Class Form_Accessoires
 
             ACC_idx = Accessory_Idx(i)
             ' TextChanged is kept from storing the displayed label as the accessory's name.
-            Dim Was_Instancied As Boolean = Form_Instancied
             Form_Instancied = False
             T_Name.Text = Get_Accessory_Name(ACC_idx)
-            Form_Instancied = Was_Instancied
+            Form_Instancied = True
             L_Type.Text = Get_Accessory_Type_Name(ACC_idx)
             ' The "{1,2}" pads the low part to two characters with spaces, which Replace then
             ' turns into zeros: Hi_Firmware 1 and Lo_Firmware 5 give "v1. 5" and then "v1.05".
