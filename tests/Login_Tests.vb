@@ -204,6 +204,10 @@ Public Class Login_Tests
         Repondre_Message(DialogResult.OK)
         Evenement(F.L_But_Loose_PassWord, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
         Dim Recu As String = Serveur.Message(10000)
-        Assert.Contains("oubli", Recu)
+        Assert.DoesNotContain("oubli", Recu)
+        Dim Nouveau As String = Text.RegularExpressions.Regex.Match(Recu, "(?:Mot de passe :|Password:) (\S+)").Groups(1).Value
+        WindowsApplication1.Fichiers.Load_Users()
+        Assert.True(F.Control_User("Lea", Nouveau))
+        Assert.False(F.Control_User("Lea", "oubli"))
     End Sub
 End Class

@@ -41,6 +41,14 @@ Public Class Preferences_Tests
         Assert.Equal(5, WindowsApplication1.Variables_Globales.Prefs_AutoDownloadJour)
         Assert.Equal(22, WindowsApplication1.Variables_Globales.Prefs_AutoDownloadHeure)
         Assert.Equal(215, U(U.Length - 1))
+
+        ' The auto-download hour box, left with pasted text or too many digits.
+        F.T_Num_AutoDnl_Heure.Text = "99999999999"
+        Evenement(F.T_Num_AutoDnl_Heure, "OnLostFocus", EventArgs.Empty)
+        Assert.Equal(23D, F.Num_AutoDnl_Heure.Value)
+        F.T_Num_AutoDnl_Heure.Text = "8h"
+        Evenement(F.T_Num_AutoDnl_Heure, "OnLostFocus", EventArgs.Empty)
+        Assert.Equal(12D, F.Num_AutoDnl_Heure.Value)
     End Sub
 
     <Fact>
@@ -78,6 +86,16 @@ Public Class Preferences_Tests
         Assert.Equal(3, F.CB_Langue.SelectedIndex)
         Assert.Equal(Dossier, WindowsApplication1.Fichiers.Folder_Files)
         Assert.True(F.Check_Conso_Categories.Checked)
+
+        ' A first start, with neither settings key, takes the system's language.
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\MySelviVik\FormV2", False)
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\MySelviVik\Form", False)
+        Dim Culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        F.Load_Config_Form()
+        Threading.Thread.CurrentThread.CurrentCulture = Culture
+        Assert.Equal(2, WindowsApplication1.Langue.LG_Sel)
+        F.CB_Langue.SelectedIndex = 0
         WindowsApplication1.Langue.LG_Sel = 0
     End Sub
 End Class

@@ -638,13 +638,13 @@ Generation_new:
     End Sub
 
     ''' <summary>
-    ''' An empty box becomes 12, and values above 23 are capped at 23 before the numeric control is
-    ''' updated.
+    ''' An empty box, or one holding anything but digits (pasted text), becomes 12, and values above
+    ''' 23, however many digits they have, are capped at 23 before the numeric control is updated.
     ''' </summary>
     Public Sub AutoDownloadValidHour()
         Dim V_H As Integer
-        If T_Num_AutoDnl_Heure.Text = "" Then T_Num_AutoDnl_Heure.Text = "12"
-        V_H = Convert.ToInt32(T_Num_AutoDnl_Heure.Text)
+        If T_Num_AutoDnl_Heure.Text = "" Or T_Num_AutoDnl_Heure.Text Like "*[!0-9]*" Then T_Num_AutoDnl_Heure.Text = "12"
+        If Not Integer.TryParse(T_Num_AutoDnl_Heure.Text, V_H) Then V_H = 23
         If V_H > 23 Then V_H = 23
         Num_AutoDnl_Heure.Value = CType(V_H, Decimal)
         T_Num_AutoDnl_Heure.Text = V_H.ToString

@@ -582,12 +582,18 @@ Partial Public Class Form1
                 smtp = Form_Add_User.Decoder_String(Users(i).Mail_smtp)
                 mail = Form_Add_User.Decoder_String(Users(i).Mail_address)
                 mailpass = Form_Add_User.Decoder_String(Users(i).Mail_PassWord)
-                pass = Form_Add_User.Decoder_String(Users(i).User_Password)
+                ' The stored password is never sent: a new random one is mailed, and replaces it
+                ' once the mail has left.
+                Dim Octets(5) As Byte
+                Security.Cryptography.RandomNumberGenerator.Create().GetBytes(Octets)
+                pass = Convert.ToBase64String(Octets)
                 L_But_Loose_PassWord.Text = LG_Send_Mail(LG_Sel)
                 L_But_Loose_PassWord.Invalidate()
                 L_But_Loose_PassWord.Refresh()
                 Dim gf = SendMail.Envoyer_Mail(smtp, user_name, mailpass, mail, mail, LG_MailObject1(LG_Sel), String.Format(LG_MailMessage1(LG_Sel), user, user, pass), "")
                 If gf = True Then ' Mail send OK
+                    Users(i).User_Password = Form_Add_User.Coder_String(pass)
+                    Save_Users()
                     MsgBox(LG_SendMailOk(LG_Sel), vbInformation)
                 Else
                     MsgBox(LG_SendMailErr(LG_Sel), vbInformation)

@@ -115,11 +115,12 @@ Partial Public Class Form1
         Dim macgz_DOC As String
 
 
-        ' A single Try covers the whole load. If neither key exists, add is Nothing and nothing is
-        ' restored, so the form keeps its designer size and positions.
+        ' A single Try covers the whole load. If neither key exists (first start), the empty FormV2
+        ' key is read instead, so every value takes its default and the shipped folders are copied.
         Try
 
             add = Registry.CurrentUser.OpenSubKey(RegKey)
+            If add Is Nothing Then add = Registry.CurrentUser.CreateSubKey("Software\MySelviVik\FormV2")
 
             ' Only kept in fields. This method does not move the window.
             Scr_X = add.GetValue("Me_Left", Me.Left)
